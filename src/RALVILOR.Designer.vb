@@ -1,0 +1,547 @@
+Option Strict Off
+Option Explicit On
+
+Partial Public Class RALVILOR
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class BASLIKDataTable
+        Inherits Global.System.Data.TypedTableBase(Of BASLIKRow)
+        
+        Private columnID As Global.System.Data.DataColumn
+        
+        Private columnSEC As Global.System.Data.DataColumn
+        
+        Private columnREF As Global.System.Data.DataColumn
+        
+        Private columnEFAT As Global.System.Data.DataColumn
+        
+        Private columnTUR As Global.System.Data.DataColumn
+        
+        Private columnCRKOD As Global.System.Data.DataColumn
+        
+        Private columnCARI As Global.System.Data.DataColumn
+        
+        Private columnNO As Global.System.Data.DataColumn
+        
+        Private columnTARIH As Global.System.Data.DataColumn
+        
+        Private columnBNO As Global.System.Data.DataColumn
+        
+        Private columnBNOTARIH As Global.System.Data.DataColumn
+        
+        Private columnMASRAF As Global.System.Data.DataColumn
+        
+        Private columnIND As Global.System.Data.DataColumn
+        
+        Private columnTOP As Global.System.Data.DataColumn
+        
+        Private columnEKVERGI As Global.System.Data.DataColumn
+        
+        Private columnKDV As Global.System.Data.DataColumn
+        
+        Private columnNET As Global.System.Data.DataColumn
+        
+        Private columnISYERI As Global.System.Data.DataColumn
+        
+        Private columnAMBAR As Global.System.Data.DataColumn
+        
+        Private columnODPLN As Global.System.Data.DataColumn
+        
+        Private columnTICISLGRP As Global.System.Data.DataColumn
+        
+        Private columnSATICI As Global.System.Data.DataColumn
+        
+        Private columnODMDRM As Global.System.Data.DataColumn
+        
+        Private columnIRSNO As Global.System.Data.DataColumn
+        
+        Private columnSEVKCARINO As Global.System.Data.DataColumn
+        
+        Private columnSEVKCARI As Global.System.Data.DataColumn
+        
+        Private columnSEVKHESAPKOD As Global.System.Data.DataColumn
+        
+        Private columnHATA As Global.System.Data.DataColumn
+        
+        Private columnISLEM As Global.System.Data.DataColumn
+        
+        Private columnTURBUL As Global.System.Data.DataColumn
+        
+        Private columnVAR As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public ReadOnly Property SEVKHESAPKODColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSEVKHESAPKOD
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public ReadOnly Property HATAColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnHATA
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public ReadOnly Property ISLEMColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnISLEM
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public ReadOnly Property TURBULColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTURBUL
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public ReadOnly Property VARColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVAR
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Browsable(false)>  _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Default ReadOnly Property Item(ByVal index As Integer) As BASLIKRow
+            Get
+                Return CType(Me.Rows(index),BASLIKRow)
+            End Get
+        End Property
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Event BASLIKRowChanging As BASLIKRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Event BASLIKRowChanged As BASLIKRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Event BASLIKRowDeleting As BASLIKRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Event BASLIKRowDeleted As BASLIKRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Overloads Sub AddBASLIKRow(ByVal row As BASLIKRow)
+            Me.Rows.Add(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Overloads Function AddBASLIKRow( _
+                    ByVal ID As String,  _
+                    ByVal SEC As String,  _
+                    ByVal REF As String,  _
+                    ByVal EFAT As String,  _
+                    ByVal TUR As String,  _
+                    ByVal CRKOD As String,  _
+                    ByVal CARI As String,  _
+                    ByVal NO As String,  _
+                    ByVal TARIH As Date,  _
+                    ByVal BNO As String,  _
+                    ByVal BNOTARIH As Date,  _
+                    ByVal MASRAF As String,  _
+                    ByVal IND As String,  _
+                    ByVal TOP As String,  _
+                    ByVal EKVERGI As String,  _
+                    ByVal KDV As String,  _
+                    ByVal NET As String,  _
+                    ByVal ISYERI As String,  _
+                    ByVal AMBAR As String,  _
+                    ByVal ODPLN As String,  _
+                    ByVal TICISLGRP As String,  _
+                    ByVal SATICI As String,  _
+                    ByVal ODMDRM As String,  _
+                    ByVal IRSNO As String,  _
+                    ByVal SEVKCARINO As String,  _
+                    ByVal SEVKCARI As String,  _
+                    ByVal SEVKHESAPKOD As String,  _
+                    ByVal HATA As String,  _
+                    ByVal ISLEM As String,  _
+                    ByVal TURBUL As String,  _
+                    ByVal VAR As String) As BASLIKRow
+            Dim rowBASLIKRow As BASLIKRow = CType(Me.NewRow,BASLIKRow)
+            Dim columnValuesArray() As Object = New Object() {ID, SEC, REF, EFAT, TUR, CRKOD, CARI, NO, TARIH, BNO, BNOTARIH, MASRAF, IND, TOP, EKVERGI, KDV, NET, ISYERI, AMBAR, ODPLN, TICISLGRP, SATICI, ODMDRM, IRSNO, SEVKCARINO, SEVKCARI, SEVKHESAPKOD, HATA, ISLEM, TURBUL, VAR}
+            rowBASLIKRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowBASLIKRow)
+            Return rowBASLIKRow
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As BASLIKDataTable = CType(MyBase.Clone,BASLIKDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New BASLIKDataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columnID = MyBase.Columns("ID")
+            Me.columnSEC = MyBase.Columns("SEC")
+            Me.columnREF = MyBase.Columns("REF")
+            Me.columnEFAT = MyBase.Columns("EFAT")
+            Me.columnTUR = MyBase.Columns("TUR")
+            Me.columnCRKOD = MyBase.Columns("CRKOD")
+            Me.columnCARI = MyBase.Columns("CARI")
+            Me.columnNO = MyBase.Columns("NO")
+            Me.columnTARIH = MyBase.Columns("TARIH")
+            Me.columnBNO = MyBase.Columns("BNO")
+            Me.columnBNOTARIH = MyBase.Columns("BNOTARIH")
+            Me.columnMASRAF = MyBase.Columns("MASRAF")
+            Me.columnIND = MyBase.Columns("IND")
+            Me.columnTOP = MyBase.Columns("TOP")
+            Me.columnEKVERGI = MyBase.Columns("EKVERGI")
+            Me.columnKDV = MyBase.Columns("KDV")
+            Me.columnNET = MyBase.Columns("NET")
+            Me.columnISYERI = MyBase.Columns("ISYERI")
+            Me.columnAMBAR = MyBase.Columns("AMBAR")
+            Me.columnODPLN = MyBase.Columns("ODPLN")
+            Me.columnTICISLGRP = MyBase.Columns("TICISLGRP")
+            Me.columnSATICI = MyBase.Columns("SATICI")
+            Me.columnODMDRM = MyBase.Columns("ODMDRM")
+            Me.columnIRSNO = MyBase.Columns("IRSNO")
+            Me.columnSEVKCARINO = MyBase.Columns("SEVKCARINO")
+            Me.columnSEVKCARI = MyBase.Columns("SEVKCARI")
+            Me.columnSEVKHESAPKOD = MyBase.Columns("SEVKHESAPKOD")
+            Me.columnHATA = MyBase.Columns("HATA")
+            Me.columnISLEM = MyBase.Columns("ISLEM")
+            Me.columnTURBUL = MyBase.Columns("TURBUL")
+            Me.columnVAR = MyBase.Columns("VAR")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Private Sub InitClass()
+            Me.columnID = New Global.System.Data.DataColumn("ID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnID)
+            Me.columnSEC = New Global.System.Data.DataColumn("SEC", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSEC)
+            Me.columnREF = New Global.System.Data.DataColumn("REF", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnREF)
+            Me.columnEFAT = New Global.System.Data.DataColumn("EFAT", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEFAT)
+            Me.columnTUR = New Global.System.Data.DataColumn("TUR", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTUR)
+            Me.columnCRKOD = New Global.System.Data.DataColumn("CRKOD", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCRKOD)
+            Me.columnCARI = New Global.System.Data.DataColumn("CARI", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCARI)
+            Me.columnNO = New Global.System.Data.DataColumn("NO", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNO)
+            Me.columnTARIH = New Global.System.Data.DataColumn("TARIH", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTARIH)
+            Me.columnBNO = New Global.System.Data.DataColumn("BNO", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBNO)
+            Me.columnBNOTARIH = New Global.System.Data.DataColumn("BNOTARIH", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBNOTARIH)
+            Me.columnMASRAF = New Global.System.Data.DataColumn("MASRAF", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnMASRAF)
+            Me.columnIND = New Global.System.Data.DataColumn("IND", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIND)
+            Me.columnTOP = New Global.System.Data.DataColumn("TOP", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTOP)
+            Me.columnEKVERGI = New Global.System.Data.DataColumn("EKVERGI", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEKVERGI)
+            Me.columnKDV = New Global.System.Data.DataColumn("KDV", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKDV)
+            Me.columnNET = New Global.System.Data.DataColumn("NET", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNET)
+            Me.columnISYERI = New Global.System.Data.DataColumn("ISYERI", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnISYERI)
+            Me.columnAMBAR = New Global.System.Data.DataColumn("AMBAR", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAMBAR)
+            Me.columnODPLN = New Global.System.Data.DataColumn("ODPLN", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnODPLN)
+            Me.columnTICISLGRP = New Global.System.Data.DataColumn("TICISLGRP", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTICISLGRP)
+            Me.columnSATICI = New Global.System.Data.DataColumn("SATICI", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSATICI)
+            Me.columnODMDRM = New Global.System.Data.DataColumn("ODMDRM", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnODMDRM)
+            Me.columnIRSNO = New Global.System.Data.DataColumn("IRSNO", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIRSNO)
+            Me.columnSEVKCARINO = New Global.System.Data.DataColumn("SEVKCARINO", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSEVKCARINO)
+            Me.columnSEVKCARI = New Global.System.Data.DataColumn("SEVKCARI", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSEVKCARI)
+            Me.columnSEVKHESAPKOD = New Global.System.Data.DataColumn("SEVKHESAPKOD", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSEVKHESAPKOD)
+            Me.columnHATA = New Global.System.Data.DataColumn("HATA", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnHATA)
+            Me.columnISLEM = New Global.System.Data.DataColumn("ISLEM", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnISLEM)
+            Me.columnTURBUL = New Global.System.Data.DataColumn("TURBUL", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTURBUL)
+            Me.columnVAR = New Global.System.Data.DataColumn("VAR", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnVAR)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Function NewBASLIKRow() As BASLIKRow
+            Return CType(Me.NewRow,BASLIKRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New BASLIKRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(BASLIKRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent BASLIKRowChanged(Me, New BASLIKRowChangeEvent(CType(e.Row,BASLIKRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent BASLIKRowChanging(Me, New BASLIKRowChangeEvent(CType(e.Row,BASLIKRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent BASLIKRowDeleted(Me, New BASLIKRowChangeEvent(CType(e.Row,BASLIKRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent BASLIKRowDeleting(Me, New BASLIKRowChangeEvent(CType(e.Row,BASLIKRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Sub RemoveBASLIKRow(ByVal row As BASLIKRow)
+            Me.Rows.Remove(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Shared Function GetTypedTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+            Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
+            Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
+            Dim ds As RALVILOR = New RALVILOR()
+            Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            any1.Namespace = "http://www.w3.org/2001/XMLSchema"
+            any1.MinOccurs = New Decimal(0)
+            any1.MaxOccurs = Decimal.MaxValue
+            any1.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any1)
+            Dim any2 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            any2.Namespace = "urn:schemas-microsoft-com:xml-diffgram-v1"
+            any2.MinOccurs = New Decimal(1)
+            any2.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any2)
+            Dim attribute1 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
+            attribute1.Name = "namespace"
+            attribute1.FixedValue = ds.Namespace
+            type.Attributes.Add(attribute1)
+            Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
+            attribute2.Name = "tableTypeName"
+            attribute2.FixedValue = "BASLIKDataTable"
+            type.Attributes.Add(attribute2)
+            type.Particle = sequence
+            Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
+            If xs.Contains(dsSchema.TargetNamespace) Then
+                Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+                Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+                Try 
+                    Dim schema As Global.System.Xml.Schema.XmlSchema = Nothing
+                    dsSchema.Write(s1)
+                    Dim schemas As Global.System.Collections.IEnumerator = xs.Schemas(dsSchema.TargetNamespace).GetEnumerator
+                    Do While schemas.MoveNext
+                        schema = CType(schemas.Current,Global.System.Xml.Schema.XmlSchema)
+                        s2.SetLength(0)
+                        schema.Write(s2)
+                        If (s1.Length = s2.Length) Then
+                            s1.Position = 0
+                            s2.Position = 0
+                            
+                            Do While ((s1.Position <> s1.Length)  _
+                                        AndAlso (s1.ReadByte = s2.ReadByte))
+                                
+                                
+                            Loop
+                            If (s1.Position = s1.Length) Then
+                                Return type
+                            End If
+                        End If
+                        
+                    Loop
+                Finally
+                    If (Not (s1) Is Nothing) Then
+                        s1.Close
+                    End If
+                    If (Not (s2) Is Nothing) Then
+                        s2.Close
+                    End If
+                End Try
+            End If
+            xs.Add(dsSchema)
+            Return type
+        End Function
+    End Class
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public Class SATIRDataTable
+        Inherits Global.System.Data.TypedTableBase(Of SATIRRow)
+        
+        Private columnID As Global.System.Data.DataColumn
+        
+        Private columnREF As Global.System.Data.DataColumn
+        
+        Private columnTUR As Global.System.Data.DataColumn
+        
+        Private columnKODU As Global.System.Data.DataColumn
+        
+        Private columnACK As Global.System.Data.DataColumn
+        
+        Private columnACK2 As Global.System.Data.DataColumn
+        
+        Private columnMIKTAR As Global.System.Data.DataColumn
+        
+        Private columnBIRIM As Global.System.Data.DataColumn
+        
+        Private columnBFIYAT As Global.System.Data.DataColumn
+        
+        Private columnYUZDE As Global.System.Data.DataColumn
+        
+        Private columnKDVORAN As Global.System.Data.DataColumn
+        
+        Private columnTUTAR As Global.System.Data.DataColumn
+        
+        Private columnKDVTUTAR As Global.System.Data.DataColumn
+        
+        Private columnAMBAR As Global.System.Data.DataColumn
+        
+        Private columnHATA As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "SATIR"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public ReadOnly Property IDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnID
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public ReadOnly Property REFColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnREF
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public ReadOnly Property TURColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTUR
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public ReadOnly Property KODUColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKODU
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public ReadOnly Property ACKColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnACK
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public ReadOnly Property ACK2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnACK2
+            End Get
+        End Property
+        
+    End Class
+    
+End Class

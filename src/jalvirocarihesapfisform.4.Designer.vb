@@ -1,0 +1,57 @@
+Partial Class jalvirocarihesapfisform
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents kaydetpopmenu As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents menuexelkaydet As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents menupdfkaydet As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents menuhtmlkaydet As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents menutexkaydet As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents menurtfkaydet As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents File1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents PopupMenu1 As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents carimenusec As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents carimenutumsec As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents carimenulogodaolmayan As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents carimanuseckaldir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents carimenutumseckaldir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Stokmenulogodaolmyanlargoster As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents stokmenutumunugoster As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents carimenuyazdir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents carimenusil As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents carimenucarihatalari As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ımageCollection1 As DevExpress.Utils.ImageCollection
+    Friend WithEvents RepositoryItemCheckEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents RepositoryItemImageComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents BarLargeButtonItem3 As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents BarLargeButtonItem4 As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents colID As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSEC As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colREF As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colTIP As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colFISNO As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colTARIH As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colGENACK As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colISYERI As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colHATA As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridControl2 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents colID1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colREF1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemImageComboBox2 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents colCRKOD1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colUNVAN1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colJBNKHSPKOD1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colBNKHSPKOD1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colTUTAR1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colMAKBUZNO As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSATEL1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colHATA1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemCheckEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents SplitContainerControl1 As DevExpress.XtraEditors.SplitContainerControl
+    Friend WithEvents colBORC As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colALACAK As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colBORC1 As DevExpress.XtraGrid.Columns.GridColumn
+End Class
