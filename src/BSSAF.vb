@@ -1,5 +1,5 @@
 Imports System.Xml.Linq
-Imports RST.Transfer
+Imports SOLRETOR.Transfer
 
 Public Class BSSAF
     ''' <summary>

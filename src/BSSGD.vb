@@ -1,5 +1,5 @@
 Imports System.Xml.Linq
-Imports RST.Transfer
+Imports SOLRETOR.Transfer
 
 Public Class BSSGD
     ''' <summary>
@@ -35,7 +35,7 @@ Public Class BSSGD
         logoinvoice.NOTES1 = "Sistem Fatura No: " + element.Element("_-FO_-EF_REFERENCE").Elements()(1).Value
         ' Value on the filtered sequence gives the first matching note's value, or Nothing
         ' when no note contains "[Fatura Tipi]".
-        logoinvoice.NOTES2 = "Fatura Tipi: " + RSTHelper.Substring(element.Elements("_-FO_-EF_HEADERNOTE").Where(Function(x) x.Value.Contains("[Fatura Tipi]")).Value)
+        logoinvoice.NOTES2 = "Fatura Tipi: " + SOLRETORHelper.Substring(element.Elements("_-FO_-EF_HEADERNOTE").Where(Function(x) x.Value.Contains("[Fatura Tipi]")).Value)
 
         Dim transaction As New TRANSACTION()
         ' First throws when no note's first child contains "[VIN No]".
@@ -43,7 +43,7 @@ Public Class BSSGD
         Dim arac As XElement = element.Elements("_-FO_-EF_HEADERNOTE").Where(Function(x) x.Elements()(0).Value.Contains("[Araç Bilgileri]")).First().Elements()(0)
 
         transaction.TYPE = TransactionType.MALHIZMET
-        Dim tempsasi As String = RSTHelper.Substring(sasix.Value)
+        Dim tempsasi As String = SOLRETORHelper.Substring(sasix.Value)
         ' Keeps the last 7 characters, so a 17-character value yields characters 11 to 17. A
         ' value shorter than 7 throws.
         transaction.MASTER_CODE = tempsasi.Substring(tempsasi.Length - 7)

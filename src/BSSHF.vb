@@ -1,5 +1,5 @@
 Imports System.Xml.Linq
-Imports RST.Transfer
+Imports SOLRETOR.Transfer
 
 Public Class BSSHF
     ''' <summary>
@@ -27,8 +27,8 @@ Public Class BSSHF
         logoinvoice.NOTES1 = "Sistem Fatura No: " + element.Element("_-FO_-EF_REFERENCE").Elements()(1).Value
         ' Value gives the first matching note's value, or Nothing when none matches. The
         ' customer note below works the same way.
-        logoinvoice.NOTES2 = "Fatura Tipi: " + RSTHelper.Substring(element.Elements("_-FO_-EF_HEADERNOTE").Where(Function(x) x.Value.Contains("[Fatura Tipi]")).Value)
-        logoinvoice.NOTES3 = RSTHelper.Substring(element.Elements("_-FO_-EF_HEADERNOTE").Where(Function(x) x.Value.Contains("[RS Müşterisi]")).Value)
+        logoinvoice.NOTES2 = "Fatura Tipi: " + SOLRETORHelper.Substring(element.Elements("_-FO_-EF_HEADERNOTE").Where(Function(x) x.Value.Contains("[Fatura Tipi]")).Value)
+        logoinvoice.NOTES3 = SOLRETORHelper.Substring(element.Elements("_-FO_-EF_HEADERNOTE").Where(Function(x) x.Value.Contains("[RS Müşterisi]")).Value)
 
         Dim transaction As New TRANSACTION()
         transaction.TYPE = TransactionType.MALHIZMET

@@ -1,6 +1,6 @@
-Imports RST.Transfer.CurrentAccount
+Imports SOLRETOR.Transfer.CurrentAccount
 Imports System.Xml.Linq
-Imports RST.LOGOEslestirme
+Imports SOLRETOR.LOGOEslestirme
 Imports DevExpress.XtraEditors
 
 Public Class DRAVIRIOCari
@@ -23,7 +23,7 @@ Public Class DRAVIRIOCari
         ' A fresh manager per load drops every account from a previously opened file.
         manager = New ARPManager()
 
-        Dim cariKod As New CariKod(RSTXmlReader.ConnectionString,
+        Dim cariKod As New CariKod(SOLRETORXmlReader.ConnectionString,
                                    firma.Split(CChar("-"))(0), "")
 
 

@@ -1,10 +1,10 @@
 Imports System.Xml
 Imports System.Xml.XPath
 Imports System.Xml.Serialization
-Imports RST.Core
-Imports RST.LOGO.Models
-Imports RST.LOGO.Managers
-Imports RST.Transfer
+Imports SOLRETOR.Core
+Imports SOLRETOR.LOGO.Models
+Imports SOLRETOR.LOGO.Managers
+Imports SOLRETOR.Transfer
 Imports DevExpress.XtraBars
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraGrid

@@ -3,8 +3,8 @@ Public Class ISFGF
     ''' Builds a single-line service invoice from one exported invoice element. A missing header,
     ''' party or tax element throws.
     ''' </summary>
-    Public Shared Function Convert(element As XElement) As RST.Transfer.INVOICE
-        Dim inv As New RST.Transfer.INVOICE
+    Public Shared Function Convert(element As XElement) As SOLRETOR.Transfer.INVOICE
+        Dim inv As New SOLRETOR.Transfer.INVOICE
         inv.Columns("Modul") = "FG Faturası"
         Dim issueDate = element.Element("_-ISISTR_-EF_HEADER").Element("ISSUEDATE").Value
         Dim issueTime = element.Element("_-ISISTR_-EF_HEADER").Element("ISSUETIME").Value
@@ -30,7 +30,7 @@ Public Class ISFGF
         inv.TOTAL_VAT = element.Element("_-ISISTR_-EF_TAXTOTAL").Element("TAXAMOUNT").Value.Replace(".", ",")
         inv.TOTAL_NET = element.Element("_-ISISTR_-EF_LEGALMONETARYTOT").Element("PAYABLEAMOUNT").Value.Replace(".", ",")
 
-        Dim trans = New RST.Transfer.TRANSACTION
+        Dim trans = New SOLRETOR.Transfer.TRANSACTION
         trans.TYPE = 4
         trans.MASTER_CODE = DRAVIRIOAyarlar.Read(DRAVIRIOAyarlar.ISFGF)
         trans.MASTER_DEF = ""
@@ -49,10 +49,10 @@ Public Class ISFGF
         inv.NOTES4 = aciklamalar(3)
         inv.TRANSACTIONS.Add(trans)
 
-        Dim notes1a As String = "Plaka: " & RSTHelper.ClearBrackets(element, "Plaka")
-        Dim notes1b As String = "Km: " & RSTHelper.ClearBrackets(element, "Km")
+        Dim notes1a As String = "Plaka: " & SOLRETORHelper.ClearBrackets(element, "Plaka")
+        Dim notes1b As String = "Km: " & SOLRETORHelper.ClearBrackets(element, "Km")
         Dim notes1 As String = notes1a & " - " & notes1b
-        Dim notes2 As String = "İş Emri: " & RSTHelper.ClearBrackets(element, "Sipariş No")
+        Dim notes2 As String = "İş Emri: " & SOLRETORHelper.ClearBrackets(element, "Sipariş No")
         ' Overwrites the first two chunks set above; only chunks three and four survive.
         inv.NOTES1 = notes1
         inv.NOTES2 = notes2

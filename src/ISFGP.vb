@@ -3,8 +3,8 @@ Public Class ISFGP
     ''' Same mapping as the FG invoice, but it has no item-identification notes and no fallback for
     ''' the number.
     ''' </summary>
-    Public Shared Function Convert(element As XElement) As RST.Transfer.INVOICE
-        Dim inv As New RST.Transfer.INVOICE
+    Public Shared Function Convert(element As XElement) As SOLRETOR.Transfer.INVOICE
+        Dim inv As New SOLRETOR.Transfer.INVOICE
         inv.Columns("Modul") = "FG Prim Faturası"
         Dim issueDate = element.Element("_-ISISTR_-EF_HEADER").Element("ISSUEDATE").Value
         Dim issueTime = element.Element("_-ISISTR_-EF_HEADER").Element("ISSUETIME").Value
@@ -23,7 +23,7 @@ Public Class ISFGP
         inv.TOTAL_VAT = element.Element("_-ISISTR_-EF_TAXTOTAL").Element("TAXAMOUNT").Value.Replace(".", ",")
         inv.TOTAL_NET = element.Element("_-ISISTR_-EF_LEGALMONETARYTOT").Element("PAYABLEAMOUNT").Value.Replace(".", ",")
 
-        Dim trans = New RST.Transfer.TRANSACTION
+        Dim trans = New SOLRETOR.Transfer.TRANSACTION
         trans.TYPE = 4
         ' The service code comes from the ISFGP setting.
         trans.MASTER_CODE = DRAVIRIOAyarlar.Read(DRAVIRIOAyarlar.ISFGP)
@@ -38,10 +38,10 @@ Public Class ISFGP
         trans.TOTAL_NET = inv.TOTAL_NET
         inv.TRANSACTIONS.Add(trans)
 
-        Dim notes1a As String = "Plaka: " & RSTHelper.ClearBrackets(element, "Plaka")
-        Dim notes1b As String = "Km: " & RSTHelper.ClearBrackets(element, "Km")
+        Dim notes1a As String = "Plaka: " & SOLRETORHelper.ClearBrackets(element, "Plaka")
+        Dim notes1b As String = "Km: " & SOLRETORHelper.ClearBrackets(element, "Km")
         Dim notes1 As String = notes1a & " - " & notes1b
-        Dim notes2 As String = "İş Emri: " & RSTHelper.ClearBrackets(element, "Sipariş No")
+        Dim notes2 As String = "İş Emri: " & SOLRETORHelper.ClearBrackets(element, "Sipariş No")
         inv.NOTES1 = notes1
         inv.NOTES2 = notes2
         Return inv

@@ -2,8 +2,8 @@ Public Class ISKTF
     ''' <summary>
     ''' Unlike the single-line converters, this adds one transaction for each invoice line.
     ''' </summary>
-    Public Shared Function Convert(element As XElement) As RST.Transfer.INVOICE
-        Dim inv As New RST.Transfer.INVOICE
+    Public Shared Function Convert(element As XElement) As SOLRETOR.Transfer.INVOICE
+        Dim inv As New SOLRETOR.Transfer.INVOICE
         Dim issueDate = element.Element("_-ISISTR_-EF_HEADER").Element("ISSUEDATE").Value
         Dim issueTime = element.Element("_-ISISTR_-EF_HEADER").Element("ISSUETIME").Value
         inv.Columns("Modul") = "Servis Kampanya Faturası"
@@ -23,7 +23,7 @@ Public Class ISKTF
         Dim tax As Double = element.Element("_-ISISTR_-EF_TAXTOTAL").Element("_-ISISTR_-EF_TAXSUBTOTAL").Element("PERCENT").Value.Replace(".", ",")
         ' Descendants also finds invoice lines nested below the direct children.
         For Each x In element.Descendants("_-ISISTR_-EF_INVOICELINE")
-            Dim trans = New RST.Transfer.TRANSACTION
+            Dim trans = New SOLRETOR.Transfer.TRANSACTION
             ' Only "PARÇA" becomes type 0. Every other value, including "İŞÇİLİK", becomes type 4.
             If x.Element("BUYERSITEMIDENTIFICATION").Value = "PARÇA" Then
                 trans.TYPE = 0
@@ -50,10 +50,10 @@ Public Class ISKTF
             inv.TRANSACTIONS.Add(trans)
         Next
 
-        Dim notes1a As String = "Plaka: " & RSTHelper.ClearBrackets(element, "Plaka")
-        Dim notes1b As String = "Km: " & RSTHelper.ClearBrackets(element, "Km")
+        Dim notes1a As String = "Plaka: " & SOLRETORHelper.ClearBrackets(element, "Plaka")
+        Dim notes1b As String = "Km: " & SOLRETORHelper.ClearBrackets(element, "Km")
         Dim notes1 As String = notes1a & " - " & notes1b
-        Dim notes2 As String = "İş Emri: " & RSTHelper.ClearBrackets(element, "Sipariş No")
+        Dim notes2 As String = "İş Emri: " & SOLRETORHelper.ClearBrackets(element, "Sipariş No")
         inv.NOTES1 = notes1
         inv.NOTES2 = notes2
         Return inv

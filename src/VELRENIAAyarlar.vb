@@ -1,4 +1,4 @@
-Imports RST
+Imports SOLRETOR
 
 ''' <summary>
 ''' Every get and set goes through INI to the file, and this class caches nothing.

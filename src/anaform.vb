@@ -1,5 +1,5 @@
-Imports RST
-Imports RST.Transfer
+Imports SOLRETOR
+Imports SOLRETOR.Transfer
 Imports System.ComponentModel
 Imports System.ComponentModel.Design
 Imports System.ComponentModel.Design.Serialization

@@ -1,9 +1,9 @@
 Imports System.Data.SQLite
-Imports RST
+Imports SOLRETOR
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Popup
 Imports DevExpress.XtraEditors
-Imports RST.Transfer
+Imports SOLRETOR.Transfer
 Imports System.Runtime.InteropServices
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _

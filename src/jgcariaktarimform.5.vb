@@ -1,4 +1,4 @@
-Imports RST
+Imports SOLRETOR
 Imports DevExpress.XtraEditors
 Partial Public Class jgcariaktarimform
     Inherits DevExpress.XtraEditors.XtraForm

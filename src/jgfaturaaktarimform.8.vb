@@ -1,4 +1,4 @@
-Imports RST.LOGOEslestirme
+Imports SOLRETOR.LOGOEslestirme
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraPrinting
 Imports DevExpress.Utils

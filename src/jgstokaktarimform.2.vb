@@ -1,4 +1,4 @@
-Imports RST.Transfer
+Imports SOLRETOR.Transfer
 Imports DevExpress.XtraReports.UI
 Imports System.Drawing.Printing
 Imports DevExpress.XtraEditors.Repository

@@ -1,4 +1,4 @@
-Imports RST.ENUMS
+Imports SOLRETOR.ENUMS
 Imports DevExpress.XtraGrid.Columns
 Imports System.Globalization
 Imports System.Threading

@@ -36,7 +36,7 @@ Module sqlservermodul
             SqlConnection.ClearPool(con)
         End If
         Try
-            RSTXmlReader.ConnectionString = "Server=" & Sqlserver & ";Database=" & Sqldatabase & ";User ID=" & SqlKullanıcı & ";Password=" & SqlSifre & ";Application Name=" & degiskenler.sqlprogramserino & ""
+            SOLRETORXmlReader.ConnectionString = "Server=" & Sqlserver & ";Database=" & Sqldatabase & ";User ID=" & SqlKullanıcı & ";Password=" & SqlSifre & ";Application Name=" & degiskenler.sqlprogramserino & ""
             con.ConnectionString = "Server=" & Sqlserver & ";Database=" & Sqldatabase & ";User ID=" & SqlKullanıcı & ";Password=" & SqlSifre & ";Application Name=" & degiskenler.sqlprogramserino & ""
             ' Before Open, Database is taken from the connection string, so an empty value means
             ' no database is configured.

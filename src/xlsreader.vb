@@ -1,5 +1,5 @@
 Imports System.Xml.Linq
-Imports RST.LOGOEslestirme
+Imports SOLRETOR.LOGOEslestirme
 
 ''' <summary>
 ''' Holds the producer rows read from the union's delivery sheet, each matched by TCNo to an
@@ -40,7 +40,7 @@ Public Class XLSReader
         If table.Rows.Count < 8 Then Exit Sub
 
         ' The company number is the part of firma before the first "-".
-        Dim CariKodlar As New CariKod(RSTXmlReader.ConnectionString, CInt(sqlservermodul.firma.Split("-"c)(0)), "")
+        Dim CariKodlar As New CariKod(SOLRETORXmlReader.ConnectionString, CInt(sqlservermodul.firma.Split("-"c)(0)), "")
 
         Dim cntr As Integer = 0
         ' Data starts at row index 6. The rows above it are skipped.
@@ -88,7 +88,7 @@ Public Class XLSReader
 
 
     Public Function GetDataTable() As DataTable
-        Return RSTAssets.RSTConverter.ConvertToDataTable(_list)
+        Return SOLRETOR.Core.Converter.List2DataTable(_list)
     End Function
 
     Public Sub SetAktar(value As Boolean, index As Integer)
@@ -113,7 +113,7 @@ Public Class XLSReader
         Dim EK5 As String = OBVAVOSettings.EK5.Replace(",", ".")
         Dim UNIT_CODE As String = OBVAVOSettings.UNITSET
         Dim DATE_ As String = datetime.ToString("dd.MM.yyyy")
-        Dim TIME_ As String = RSTAssets.RSTConverter.TimeSpan2LOGOTime(New TimeSpan(datetime.Hour, datetime.Minute, datetime.Second))
+        Dim TIME_ As String = SOLRETOR.Core.Converter.TimeSpan2LOGOTime(New TimeSpan(datetime.Hour, datetime.Minute, datetime.Second))
         Dim declaration = New XDeclaration("1.0", "ISO-8859-9", "no")
 
         ' Only rows that are both ticked for transfer and matched become an INVOICE.
