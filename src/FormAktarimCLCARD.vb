@@ -74,6 +74,7 @@ Public Class FormAktarimCLCARD
         xxx_ManagerCARD.InsertToDatabase()
 
         Try
+            MuhasebeKodlariniEkle(xxx_ManagerCARD.List)
         Catch ex As Exception
             DevExpress.XtraEditors.XtraMessageBox.Show("Cariler eklendi. Muhasebe kodları eklenirken bir sorun oluştu.", "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try

@@ -45,7 +45,7 @@ Public Class FormAktarimSRVCARD
         GridView1.CloseEditor()
         GridView1.UpdateCurrentRow()
 
-        If _list.Count(Function(x) x.Selected) = 0 Then
+        If _list.AsEnumerable.Count(Function(x) x.Selected) = 0 Then
             XtraMessageBox.Show("Seçim yapmalısınız..", "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If

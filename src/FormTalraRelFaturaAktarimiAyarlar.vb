@@ -50,17 +50,17 @@ Public Class FormTalraRelFaturaAktarimiAyarlar
     ''' </summary>
     Public Shared Property ServisKullaniciKodu As String
         Get
-            Return INI.Read(_section, _kullaniciKodu, _path)
+            Return INI.Read(_path, _section, _kullaniciKodu, "")
         End Get
         Private Set(value As String)
-            INI.Write(_section, _kullaniciKodu, value, _path)
+            INI.Write(_path, _section, _kullaniciKodu, value)
         End Set
     End Property
 
 
     Public Shared Property ServisParola As String
         Get
-            Dim s = INI.Read(_section, _parola, _path)
+            Dim s = INI.Read(_path, _section, _parola, "")
             ' A blank value is returned unchanged and never goes through decryption.
             If String.IsNullOrWhiteSpace(s) Then Return s
             Try
@@ -79,47 +79,47 @@ Public Class FormTalraRelFaturaAktarimiAyarlar
         End Get
         Private Set(value As String)
             Dim s = Cryptography.Encrypt(value, _section)
-            INI.Write(_section, _parola, s, _path)
+            INI.Write(_path, _section, _parola, s)
         End Set
     End Property
 
     Public Shared Property BirimSetiKoduMalzeme As String
         Get
-            Return INI.Read(_section, _birimSetiKoduMalzeme, _path)
+            Return INI.Read(_path, _section, _birimSetiKoduMalzeme, "")
         End Get
         Private Set(value As String)
-            INI.Write(_section, _birimSetiKoduMalzeme, value, _path)
+            INI.Write(_path, _section, _birimSetiKoduMalzeme, value)
         End Set
     End Property
 
     Public Shared Property BirimSetiKoduHizmet As String
         Get
-            Return INI.Read(_section, _birimSetiKoduHizmet, _path)
+            Return INI.Read(_path, _section, _birimSetiKoduHizmet, "")
         End Get
         Private Set(value As String)
-            INI.Write(_section, _birimSetiKoduHizmet, value, _path)
+            INI.Write(_path, _section, _birimSetiKoduHizmet, value)
         End Set
     End Property
 
     Public Shared Property SatinalmaFaturalariListelensinMi As Boolean
         Get
-            Dim s = INI.Read(_section, _satinalmaFaturalariListele, _path)
+            Dim s = INI.Read(_path, _section, _satinalmaFaturalariListele, "")
             ' An empty or Nothing value counts as True, so listing stays on until "0" has been
             ' saved. Any value other than "1" reads as False.
             Return s = "1" Or s = ""
         End Get
         Private Set(value As Boolean)
-            INI.Write(_section, _satinalmaFaturalariListele, If(value, "1", "0"), _path)
+            INI.Write(_path, _section, _satinalmaFaturalariListele, If(value, "1", "0"))
         End Set
     End Property
 
     Public Shared Property EFaturalarListelensinMi As Boolean
         Get
-            Dim s = INI.Read(_section, _eFaturalariListele, _path)
+            Dim s = INI.Read(_path, _section, _eFaturalariListele, "")
             Return s = "1" Or s = ""
         End Get
         Private Set(value As Boolean)
-            INI.Write(_section, _eFaturalariListele, If(value, "1", "0"), _path)
+            INI.Write(_path, _section, _eFaturalariListele, If(value, "1", "0"))
         End Set
     End Property
 

@@ -414,7 +414,10 @@ Public Class FormTalraRelFautraAktarimi
         ' reflection. The column's FieldName must match a property name.
         Dim id As String = GridView1.GetRowCellValue(e.RowHandle, "Id")
         Dim editedItem = _faturalar.Where(Function(x) x.Id = id).First
-        editedItem.GetType.GetProperty(e.Column.FieldName).SetValue(editedItem, e.Value, Nothing)
+        ' "CLIENT.CODE" and "CLIENT.DEFINITION_" are set on the invoice's CLIENT card.
+        Dim ad = e.Column.FieldName.Split("."c)
+        Dim hedef As Object = If(ad.Length = 2, editedItem.CLIENT, editedItem)
+        hedef.GetType.GetProperty(ad.Last).SetValue(hedef, e.Value, Nothing)
 
     End Sub
 

@@ -1,20 +1,6 @@
 Public Class INI
 
-    Private Declare Unicode Function WritePrivateProfileString Lib "kernel32" _
-        Alias "WritePrivateProfileStringW" ( _
-        ByVal lpApplicationName As String, _
-        ByVal lpKeyName As String, _
-        ByVal lpString As String, _
-        ByVal lpFileName As String) As Integer
 
-    Private Declare Unicode Function GetPrivateProfileString Lib "kernel32" _
-        Alias "GetPrivateProfileStringW" ( _
-        ByVal lpApplicationName As String, _
-        ByVal lpKeyName As String, _
-        ByVal lpDefault As String, _
-        ByVal lpreturnedstring As String, _
-        ByVal nSize As Integer, _
-        ByVal lpFileName As String) As Integer
 
     ''' <summary>
     ''' Returns the Win32 result, which is nonzero on success.

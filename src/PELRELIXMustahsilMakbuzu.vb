@@ -68,7 +68,7 @@ Public Class PELRELIXMustahsilMakbuzu
 
         If _reader Is Nothing Then Return
 
-        Dim xml As XmlDocument
+        Dim xml As XDocument
 
         Dim _saveDialog As New SaveFileDialog
         _saveDialog.Filter = "XML Dosyası |*.xml"

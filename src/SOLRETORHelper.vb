@@ -30,11 +30,11 @@ Public Class SOLRETORHelper
 
     ''' <summary>
     ''' Cuts into 50-character pieces; the first piece that would run past the end takes the rest
-    ''' and stops, so 120 characters give 50, 50, 20.
+    ''' and stops, so 120 characters give 50, 50, 20; past 200 characters the rest is dropped.
     ''' </summary>
     Public Shared Function SplitAs50Chars(value As String) As String()
         Dim result(3) As String
-        For i = 0 To 4
+        For i = 0 To 3
             Dim startIndex As Integer = i * 50
             If startIndex + 50 > value.Length Then
                 result(i) = value.Substring(startIndex)

@@ -12,7 +12,7 @@ Partial Public Class anaform
     Friend WithEvents hayakimyagrup As DevExpress.XtraNavBar.NavBarGroup
 
 
-    Private Sub anaform_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub anaform_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' New=False means data.dbs must already exist beside the executable. The Update has no
         ' Where clause, so it writes the skin name into every row of tema, and an empty table
         ' keeps nothing.
@@ -40,7 +40,7 @@ Partial Public Class anaform
 
 
     End Sub
-    Private Sub anaform_Load(sender As Object, e As EventArgs)
+    Private Sub anaform_Load(sender As Object, e As EventArgs) Handles Me.Load
         Application.DoEvents()
 
         Try

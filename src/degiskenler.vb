@@ -294,15 +294,6 @@ Module degiskenler
         ProgramKayıt = 23
     End Enum
 
-    ''' <summary>
-    ''' Auto marshals strings as Unicode on Windows NT-family systems, while
-    ''' WritePrivateProfileString below is bound to the ANSI entry point.
-    ''' </summary>
-    Public Declare Auto Function GetPrivateProfileString Lib "kernel32" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-
-    Public Declare Ansi Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" (ByVal lpApplicationname As String, _
-     ByVal lpKeyname As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
-
     Public Function CRound(ByVal rakam As Double, ByVal round As Integer)
         Dim texx As String = rakam
         Dim son, texx1, texx2 As String

@@ -403,8 +403,8 @@ Partial Public Class digitalfatura
         Else
 
             jalvirofatselectid = ""
-
-
+            jalvirofaturahalariform.ShowDialog()
+            jalvirofaturahalariform.Dispose()
         End If
     End Sub
 
@@ -416,6 +416,8 @@ Partial Public Class digitalfatura
         End If
         ' The ID cell of the focused row becomes the selected invoice id.
         jalvirofatselectid = CStr(GridView1.GetRowCellValue(GridView1.FocusedRowHandle, "ID"))
+        jalvirofaturahalariform.ShowDialog()
+        jalvirofaturahalariform.Dispose()
     End Sub
 
 End Class

@@ -271,7 +271,7 @@ Partial Public Class digitalfatura
 
     ''' <summary>
     ''' Dispatches on the tag string the progress dialog sends back. Each tag runs one job,
-    ''' "digitalfaturaiptal" only raises the cancel flag, and an unknown tag does nothing.
+    ''' "iptal" only raises the cancel flag, and an unknown tag does nothing.
     ''' </summary>
     Private Sub progresgeidonusu_ProgressGeridonus(ByVal value As System.String)
 
@@ -289,7 +289,7 @@ Partial Public Class digitalfatura
             logoirsaliyekaydet()
         End If
 
-        If value = "digitalfaturaiptal" Then
+        If value = "iptal" Then
             yuklemeiptal = True
         End If
     End Sub

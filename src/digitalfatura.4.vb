@@ -418,7 +418,12 @@ Partial Public Class digitalfatura
                 End If
                 JALVIRO.BASLIK.Rows.Add(xdrbaslik)
             Next
-
+            ' Checked and shown as jalvirofatura's Faturaaramayukle does; this screen has no search.
+            konrtoledilendata = JALVIRO.BASLIK.Copy()
+            hatakontrol()
+            GridControl1.DataSource = konrtoledilendata
+            progresKapat()
+            hataformuAc()
         Catch ex As Exception
             progresKapat()
             faturaxmlyolu = ""

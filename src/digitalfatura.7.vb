@@ -372,7 +372,7 @@ Partial Public Class digitalfatura
                     yol = IO.Path.GetDirectoryName(xmladi)
                     System.IO.File.WriteAllText(Application.StartupPath & "\liste\jalvirofatsavepath.xml", System.IO.Path.GetDirectoryName(SaveFileDialog1.FileName), System.Text.Encoding.Default)
                     yuklemeiptal = False
-                    progresformu.yer = "jalviroirsaliyeyaz"
+                    progresformu.yer = "digitalfaturairsaliyeyaz"
                     progresAc()
                 End If
             End If

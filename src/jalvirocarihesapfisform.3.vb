@@ -36,7 +36,7 @@ Partial Public Class jalvirocarihesapfisform
 
         End Try
 
-        carifisbulquery = ""
+        jalvirocarifisbulquery = ""
 
         ' Saved layouts are restored before the type list is filled; a missing layout file is
         ' ignored.

@@ -72,7 +72,7 @@ Partial Public Class jalvirocarihesapfisform
         If value = "jalvirocarifisokubasla" Then carifisxmloku()
         If value = "jalvirocarifisyukle" Then carifisyukle()
         If value = "jalviroxmlyap" Then logoxmlkaydet()
-        If value = "jalviroiptal" Then yuklemeiptal = True
+        If value = "iptal" Then yuklemeiptal = True
 
     End Sub
     Sub carifisxmloku()
@@ -110,7 +110,7 @@ Partial Public Class jalvirocarihesapfisform
         Dim maxsayac As Integer = 0
         Dim tiksayac As Integer = 0
 
-        degiskenler.carifisbulquery = ""
+        degiskenler.jalvirocarifisbulquery = ""
         'Progres Bar Ayarları
         Dim tex As String : tex = "Okunuyor..." : progresTex(tex)
         Dim deger As Integer : deger = 2 : progresMax(deger)

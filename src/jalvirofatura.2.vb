@@ -340,7 +340,7 @@ Partial Public Class jalvirofatura
         If value = "jalvirofaturayukle" Then faturayukle()
         If value = "jalviroxmlyaz" Then logoxmlkaydet()
         ' This only sets the flag; any step that is running has to check it itself.
-        If value = "jalviroiptal" Then yuklemeiptal = True
+        If value = "iptal" Then yuklemeiptal = True
 
     End Sub
 

@@ -225,7 +225,7 @@ Partial Public Class jgcarifisform
             Next
 
             Try
-                carifisaramayukle(carifisbulquery)
+                carifisaramayukle("") ' CARIFIS already holds only the rows carifisbulquery matched.
             Catch
             End Try
         Catch

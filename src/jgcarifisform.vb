@@ -25,19 +25,9 @@ Partial Public Class jgcarifisform
     ''' then gets Nothing, not an empty path.
     ''' </summary>
     Private carifisxmlyolu As String ' carfılar xml dosyasının yolu
-    ''' <summary>
-    ''' This stays Nothing until a voucher file has been loaded into it. Any row, column or Select
-    ''' call made before loading throws a NullReferenceException rather than acting on an empty
-    ''' table.
-    ''' </summary>
-    Private carifisdata As DataTable 'carfıslar xml dosyasındaki carifisleri içerecek olan datatable buraya aktarılacaktır
-    ''' <summary>
-    ''' Like the voucher table above, this is Nothing until filled. A load that fails partway can
-    ''' leave this one Nothing while the voucher table is set, so the two must not be assumed to be
-    ''' in step.
-    ''' </summary>
-    Private carifissatirdata As DataTable
-    Private konrtoledilendata As DataTable ' okunan fatura dosyalarından içinde bulunulan yıla ait hatalı olmayan kayıtlar bu data table'a çekilir.Transfer bu data table üzerinden hedeflere gönderilir.
+    Private carifisdata As New DataTable 'carfıslar xml dosyasındaki carifisleri içerecek olan datatable buraya aktarılacaktır
+    Private carifissatirdata As New DataTable
+    Private konrtoledilendata As New DataTable ' okunan fatura dosyalarından içinde bulunulan yıla ait hatalı olmayan kayıtlar bu data table'a çekilir.Transfer bu data table üzerinden hedeflere gönderilir.
     Private fisozkod As String ' işlem satırına debtrak head olarak aktarılacak Operatör adı
     Private fisyetkod As String ' işlem satırına debtrak head olarak aktarılacak yetki kod
     ''' <summary>
@@ -56,11 +46,7 @@ Partial Public Class jgcarifisform
     ''' equality test instead of failing loudly.
     ''' </summary>
     Private fisOtoflag As String
-    ''' <summary>
-    ''' This is Nothing until filled, so any lookup against it before it has been loaded throws a
-    ''' NullReferenceException.
-    ''' </summary>
-    Private bankalist As DataTable
+    Private bankalist As New DataTable
     ''' <summary>
     ''' This is also Nothing until set, so a save that runs before a folder is picked has no target
     ''' folder.
@@ -77,4 +63,17 @@ Partial Public Class jgcarifisform
     ''' load.
     ''' </summary>
     Private yuklemeiptal As Boolean
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
 End Class

@@ -22,9 +22,9 @@ Public Class jgceksenetbulform
         Dim qr As String = ""
         ' Single quotes are doubled so the text stays inside the SQL string literal.
         Dim aranan As String = tex.Text.Replace("'", "''")
-        ' Begins with " AND" so it can be appended to an existing WHERE clause. Empty text gives
-        ' an empty filter.
-        If tex.Text <> "" Then qr = " AND CardRefCode LIKE '%" & aranan & "%' OR UNVAN LIKE '%" & aranan & "%' OR RollRefFNumber LIKE '%" & aranan & "%' OR ChequePromNoteRefFNumber LIKE '%" & aranan & "%'"
+        ' Begins with " AND" so it can be appended to the Op_Status filter on FIBOChqPrnRoll: account
+        ' code, bank account code or roll number. Empty text gives an empty filter.
+        If tex.Text <> "" Then qr = " AND (CardRefCode LIKE '%" & aranan & "%' OR BankAccRefCode LIKE '%" & aranan & "%' OR FNumbervalue LIKE '%" & aranan & "%')"
         ceksenetbulquery = qr
         ' Tells the caller the filter was confirmed.
         ceksenetaramatamam = True

@@ -177,7 +177,7 @@ Partial Public Class jgfaturaaktarimform
                 Dim _size As SizeF = e.Graphics.MeasureString(e.Info.DisplayText, e.Appearance.Font)
 
                 ' The 16 px is padding added to the measured text width.
-                Dim requiredWidth As Integer = Convert.ToInt32(_size.Width) + 16
+                Dim requiredWidth As Integer = System.Convert.ToInt32(_size.Width) + 16
                 ' The width change is posted with BeginInvoke so that it runs after the paint
                 ' pass. Changing IndicatorWidth while the indicator is still drawing would force a
                 ' relayout in the middle of painting.
@@ -208,7 +208,7 @@ Partial Public Class jgfaturaaktarimform
                 e.Info.DisplayText = CInt((e.RowHandle.ToString())) + 1
                 Dim _size As SizeF = e.Graphics.MeasureString(e.Info.DisplayText, e.Appearance.Font)
 
-                Dim requiredWidth As Integer = Convert.ToInt32(_size.Width) + 16
+                Dim requiredWidth As Integer = System.Convert.ToInt32(_size.Width) + 16
                 Me.BeginInvoke(New MethodInvoker(
                Function() CheckIndicatorWidth2(requiredWidth)
                ))

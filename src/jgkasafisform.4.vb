@@ -233,7 +233,7 @@ Partial Public Class jgkasafisform
                 FATURA.KASAFIS.Rows.Add(enegerow)
             Next
             Try
-                kasafisaramayukle(kasafisbulquery)
+                kasafisaramayukle("") ' KASAFIS already holds only the rows kasafisbulquery matched.
             Catch
 
             End Try

@@ -342,7 +342,7 @@ Partial Public Class ralvilorfatura
         progresformu.Close()
     End Sub
     ''' <summary>
-    ''' The keys must match the values set in progresformu.yer. "ralviloriptal" only sets a flag, so
+    ''' The keys must match the values set in progresformu.yer. "iptal" only sets a flag, so
     ''' loading stops only where that code checks yuklemeiptal.
     ''' </summary>
     Private Sub progresgeidonusu_ProgressGeridonus(ByVal value As String)
@@ -355,7 +355,7 @@ Partial Public Class ralvilorfatura
         If value = "ralvilorxmlyaz" Then
             logoxmlkaydet()
         End If
-        If value = "ralviloriptal" Then
+        If value = "iptal" Then
             yuklemeiptal = True
         End If
     End Sub

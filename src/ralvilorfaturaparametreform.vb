@@ -10,6 +10,8 @@ Imports DevExpress.XtraEditors
 Public Class ralvilorfaturaparametreform
 
     Dim fattur As New DataTable
+    ' Settings file name after Rstfirma; jalvirofaturaparametreform sets its own.
+    Protected ayardosya As String = "RALVILORFatSetting"
 
     Private Sub ralvilorfaturaparametreform_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
@@ -69,9 +71,9 @@ Public Class ralvilorfaturaparametreform
 
         ' With no settings file, every control keeps its designer default and the XML column stays
         ' empty.
-        If System.IO.File.Exists(Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting") = False Then Exit Sub
+        If System.IO.File.Exists(Application.StartupPath & "\" & Rstfirma & ayardosya) = False Then Exit Sub
 
-        Dim ayar As String = ReadINI("FatSetting", "PostFlag", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
+        Dim ayar As String = ReadINI("FatSetting", "PostFlag", Application.StartupPath & "\" & Rstfirma & ayardosya)
         ' Reverse of the PostFlag table in ayarkaydet. An unknown value leaves the designer
         ' defaults (1, 1, 2) in place.
         If ayar = "247" Then
@@ -109,65 +111,65 @@ Public Class ralvilorfaturaparametreform
             RadioGroup3.EditValue = "1"
         End If
 
-        fozkod.Text = ReadINI("FatSetting", "Ozkod", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        fyetkod.Text = ReadINI("FatSetting", "Yetkod", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
+        fozkod.Text = ReadINI("FatSetting", "Ozkod", Application.StartupPath & "\" & Rstfirma & ayardosya)
+        fyetkod.Text = ReadINI("FatSetting", "Yetkod", Application.StartupPath & "\" & Rstfirma & ayardosya)
         ' Selecting a workplace reloads the warehouse list for it and resets the warehouse to the
         ' blank item. The warehouse must therefore be assigned after this line, not before.
-        isyr.EditValue = ReadINI("FatSetting", "Isyeri", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        ambar.EditValue = ReadINI("FatSetting", "Ambar", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
+        isyr.EditValue = ReadINI("FatSetting", "Isyeri", Application.StartupPath & "\" & Rstfirma & ayardosya)
+        ambar.EditValue = ReadINI("FatSetting", "Ambar", Application.StartupPath & "\" & Rstfirma & ayardosya)
         ' This is read before Fattakip. If tracking was saved as checked, its handler clears this
         ' text again.
-        dokizno.Text = ReadINI("FatSetting", "DokizNo", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
+        dokizno.Text = ReadINI("FatSetting", "DokizNo", Application.StartupPath & "\" & Rstfirma & ayardosya)
 
         ' Each flag is stored as the integer value of CheckState. A value that does not convert to
         ' a number leaves the box unchecked.
         Try
-            fattakip.CheckState = CInt(ReadINI("FatSetting", "Fattakip", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
+            fattakip.CheckState = CInt(ReadINI("FatSetting", "Fattakip", Application.StartupPath & "\" & Rstfirma & ayardosya))
         Catch : fattakip.CheckState = CheckState.Unchecked
         End Try
         Try
-            lgvarsec.CheckState = CInt(ReadINI("FatSetting", "LgVarSecflag", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
+            lgvarsec.CheckState = CInt(ReadINI("FatSetting", "LgVarSecflag", Application.StartupPath & "\" & Rstfirma & ayardosya))
         Catch : lgvarsec.CheckState = CheckState.Unchecked
         End Try
         Try
-            fatisyrcek.CheckState = CInt(ReadINI("FatSetting", "Isyrflag", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
+            fatisyrcek.CheckState = CInt(ReadINI("FatSetting", "Isyrflag", Application.StartupPath & "\" & Rstfirma & ayardosya))
         Catch : fatisyrcek.CheckState = CheckState.Unchecked
         End Try
         Try
-            fatambarcek.CheckState = CInt(ReadINI("FatSetting", "Ambflag", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
+            fatambarcek.CheckState = CInt(ReadINI("FatSetting", "Ambflag", Application.StartupPath & "\" & Rstfirma & ayardosya))
         Catch : fatambarcek.CheckState = CheckState.Unchecked
         End Try
         Try
-            tcrislm.CheckState = CInt(ReadINI("FatSetting", "Tcrislmflag", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
+            tcrislm.CheckState = CInt(ReadINI("FatSetting", "Tcrislmflag", Application.StartupPath & "\" & Rstfirma & ayardosya))
         Catch : tcrislm.CheckState = CheckState.Unchecked
         End Try
         Try
-            odmpln.CheckState = CInt(ReadINI("FatSetting", "OdmPlnflag", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
+            odmpln.CheckState = CInt(ReadINI("FatSetting", "OdmPlnflag", Application.StartupPath & "\" & Rstfirma & ayardosya))
         Catch : odmpln.CheckState = CheckState.Unchecked
         End Try
         Try
-            satel.CheckState = CInt(ReadINI("FatSetting", "Satelflag", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
+            satel.CheckState = CInt(ReadINI("FatSetting", "Satelflag", Application.StartupPath & "\" & Rstfirma & ayardosya))
         Catch : satel.CheckState = CheckState.Unchecked
         End Try
 
 
         ' The row index and the INI key differ once the codes skip numbers. For example, row 10
         ' holds code 12.
-        GridView1.SetRowCellValue(0, "XMLKOD", ReadINI("FatTur", "1", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
-        GridView1.SetRowCellValue(1, "XMLKOD", ReadINI("FatTur", "2", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
-        GridView1.SetRowCellValue(2, "XMLKOD", ReadINI("FatTur", "3", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
-        GridView1.SetRowCellValue(3, "XMLKOD", ReadINI("FatTur", "4", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
-        GridView1.SetRowCellValue(4, "XMLKOD", ReadINI("FatTur", "5", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
-        GridView1.SetRowCellValue(5, "XMLKOD", ReadINI("FatTur", "6", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
-        GridView1.SetRowCellValue(6, "XMLKOD", ReadINI("FatTur", "7", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
-        GridView1.SetRowCellValue(7, "XMLKOD", ReadINI("FatTur", "8", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
-        GridView1.SetRowCellValue(8, "XMLKOD", ReadINI("FatTur", "9", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
-        GridView1.SetRowCellValue(9, "XMLKOD", ReadINI("FatTur", "10", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
-        GridView1.SetRowCellValue(10, "XMLKOD", ReadINI("FatTur", "12", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
-        GridView1.SetRowCellValue(11, "XMLKOD", ReadINI("FatTur", "13", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
-        GridView1.SetRowCellValue(12, "XMLKOD", ReadINI("FatTur", "14", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
-        GridView1.SetRowCellValue(13, "XMLKOD", ReadINI("FatTur", "21", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
-        GridView1.SetRowCellValue(14, "XMLKOD", ReadINI("FatTur", "26", Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting"))
+        GridView1.SetRowCellValue(0, "XMLKOD", ReadINI("FatTur", "1", Application.StartupPath & "\" & Rstfirma & ayardosya))
+        GridView1.SetRowCellValue(1, "XMLKOD", ReadINI("FatTur", "2", Application.StartupPath & "\" & Rstfirma & ayardosya))
+        GridView1.SetRowCellValue(2, "XMLKOD", ReadINI("FatTur", "3", Application.StartupPath & "\" & Rstfirma & ayardosya))
+        GridView1.SetRowCellValue(3, "XMLKOD", ReadINI("FatTur", "4", Application.StartupPath & "\" & Rstfirma & ayardosya))
+        GridView1.SetRowCellValue(4, "XMLKOD", ReadINI("FatTur", "5", Application.StartupPath & "\" & Rstfirma & ayardosya))
+        GridView1.SetRowCellValue(5, "XMLKOD", ReadINI("FatTur", "6", Application.StartupPath & "\" & Rstfirma & ayardosya))
+        GridView1.SetRowCellValue(6, "XMLKOD", ReadINI("FatTur", "7", Application.StartupPath & "\" & Rstfirma & ayardosya))
+        GridView1.SetRowCellValue(7, "XMLKOD", ReadINI("FatTur", "8", Application.StartupPath & "\" & Rstfirma & ayardosya))
+        GridView1.SetRowCellValue(8, "XMLKOD", ReadINI("FatTur", "9", Application.StartupPath & "\" & Rstfirma & ayardosya))
+        GridView1.SetRowCellValue(9, "XMLKOD", ReadINI("FatTur", "10", Application.StartupPath & "\" & Rstfirma & ayardosya))
+        GridView1.SetRowCellValue(10, "XMLKOD", ReadINI("FatTur", "12", Application.StartupPath & "\" & Rstfirma & ayardosya))
+        GridView1.SetRowCellValue(11, "XMLKOD", ReadINI("FatTur", "13", Application.StartupPath & "\" & Rstfirma & ayardosya))
+        GridView1.SetRowCellValue(12, "XMLKOD", ReadINI("FatTur", "14", Application.StartupPath & "\" & Rstfirma & ayardosya))
+        GridView1.SetRowCellValue(13, "XMLKOD", ReadINI("FatTur", "21", Application.StartupPath & "\" & Rstfirma & ayardosya))
+        GridView1.SetRowCellValue(14, "XMLKOD", ReadINI("FatTur", "26", Application.StartupPath & "\" & Rstfirma & ayardosya))
 
     End Sub
 
@@ -305,38 +307,38 @@ Public Class ralvilorfaturaparametreform
 
         ' Workplace and warehouse are saved as their display text, including the number prefix.
         ' That text is assigned back as EditValue on load.
-        WriteINI("FatSetting", "PostFlag", PostFlag, Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatSetting", "Ozkod", fozkod.Text, Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatSetting", "Yetkod", fyetkod.Text, Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatSetting", "Isyeri", isyr.Text, Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatSetting", "Ambar", ambar.Text, Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatSetting", "DokizNo", dokizno.Text, Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
+        WriteINI("FatSetting", "PostFlag", PostFlag, Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatSetting", "Ozkod", fozkod.Text, Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatSetting", "Yetkod", fyetkod.Text, Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatSetting", "Isyeri", isyr.Text, Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatSetting", "Ambar", ambar.Text, Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatSetting", "DokizNo", dokizno.Text, Application.StartupPath & "\" & Rstfirma & ayardosya)
         ' Stores the CheckState integer that ayaryukle reads back with CInt.
-        WriteINI("FatSetting", "Isyrflag", fatisyrcek.CheckState, Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatSetting", "Ambflag", fatambarcek.CheckState, Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatSetting", "Tcrislmflag", tcrislm.CheckState, Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatSetting", "OdmPlnflag", odmpln.CheckState, Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatSetting", "Satelflag", satel.CheckState, Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatSetting", "Fattakip", fattakip.CheckState, Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatSetting", "LgVarSecflag", lgvarsec.CheckState, Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
+        WriteINI("FatSetting", "Isyrflag", fatisyrcek.CheckState, Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatSetting", "Ambflag", fatambarcek.CheckState, Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatSetting", "Tcrislmflag", tcrislm.CheckState, Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatSetting", "OdmPlnflag", odmpln.CheckState, Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatSetting", "Satelflag", satel.CheckState, Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatSetting", "Fattakip", fattakip.CheckState, Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatSetting", "LgVarSecflag", lgvarsec.CheckState, Application.StartupPath & "\" & Rstfirma & ayardosya)
 
         ' Row positions must match the order in faturaturyukle, or mappings are saved under the
         ' wrong invoice type code.
-        WriteINI("FatTur", "1", GridView1.GetRowCellValue(0, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatTur", "2", GridView1.GetRowCellValue(1, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatTur", "3", GridView1.GetRowCellValue(2, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatTur", "4", GridView1.GetRowCellValue(3, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatTur", "5", GridView1.GetRowCellValue(4, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatTur", "6", GridView1.GetRowCellValue(5, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatTur", "7", GridView1.GetRowCellValue(6, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatTur", "8", GridView1.GetRowCellValue(7, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatTur", "9", GridView1.GetRowCellValue(8, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatTur", "10", GridView1.GetRowCellValue(9, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatTur", "12", GridView1.GetRowCellValue(10, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatTur", "13", GridView1.GetRowCellValue(11, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatTur", "14", GridView1.GetRowCellValue(12, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatTur", "21", GridView1.GetRowCellValue(13, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
-        WriteINI("FatTur", "26", GridView1.GetRowCellValue(14, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & "RALVILORFatSetting")
+        WriteINI("FatTur", "1", GridView1.GetRowCellValue(0, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatTur", "2", GridView1.GetRowCellValue(1, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatTur", "3", GridView1.GetRowCellValue(2, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatTur", "4", GridView1.GetRowCellValue(3, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatTur", "5", GridView1.GetRowCellValue(4, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatTur", "6", GridView1.GetRowCellValue(5, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatTur", "7", GridView1.GetRowCellValue(6, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatTur", "8", GridView1.GetRowCellValue(7, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatTur", "9", GridView1.GetRowCellValue(8, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatTur", "10", GridView1.GetRowCellValue(9, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatTur", "12", GridView1.GetRowCellValue(10, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatTur", "13", GridView1.GetRowCellValue(11, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatTur", "14", GridView1.GetRowCellValue(12, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatTur", "21", GridView1.GetRowCellValue(13, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & ayardosya)
+        WriteINI("FatTur", "26", GridView1.GetRowCellValue(14, "XMLKOD"), Application.StartupPath & "\" & Rstfirma & ayardosya)
 
         ralvilorfaturaparametretamam = True
         Me.Close()

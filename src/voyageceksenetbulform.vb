@@ -22,7 +22,7 @@ Public Class voyageceksenetbulform
         If tex.Text <> "" Then
             ' Single quotes are doubled so the term stays inside the quoted LIKE patterns.
             Dim aranan As String = tex.Text.Replace("'", "''")
-            alfa = " AND CardRefCode LIKE '%" + aranan + "%' OR UNVAN LIKE '%" + aranan + "%' OR RollRefFNumber LIKE '%" + aranan + "%' OR ChequePromNoteRefFNumber LIKE '%" + aranan + "%'"
+            alfa = " AND (CARIKODU LIKE '%" + aranan + "%' OR CARI LIKE '%" + aranan + "%' OR FISNO LIKE '%" + aranan + "%' OR NO LIKE '%" + aranan + "%')"
         End If
         ' Empty text gives an empty filter and still sets the flag, which clears the search.
         ceksenetbulquery = alfa

@@ -164,6 +164,9 @@ Namespace DevExpress.XtraBars
             Me.Item = item
             Me.BeginGroup = beginGroup
         End Sub
+        Public Sub New(userDefine As BarLinkUserDefines, item As BarItem, style As BarItemPaintStyle)
+            Me.Item = item
+        End Sub
         Public Sub New(userDefine As BarLinkUserDefines, item As BarItem, caption As String, beginGroup As Boolean, Optional p1 As Boolean = True, Optional p2 As Boolean = True, Optional width As Integer = 0, Optional glyph As Image = Nothing, Optional style As BarItemPaintStyle = BarItemPaintStyle.Standard)
             Me.Item = item
             Me.BeginGroup = beginGroup

@@ -278,6 +278,25 @@ Namespace DevExpress.XtraEditors
         Inherits ListBox
         Public Property Appearance As Object = New Bag
         Public Property ImageList As Object
+        Protected Overrides Function CreateItemCollection() As ObjectCollection
+            Return New ImageListBoxItemCollection(Me)
+        End Function
+        Public Shadows ReadOnly Property Items As ImageListBoxItemCollection
+            Get
+                Return DirectCast(MyBase.Items, ImageListBoxItemCollection)
+            End Get
+        End Property
+    End Class
+
+    ' The list's items; the image index given with an item is not drawn.
+    Public Class ImageListBoxItemCollection
+        Inherits ListBox.ObjectCollection
+        Public Sub New(owner As ListBox)
+            MyBase.New(owner)
+        End Sub
+        Public Overloads Function Add(item As Object, imageIndex As Integer) As Integer
+            Return Add(item)
+        End Function
     End Class
 
     Public Class SplitContainerControl
@@ -342,6 +361,17 @@ Namespace DevExpress.XtraEditors.Controls
         Public Overrides Function ToString() As String
             Return Description
         End Function
+    End Class
+
+    Public Class LookUpColumnInfo
+        Public Property FieldName As String
+        Public Property Caption As String
+        Public Property Width As Integer
+        Public Sub New(fieldName As String, caption As String, width As Integer)
+            Me.FieldName = fieldName
+            Me.Caption = caption
+            Me.Width = width
+        End Sub
     End Class
 
     Public Class CheckedListBoxItem
@@ -476,6 +506,7 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemCheckEdit
         Inherits RepositoryItem
         Public Event CheckedChanged As EventHandler
+        Public Event CheckStateChanged As EventHandler
         Public Property ValueChecked As Object = True
         Public Property ValueUnchecked As Object = False
         Public Property Caption As String
@@ -488,6 +519,7 @@ Namespace DevExpress.XtraEditors.Repository
         End Property
         Friend Sub RaiseCheckedChanged(sender As Object)
             RaiseEvent CheckedChanged(sender, EventArgs.Empty)
+            RaiseEvent CheckStateChanged(sender, EventArgs.Empty)
         End Sub
     End Class
 
@@ -550,7 +582,7 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property DataSource As Object
         Public Property DisplayMember As String
         Public Property ValueMember As String
-        Public Property Columns As Object = New Bag
+        Public ReadOnly Property Columns As New List(Of LookUpColumnInfo)
     End Class
 
     Public Class RepositoryItemTreeListLookUpEdit

@@ -41,7 +41,7 @@ End Namespace
 Namespace DevExpress.Utils
     Public Class ImageCollection
         Inherits Component
-        Public ReadOnly Property Images As New List(Of Image)
+        Public ReadOnly Property Images As New ImageList
         Public Property ImageStream As Object
         Public Property ImageSize As Size
         Public Sub New()
@@ -54,6 +54,19 @@ Namespace DevExpress.Utils
         End Sub
         Public Sub InsertImage(image As Image, name As String, type As Type, index As Integer)
             Images.Insert(Math.Min(index, Images.Count), image)
+        End Sub
+    End Class
+
+    Public Class OptionsLayoutBase
+        Public Shared ReadOnly Property FullLayout As New OptionsLayoutBase
+    End Class
+
+    ' The images of a collection, each with its key name.
+    Public Class ImageList
+        Inherits List(Of Image)
+        Public ReadOnly Property Keys As New Dictionary(Of Integer, String)
+        Public Sub SetKeyName(index As Integer, name As String)
+            Keys(index) = name
         End Sub
     End Class
 
