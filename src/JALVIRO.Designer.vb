@@ -4,6 +4,84 @@ Option Explicit On
 Partial Public Class JALVIRO
     Inherits Global.System.Data.DataSet
     
+    Private tableBASLIK As BASLIKDataTable
+    
+    Private tableSATIR As SATIRDataTable
+    
+    Private tableCARIFIS As CARIFISDataTable
+    
+    Private tableCARIFISSATIR As CARIFISSATIRDataTable
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+    Public Sub New()
+        MyBase.New
+        Me.BeginInit
+        Me.InitClass
+        Me.EndInit
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property BASLIK() As BASLIKDataTable
+        Get
+            Return Me.tableBASLIK
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property SATIR() As SATIRDataTable
+        Get
+            Return Me.tableSATIR
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property CARIFIS() As CARIFISDataTable
+        Get
+            Return Me.tableCARIFIS
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property CARIFISSATIR() As CARIFISSATIRDataTable
+        Get
+            Return Me.tableCARIFISSATIR
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+    Private Sub InitClass()
+        Me.DataSetName = "JALVIRO"
+        Me.Prefix = ""
+        Me.Namespace = "http://tempuri.org/JALVIRO.xsd"
+        Me.EnforceConstraints = true
+        Me.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
+        Me.tableBASLIK = New BASLIKDataTable()
+        MyBase.Tables.Add(Me.tableBASLIK)
+        Me.tableSATIR = New SATIRDataTable()
+        MyBase.Tables.Add(Me.tableSATIR)
+        Me.tableCARIFIS = New CARIFISDataTable()
+        MyBase.Tables.Add(Me.tableCARIFIS)
+        Me.tableCARIFISSATIR = New CARIFISSATIRDataTable()
+        MyBase.Tables.Add(Me.tableCARIFISSATIR)
+    End Sub
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+    Public Delegate Sub BASLIKRowChangeEventHandler(ByVal sender As Object, ByVal e As BASLIKRowChangeEvent)
+    
     Partial Public Class BASLIKDataTable
         Inherits Global.System.Data.TypedTableBase(Of BASLIKRow)
         
@@ -70,6 +148,24 @@ Partial Public Class JALVIRO
         Private columnVAR As Global.System.Data.DataColumn
         
         Private columnNOTES1 As Global.System.Data.DataColumn
+        
+        Private columnNOTES2 As Global.System.Data.DataColumn
+        
+        Private columnTASIYICIKOD As Global.System.Data.DataColumn
+        
+        Private columnDOKIZNO As Global.System.Data.DataColumn
+        
+        Private columnMERKEZKODU As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "BASLIK"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
         Public Event BASLIKRowChanging As BASLIKRowChangeEventHandler
@@ -229,6 +325,10 @@ Partial Public Class JALVIRO
             Me.columnTURBUL = MyBase.Columns("TURBUL")
             Me.columnVAR = MyBase.Columns("VAR")
             Me.columnNOTES1 = MyBase.Columns("NOTES1")
+            Me.columnNOTES2 = MyBase.Columns("NOTES2")
+            Me.columnTASIYICIKOD = MyBase.Columns("TASIYICIKOD")
+            Me.columnDOKIZNO = MyBase.Columns("DOKIZNO")
+            Me.columnMERKEZKODU = MyBase.Columns("MERKEZKODU")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -298,6 +398,14 @@ Partial Public Class JALVIRO
             MyBase.Columns.Add(Me.columnVAR)
             Me.columnNOTES1 = New Global.System.Data.DataColumn("NOTES1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnNOTES1)
+            Me.columnNOTES2 = New Global.System.Data.DataColumn("NOTES2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNOTES2)
+            Me.columnTASIYICIKOD = New Global.System.Data.DataColumn("TASIYICIKOD", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTASIYICIKOD)
+            Me.columnDOKIZNO = New Global.System.Data.DataColumn("DOKIZNO", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDOKIZNO)
+            Me.columnMERKEZKODU = New Global.System.Data.DataColumn("MERKEZKODU", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnMERKEZKODU)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -564,6 +672,416 @@ Partial Public Class JALVIRO
             End Get
         End Property
         
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Browsable(false)>  _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Default ReadOnly Property Item(ByVal index As Integer) As SATIRRow
+            Get
+                Return CType(Me.Rows(index),SATIRRow)
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columnID = MyBase.Columns("ID")
+            Me.columnREF = MyBase.Columns("REF")
+            Me.columnTUR = MyBase.Columns("TUR")
+            Me.columnKODU = MyBase.Columns("KODU")
+            Me.columnACK = MyBase.Columns("ACK")
+            Me.columnACK2 = MyBase.Columns("ACK2")
+            Me.columnMIKTAR = MyBase.Columns("MIKTAR")
+            Me.columnBIRIM = MyBase.Columns("BIRIM")
+            Me.columnBFIYAT = MyBase.Columns("BFIYAT")
+            Me.columnYUZDE = MyBase.Columns("YUZDE")
+            Me.columnKDVORAN = MyBase.Columns("KDVORAN")
+            Me.columnTUTAR = MyBase.Columns("TUTAR")
+            Me.columnKDVTUTAR = MyBase.Columns("KDVTUTAR")
+            Me.columnAMBAR = MyBase.Columns("AMBAR")
+            Me.columnHATA = MyBase.Columns("HATA")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Private Sub InitClass()
+            Me.columnID = New Global.System.Data.DataColumn("ID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnID)
+            Me.columnREF = New Global.System.Data.DataColumn("REF", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnREF)
+            Me.columnTUR = New Global.System.Data.DataColumn("TUR", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTUR)
+            Me.columnKODU = New Global.System.Data.DataColumn("KODU", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKODU)
+            Me.columnACK = New Global.System.Data.DataColumn("ACK", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnACK)
+            Me.columnACK2 = New Global.System.Data.DataColumn("ACK2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnACK2)
+            Me.columnMIKTAR = New Global.System.Data.DataColumn("MIKTAR", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnMIKTAR)
+            Me.columnBIRIM = New Global.System.Data.DataColumn("BIRIM", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBIRIM)
+            Me.columnBFIYAT = New Global.System.Data.DataColumn("BFIYAT", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBFIYAT)
+            Me.columnYUZDE = New Global.System.Data.DataColumn("YUZDE", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnYUZDE)
+            Me.columnKDVORAN = New Global.System.Data.DataColumn("KDVORAN", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKDVORAN)
+            Me.columnTUTAR = New Global.System.Data.DataColumn("TUTAR", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTUTAR)
+            Me.columnKDVTUTAR = New Global.System.Data.DataColumn("KDVTUTAR", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKDVTUTAR)
+            Me.columnAMBAR = New Global.System.Data.DataColumn("AMBAR", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAMBAR)
+            Me.columnHATA = New Global.System.Data.DataColumn("HATA", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnHATA)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New SATIRRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(SATIRRow)
+        End Function
+    End Class
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    Partial Public Class CARIFISDataTable
+        Inherits Global.System.Data.TypedTableBase(Of CARIFISRow)
+        
+        Private columnID As Global.System.Data.DataColumn
+        
+        Private columnSEC As Global.System.Data.DataColumn
+        
+        Private columnHATA As Global.System.Data.DataColumn
+        
+        Private columnREF As Global.System.Data.DataColumn
+        
+        Private columnTIP As Global.System.Data.DataColumn
+        
+        Private columnFISNO As Global.System.Data.DataColumn
+        
+        Private columnTARIH As Global.System.Data.DataColumn
+        
+        Private columnBORC As Global.System.Data.DataColumn
+        
+        Private columnALACAK As Global.System.Data.DataColumn
+        
+        Private columnGENACK As Global.System.Data.DataColumn
+        
+        Private columnISYERI As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "CARIFIS"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Browsable(false)>  _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Default ReadOnly Property Item(ByVal index As Integer) As CARIFISRow
+            Get
+                Return CType(Me.Rows(index),CARIFISRow)
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columnID = MyBase.Columns("ID")
+            Me.columnSEC = MyBase.Columns("SEC")
+            Me.columnHATA = MyBase.Columns("HATA")
+            Me.columnREF = MyBase.Columns("REF")
+            Me.columnTIP = MyBase.Columns("TIP")
+            Me.columnFISNO = MyBase.Columns("FISNO")
+            Me.columnTARIH = MyBase.Columns("TARIH")
+            Me.columnBORC = MyBase.Columns("BORC")
+            Me.columnALACAK = MyBase.Columns("ALACAK")
+            Me.columnGENACK = MyBase.Columns("GENACK")
+            Me.columnISYERI = MyBase.Columns("ISYERI")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Private Sub InitClass()
+            Me.columnID = New Global.System.Data.DataColumn("ID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnID)
+            Me.columnSEC = New Global.System.Data.DataColumn("SEC", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSEC)
+            Me.columnHATA = New Global.System.Data.DataColumn("HATA", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnHATA)
+            Me.columnREF = New Global.System.Data.DataColumn("REF", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnREF)
+            Me.columnTIP = New Global.System.Data.DataColumn("TIP", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTIP)
+            Me.columnFISNO = New Global.System.Data.DataColumn("FISNO", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnFISNO)
+            Me.columnTARIH = New Global.System.Data.DataColumn("TARIH", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTARIH)
+            Me.columnBORC = New Global.System.Data.DataColumn("BORC", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBORC)
+            Me.columnALACAK = New Global.System.Data.DataColumn("ALACAK", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnALACAK)
+            Me.columnGENACK = New Global.System.Data.DataColumn("GENACK", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnGENACK)
+            Me.columnISYERI = New Global.System.Data.DataColumn("ISYERI", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnISYERI)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New CARIFISRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(CARIFISRow)
+        End Function
+    End Class
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    Partial Public Class CARIFISSATIRDataTable
+        Inherits Global.System.Data.TypedTableBase(Of CARIFISSATIRRow)
+        
+        Private columnID As Global.System.Data.DataColumn
+        
+        Private columnHATA As Global.System.Data.DataColumn
+        
+        Private columnREF As Global.System.Data.DataColumn
+        
+        Private columnCRKOD As Global.System.Data.DataColumn
+        
+        Private columnUNVAN As Global.System.Data.DataColumn
+        
+        Private columnFISBNKHSPKOD As Global.System.Data.DataColumn
+        
+        Private columnBNKHSPKOD As Global.System.Data.DataColumn
+        
+        Private columnBORC As Global.System.Data.DataColumn
+        
+        Private columnALACAK As Global.System.Data.DataColumn
+        
+        Private columnTUTAR As Global.System.Data.DataColumn
+        
+        Private columnMAKBUZNO As Global.System.Data.DataColumn
+        
+        Private columnSATEL As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "CARIFISSATIR"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Browsable(false)>  _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Default ReadOnly Property Item(ByVal index As Integer) As CARIFISSATIRRow
+            Get
+                Return CType(Me.Rows(index),CARIFISSATIRRow)
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columnID = MyBase.Columns("ID")
+            Me.columnHATA = MyBase.Columns("HATA")
+            Me.columnREF = MyBase.Columns("REF")
+            Me.columnCRKOD = MyBase.Columns("CRKOD")
+            Me.columnUNVAN = MyBase.Columns("UNVAN")
+            Me.columnFISBNKHSPKOD = MyBase.Columns("FISBNKHSPKOD")
+            Me.columnBNKHSPKOD = MyBase.Columns("BNKHSPKOD")
+            Me.columnBORC = MyBase.Columns("BORC")
+            Me.columnALACAK = MyBase.Columns("ALACAK")
+            Me.columnTUTAR = MyBase.Columns("TUTAR")
+            Me.columnMAKBUZNO = MyBase.Columns("MAKBUZNO")
+            Me.columnSATEL = MyBase.Columns("SATEL")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Private Sub InitClass()
+            Me.columnID = New Global.System.Data.DataColumn("ID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnID)
+            Me.columnHATA = New Global.System.Data.DataColumn("HATA", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnHATA)
+            Me.columnREF = New Global.System.Data.DataColumn("REF", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnREF)
+            Me.columnCRKOD = New Global.System.Data.DataColumn("CRKOD", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCRKOD)
+            Me.columnUNVAN = New Global.System.Data.DataColumn("UNVAN", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnUNVAN)
+            Me.columnFISBNKHSPKOD = New Global.System.Data.DataColumn("FISBNKHSPKOD", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnFISBNKHSPKOD)
+            Me.columnBNKHSPKOD = New Global.System.Data.DataColumn("BNKHSPKOD", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBNKHSPKOD)
+            Me.columnBORC = New Global.System.Data.DataColumn("BORC", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBORC)
+            Me.columnALACAK = New Global.System.Data.DataColumn("ALACAK", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnALACAK)
+            Me.columnTUTAR = New Global.System.Data.DataColumn("TUTAR", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTUTAR)
+            Me.columnMAKBUZNO = New Global.System.Data.DataColumn("MAKBUZNO", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnMAKBUZNO)
+            Me.columnSATEL = New Global.System.Data.DataColumn("SATEL", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSATEL)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New CARIFISSATIRRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(CARIFISSATIRRow)
+        End Function
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class BASLIKRow
+        Inherits Global.System.Data.DataRow
+        
+        Private tableBASLIK As BASLIKDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableBASLIK = CType(Me.Table,BASLIKDataTable)
+        End Sub
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class SATIRRow
+        Inherits Global.System.Data.DataRow
+        
+        Private tableSATIR As SATIRDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableSATIR = CType(Me.Table,SATIRDataTable)
+        End Sub
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class CARIFISRow
+        Inherits Global.System.Data.DataRow
+        
+        Private tableCARIFIS As CARIFISDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableCARIFIS = CType(Me.Table,CARIFISDataTable)
+        End Sub
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class CARIFISSATIRRow
+        Inherits Global.System.Data.DataRow
+        
+        Private tableCARIFISSATIR As CARIFISSATIRDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableCARIFISSATIR = CType(Me.Table,CARIFISSATIRDataTable)
+        End Sub
+    End Class
+    
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+    Public Class BASLIKRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private eventRow As BASLIKRow
+        
+        Private eventAction As Global.System.Data.DataRowAction
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Sub New(ByVal row As BASLIKRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public ReadOnly Property Row() As BASLIKRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
     End Class
     
 End Class

@@ -1,0 +1,88 @@
+Imports JALLEREN.My
+
+''' <summary>The shell: anaform, the settings it keeps, and the helpers in degiskenler every screen uses.</summary>
+Public Class KabukTestleri
+    <Fact>
+    Public Sub AnaformAcilirVeTemaKapanirkenKaydedilir()
+        UI(Sub()
+               Baglan()
+               degiskenler.programaditex = "JALLEREN"
+               degiskenler.programverisyontex = "2.0"
+               Dim f = MyProject.Forms.anaform
+               f.Show()
+               Bekle()
+               Assert.Equal("JALLEREN 2.0", f.Text)
+               Assert.True(Directory.Exists(Path.Combine(Klasor, "liste")))
+               Assert.Same(f, f.XtraTabbedMdiManager1.MdiParent)
+               DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName = "Office 2019 Colorful"
+               f.Close()
+               Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(Klasor, "data.dbs"))
+                   c.Open()
+                   Assert.Equal("Office 2019 Colorful", New System.Data.SQLite.SQLiteCommand("select tema from tema", c).ExecuteScalar())
+               End Using
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub YalnizLisansliModulGruplariGorunur()
+        UI(Sub()
+               Baglan()
+               degiskenler.lisansmodul = "00000011"
+               Dim f = MyProject.Forms.anaform
+               f.HepsiniGizle()
+               f.Show()
+               Bekle()
+               Assert.False(f.jguargrubu.Visible)
+               Assert.False(f.talrarelgrup.Visible)
+               Assert.False(f.jalvirogrup.Visible)
+               Assert.True(f.isisgrup.Visible)
+               Assert.True(f.kkbgrup.Visible)
+               Dim basliklar = f.NavBarControl1.Controls.OfType(Of Label).Where(Function(l) Not TypeOf l Is LinkLabel).Select(Function(l) l.Text)
+               Assert.Equal({f.isisgrup.Caption, f.kkbgrup.Caption}, basliklar)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub IniDosyalariYazilipOkunur()
+        Dim dosya = Path.Combine(Path.GetTempPath(), "jalleren_test.ini")
+        File.Delete(dosya)
+        INI.Write(dosya, "Bolum", "Anahtar", "Değer 1")
+        Assert.Equal("Değer 1", INI.Read(dosya, "Bolum", "Anahtar", "yok"))
+        Assert.Equal("yok", INI.Read(dosya, "Bolum", "Eksik", "yok"))
+        degiskenler.WriteINI("Diger", "Anahtar", "2", dosya)
+        degiskenler.WriteINI("Bolum", "Anahtar", "3", dosya)
+        Assert.Equal("2", degiskenler.ReadINI("Diger", "Anahtar", dosya))
+        Assert.Equal("3", INI.Read(dosya, "Bolum", "Anahtar", ""))
+        Assert.Equal("", degiskenler.ReadINI("Diger", "Eksik", dosya))
+    End Sub
+
+    <Fact>
+    Public Sub SifrelenenMetinGeriCozulur()
+        Dim sifreli = degiskenler.sifrele("LSN=Full" & vbNewLine & "FIRMA=DEMO")
+        Assert.NotEqual("LSN=Full" & vbNewLine & "FIRMA=DEMO", sifreli)
+        Assert.Equal("LSN=Full" & vbNewLine & "FIRMA=DEMO", degiskenler.sifrecoz(sifreli))
+        Assert.Equal("hataliokuma", degiskenler.decryptkey(degiskenler.cryptkey("x", "a"), "b"))
+    End Sub
+
+    <Fact>
+    Public Sub SunucuYoksaSqlBaglanFalseDoner()
+        UI(Sub()
+               DataDbs("")
+               Assert.False(sqlservermodul.SqlBaglan())
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SayiVeTarihYardimcilari()
+        UI(Sub()
+               Assert.Equal("12,34", degiskenler.CRound(12.3456, 2))
+               Assert.Equal("12", degiskenler.CRound(12, 2))
+               Assert.Equal("1234.56", degiskenler.CVn("1.234,56"))
+               Assert.Equal("1234,56", degiskenler.CNv("1,234.56"))
+               Assert.Equal("05.03.2026", degiskenler.tarihduzelt("5.3.2026"))
+               Assert.Equal("01.01.1", degiskenler.tarihduzelt("tarih değil"))
+               Assert.Equal("236850944", degiskenler.saathesaplama("14:30:15"))
+               Assert.Equal("0", degiskenler.saathesaplama("saat değil"))
+           End Sub)
+    End Sub
+End Class

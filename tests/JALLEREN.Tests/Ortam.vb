@@ -1,0 +1,126 @@
+Imports System.Collections.Concurrent
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' What every test needs: one UI thread for all forms, the tr-TR culture the program sets, data.dbs
+''' beside the runner (Application.StartupPath) pointing at the SQL Server stand-in, and message boxes
+''' answered and recorded instead of waiting for a person.
+''' </summary>
+Public Module Ortam
+    Public ReadOnly Mesajlar As New List(Of String)
+    Public Cevap As DialogResult = DialogResult.OK
+    Private ReadOnly isler As New BlockingCollection(Of Action)
+    Private uiThread As Thread
+
+    ''' <summary>Runs the test body on the one UI thread, with message boxes answered by Cevap.</summary>
+    Public Sub UI(govde As Action)
+        If uiThread Is Nothing Then
+            uiThread = New Thread(Sub()
+                                      Dim kapatici As New System.Windows.Forms.Timer With {.Interval = 50}
+                                      AddHandler kapatici.Tick, AddressOf MesajKapat
+                                      kapatici.Start()
+                                      For Each i In isler.GetConsumingEnumerable()
+                                          i()
+                                      Next
+                                  End Sub)
+            uiThread.SetApartmentState(ApartmentState.STA)
+            uiThread.IsBackground = True
+            uiThread.Start()
+        End If
+        Dim hata As Exception = Nothing
+        Dim bitti As New ManualResetEventSlim
+        isler.Add(Sub()
+                      Try
+                          Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("tr-TR")
+                          Mesajlar.Clear()
+                          Cevap = DialogResult.OK
+                          govde()
+                      Catch ex As Exception
+                          hata = ex
+                      Finally
+                          For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                              If f.Visible Then f.Close()
+                          Next
+                          bitti.Set()
+                      End Try
+                  End Sub)
+        If Not bitti.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("UI işi bitmedi")
+        If hata IsNot Nothing Then Throw New Exception(hata.Message, hata)
+    End Sub
+
+    ' A message box runs its own loop, in which this timer still ticks: its text is kept and it is
+    ' closed with Cevap.
+    Private Sub MesajKapat(sender As Object, e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name <> "MessageBoxForm" Then Continue For
+            Dim alan = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Mesajlar.Add(If(alan IsNot Nothing, CStr(alan.GetValue(f)), f.Text))
+            f.DialogResult = Cevap
+            f.Close()
+        Next
+    End Sub
+
+    ''' <summary>Lets the forms handle what is queued for them.</summary>
+    Public Sub Bekle(Optional ms As Integer = 200)
+        Dim son = Date.Now.AddMilliseconds(ms)
+        While Date.Now < son
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+    End Sub
+
+    Public ReadOnly Property Klasor As String
+        Get
+            Return Application.StartupPath
+        End Get
+    End Property
+
+    ''' <summary>data.dbs as shipped, with its server row replaced by the given values.</summary>
+    Public Sub DataDbs(server As String, Optional sifre As String = "standin", Optional firma As String = "001-DEMO", Optional donem As String = "01-2026(01.01.2026-31.12.2026)")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data.dbs"), Path.Combine(Klasor, "data.dbs"), True)
+        Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(Klasor, "data.dbs"))
+            c.Open()
+            Using k = c.CreateCommand()
+                k.CommandText = "UPDATE server SET server=@s, pasword=@p, firma=@f, donem=@d"
+                k.Parameters.AddWithValue("@s", server)
+                k.Parameters.AddWithValue("@p", sifre)
+                k.Parameters.AddWithValue("@f", firma)
+                k.Parameters.AddWithValue("@d", donem)
+                k.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Public Const LogoBaglanti As String = "Server=127.0.0.1;Database=LOGO;User ID=sa;Password=standin"
+
+    ''' <summary>Runs SQL on the stand-in's Logo database, e.g. to seed the rows a test reads.</summary>
+    Public Sub LogoSql(sql As String, ParamArray degerler() As Object)
+        Using c As New SqlConnection(LogoBaglanti)
+            c.Open()
+            Using k As New SqlCommand(sql, c)
+                For i = 0 To degerler.Length - 1
+                    k.Parameters.AddWithValue("@p" & i, degerler(i))
+                Next
+                k.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>The program connected to the stand-in, as after the SQL settings and login.</summary>
+    Public Sub Baglan()
+        DataDbs("127.0.0.1")
+        Assert.True(sqlservermodul.SqlBaglan())
+        JALLEREN.kulgiris.rstbaglan()
+        sqlservermodul.firmadonemayarla()
+    End Sub
+
+    ''' <summary>The nav bar link with this caption, clicked as a user would.</summary>
+    Public Sub LinkTikla(nav As Control, baslik As String)
+        Dim link = nav.Controls.OfType(Of LinkLabel).First(Function(l) l.Text = baslik)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+    End Sub
+End Module
