@@ -37,6 +37,7 @@ Partial Public Class anaform
         hayakimyagrup.Visible = False
         isisgrup.Visible = False
         kkbgrup.Visible = False
+        talrarelgrup.Visible = False
 
 
     End Sub

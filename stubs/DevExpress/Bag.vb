@@ -7,6 +7,7 @@ Imports System.Dynamic
 Namespace DevExpress.Utils
     Public Class Bag
         Inherits DynamicObject
+        Implements ISupportInitialize
         Private ReadOnly values As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
 
         Private Function Value(name As String) As Object
@@ -33,5 +34,10 @@ Namespace DevExpress.Utils
             result = If(args.Length = 0, Value(binder.Name), Me)
             Return True
         End Function
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 End Namespace

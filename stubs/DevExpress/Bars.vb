@@ -302,7 +302,7 @@ Namespace DevExpress.XtraBars.Ribbon
         Public ReadOnly Property Categories As New List(Of RibbonPageCategory)
         Public ReadOnly Property PageCategories As New List(Of RibbonPageCategory)
         Public ReadOnly Property RepositoryItems As New List(Of RepositoryItem)
-        Public Property ExpandCollapseItem As BarItem
+        Public Property ExpandCollapseItem As BarItem = New BarButtonItem
         Public Property ApplicationButtonDropDownControl As Object
         Public Property StatusBar As RibbonStatusBar
         Public Property MaxItemId As Integer

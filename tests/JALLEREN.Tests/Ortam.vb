@@ -79,9 +79,8 @@ Public Module Ortam
         End Get
     End Property
 
-    ''' <summary>data.dbs as shipped, with its server row replaced by the given values.</summary>
+    ''' <summary>data.dbs beside the program, its server row set to the given values.</summary>
     Public Sub DataDbs(server As String, Optional sifre As String = "standin", Optional firma As String = "001-DEMO", Optional donem As String = "01-2026(01.01.2026-31.12.2026)")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data.dbs"), Path.Combine(Klasor, "data.dbs"), True)
         Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(Klasor, "data.dbs"))
             c.Open()
             Using k = c.CreateCommand()
