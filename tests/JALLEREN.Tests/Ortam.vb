@@ -94,7 +94,19 @@ Public Module Ortam
         End Using
     End Sub
 
-    Public Const LogoBaglanti As String = "Server=127.0.0.1;Database=LOGO;User ID=sa;Password=standin"
+    ''' <summary>The SQL Server stand-in's address: 127.0.0.1 and the port in JALLEREN_SQLPORT (1433 if unset).</summary>
+    Public ReadOnly Property Sunucu As String
+        Get
+            Dim port = Environment.GetEnvironmentVariable("JALLEREN_SQLPORT")
+            Return "127.0.0.1" & If(String.IsNullOrEmpty(port), "", "," & port)
+        End Get
+    End Property
+
+    Public ReadOnly Property LogoBaglanti As String
+        Get
+            Return "Server=" & Sunucu & ";Database=LOGO;User ID=sa;Password=standin"
+        End Get
+    End Property
 
     ''' <summary>Runs SQL on the stand-in's Logo database, e.g. to seed the rows a test reads.</summary>
     Public Sub LogoSql(sql As String, ParamArray degerler() As Object)
@@ -111,7 +123,7 @@ Public Module Ortam
 
     ''' <summary>The program connected to the stand-in, as after the SQL settings and login.</summary>
     Public Sub Baglan()
-        DataDbs("127.0.0.1")
+        DataDbs(Sunucu)
         Assert.True(sqlservermodul.SqlBaglan())
         JALLEREN.kulgiris.rstbaglan()
         sqlservermodul.firmadonemayarla()
