@@ -45,6 +45,9 @@ Public Module Ortam
                           For Each f In Application.OpenForms.Cast(Of Form).ToList()
                               If f.Visible Then f.Close()
                           Next
+                          ' anaform ends the program when it closes; its quit message is taken here so
+                          ' that it does not end the next test's message boxes.
+                          Application.DoEvents()
                           bitti.Set()
                       End Try
                   End Sub)
