@@ -67,6 +67,35 @@ Public Class GirisTestleri
     End Sub
 
     <Fact>
+    Public Sub AnaformdanVeritabaniAyarlariDegisirHakkindaAcilir()
+        UI(Sub()
+               Baglan()
+               Dim f = MyProject.Forms.anaform
+               f.Show()
+               Bekle()
+               Diyalog = Function(d)
+                             Dim s = CType(d, sqlbaglantiform)
+                             s.firmatex.Text = "002-IKINCI"
+                             s.donemtex.Text = "03-2025(01.01.2025-31.12.2025)"
+                             s.kaydetbuton.PerformClick()
+                             Return True
+                         End Function
+               f.BarButtonItem12.PerformClick()
+               Assert.Equal("002-IKINCI", f.BarStaticItem7.Caption)
+               Assert.Equal("LG_002_03", sqlservermodul.sorgufirmalıdonemlı)
+               degiskenler.sqlprogramserino = "ABC123"
+               Dim seri = ""
+               Diyalog = Function(d)
+                             seri = CType(d, hakkindaform).serinotex.Text
+                             d.Close()
+                             Return True
+                         End Function
+               f.BarButtonItem10.PerformClick()
+               Assert.Equal("ABC123", seri)
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ProgramKaydiLisansSunucusuYokkenReddedilir()
         UI(Sub()
                Dim k As New programkayit

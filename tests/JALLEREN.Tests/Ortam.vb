@@ -13,6 +13,8 @@ Imports System.Threading
 Public Module Ortam
     Public ReadOnly Mesajlar As New List(Of String)
     Public Cevap As DialogResult = DialogResult.OK
+    ''' <summary>Handles a modal form (not a message box) the program opens; True once it is done with it.</summary>
+    Public Diyalog As Func(Of Form, Boolean)
     Private ReadOnly isler As New BlockingCollection(Of Action)
     Private uiThread As Thread
 
@@ -38,6 +40,7 @@ Public Module Ortam
                           Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("tr-TR")
                           Mesajlar.Clear()
                           Cevap = DialogResult.OK
+                          Diyalog = Nothing
                           govde()
                       Catch ex As Exception
                           hata = ex
@@ -59,6 +62,11 @@ Public Module Ortam
     ' closed with Cevap.
     Private Sub MesajKapat(sender As Object, e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            If f.Modal AndAlso f.Visible AndAlso Diyalog IsNot Nothing AndAlso f.GetType().Name <> "MessageBoxForm" Then
+                Dim d = Diyalog
+                Diyalog = Nothing
+                If Not d(f) Then Diyalog = d
+            End If
             If f.GetType().Name <> "MessageBoxForm" Then Continue For
             Dim alan = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Mesajlar.Add(If(alan IsNot Nothing, CStr(alan.GetValue(f)), f.Text))
