@@ -15,6 +15,7 @@ Public Module Ortam
     Public Cevap As DialogResult = DialogResult.OK
     ''' <summary>The path an Open/SaveFileDialog is answered with; Nothing cancels it.</summary>
     Public DosyaYolu As String
+    Private diyalogHatasi As Exception
     Private ReadOnly isler As New BlockingCollection(Of Action)
     Private uiThread As Thread
 
@@ -41,9 +42,11 @@ Public Module Ortam
                           Mesajlar.Clear()
                           Cevap = DialogResult.OK
                           DosyaYolu = Nothing
+                          diyalogHatasi = Nothing
                           govde()
+                          If diyalogHatasi IsNot Nothing Then Throw diyalogHatasi
                       Catch ex As Exception
-                          hata = ex
+                          hata = If(diyalogHatasi, ex)
                       Finally
                           For Each f In Application.OpenForms.Cast(Of Form).ToList()
                               If f.Visible Then f.Close()
@@ -77,7 +80,7 @@ Public Module Ortam
         Next
     End Sub
 
-    ''' <summary>Runs is on the next modal form of type T once it shows, then closes it.</summary>
+    ''' <summary>Runs yap on the next modal form of type T once it shows, then closes it; a failure in yap fails the test.</summary>
     Public Sub Diyalogda(Of T As Form)(yap As Action(Of T))
         Dim z As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler z.Tick, Sub()
@@ -85,7 +88,11 @@ Public Module Ortam
                                If f Is Nothing Then Return
                                z.Stop()
                                z.Dispose()
-                               yap(f)
+                               Try
+                                   yap(f)
+                               Catch ex As Exception
+                                   diyalogHatasi = ex
+                               End Try
                                f.Close()
                            End Sub
         z.Start()
