@@ -94,6 +94,13 @@ Public Class VelreniaTestleri
                ' VB2024000101 is in Logo already; 103 has an account and an item Logo lacks.
                Assert.Equal("VB2024000102|1|True|1800|324|180|1944;VB2024000103|8|False|3500|700|0|4200;VB2024000104|9|True|1200|240|0|1440",
                             Hucreler(g, "FICHENO", "TRCODE", "Exists", "GROSSTOTAL", "TOTALVAT", "TOTALDISCOUNTS", "NETTOTAL"))
+               Dim stil = GetType(FormTalraRelFautraAktarimi).GetMethod("GridView1_RowStyle", BindingFlags.NonPublic Or BindingFlags.Instance)
+               Dim renk = Function(h As Integer)
+                              Dim a As New DevExpress.XtraGrid.Views.Grid.GridCellAppearance With {.ForeColor = Drawing.Color.Black, .Font = f.Font}
+                              stil.Invoke(f, {g, New DevExpress.XtraGrid.Views.Grid.RowStyleEventArgs(h, a)})
+                              Return a.ForeColor
+                          End Function
+               Assert.Equal({Drawing.Color.Black, Drawing.Color.Red, Drawing.Color.Black}, {renk(0), renk(1), renk(2)})
                Assert.True(f.btnCariKartlar.Enabled And f.btnMalzemeler.Enabled And f.btnXMLKaydet.Enabled)
                Assert.False(f.btnHizmetler.Enabled)
                g.FocusedRowHandle = 1
