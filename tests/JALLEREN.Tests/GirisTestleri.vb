@@ -73,23 +73,17 @@ Public Class GirisTestleri
                Dim f = MyProject.Forms.anaform
                f.Show()
                Bekle()
-               Diyalog = Function(d)
-                             Dim s = CType(d, sqlbaglantiform)
-                             s.firmatex.Text = "002-IKINCI"
-                             s.donemtex.Text = "03-2025(01.01.2025-31.12.2025)"
-                             s.kaydetbuton.PerformClick()
-                             Return True
-                         End Function
+               Diyalogda(Of sqlbaglantiform)(Sub(s)
+                                                  s.firmatex.Text = "002-IKINCI"
+                                                  s.donemtex.Text = "03-2025(01.01.2025-31.12.2025)"
+                                                  s.kaydetbuton.PerformClick()
+                                              End Sub)
                f.BarButtonItem12.PerformClick()
                Assert.Equal("002-IKINCI", f.BarStaticItem7.Caption)
                Assert.Equal("LG_002_03", sqlservermodul.sorgufirmalıdonemlı)
                degiskenler.sqlprogramserino = "ABC123"
                Dim seri = ""
-               Diyalog = Function(d)
-                             seri = CType(d, hakkindaform).serinotex.Text
-                             d.Close()
-                             Return True
-                         End Function
+               Diyalogda(Of hakkindaform)(Sub(h) seri = h.serinotex.Text)
                f.BarButtonItem10.PerformClick()
                Assert.Equal("ABC123", seri)
            End Sub)
