@@ -13,6 +13,9 @@ Imports System.Threading
 Public Module Ortam
     Public ReadOnly Mesajlar As New List(Of String)
     Public Cevap As DialogResult = DialogResult.OK
+    ''' <summary>The path an Open/SaveFileDialog is answered with; Nothing cancels it.</summary>
+    Public DosyaYolu As String
+    Private diyalogHatasi As Exception
     Private ReadOnly isler As New BlockingCollection(Of Action)
     Private uiThread As Thread
 
@@ -38,13 +41,19 @@ Public Module Ortam
                           Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("tr-TR")
                           Mesajlar.Clear()
                           Cevap = DialogResult.OK
+                          DosyaYolu = Nothing
+                          diyalogHatasi = Nothing
                           govde()
+                          If diyalogHatasi IsNot Nothing Then Throw diyalogHatasi
                       Catch ex As Exception
-                          hata = ex
+                          hata = If(diyalogHatasi, ex)
                       Finally
                           For Each f In Application.OpenForms.Cast(Of Form).ToList()
                               If f.Visible Then f.Close()
                           Next
+                          ' anaform ends the program when it closes; its quit message is taken here so
+                          ' that it does not end the next test's message boxes.
+                          Application.DoEvents()
                           bitti.Set()
                       End Try
                   End Sub)
@@ -53,15 +62,43 @@ Public Module Ortam
     End Sub
 
     ' A message box runs its own loop, in which this timer still ticks: its text is kept and it is
-    ' closed with Cevap.
+    ' closed with Cevap. Mono's file dialog (a CommonDialog+DialogForm) gets DosyaYolu typed and
+    ' its Open/Save button pressed, or is cancelled.
     Private Sub MesajKapat(sender As Object, e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name = "DialogForm" AndAlso f.Visible Then
+                Dim sahip = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                If TypeOf sahip Is FileDialog AndAlso DosyaYolu IsNot Nothing Then
+                    DirectCast(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(sahip), ComboBox).Text = DosyaYolu
+                    GetType(FileDialog).GetMethod("OnClickOpenSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(sahip, {Nothing, EventArgs.Empty})
+                ElseIf TypeOf sahip Is FileDialog Then
+                    f.DialogResult = DialogResult.Cancel
+                End If
+            End If
             If f.GetType().Name <> "MessageBoxForm" Then Continue For
             Dim alan = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Mesajlar.Add(If(alan IsNot Nothing, CStr(alan.GetValue(f)), f.Text))
             f.DialogResult = Cevap
             f.Close()
         Next
+    End Sub
+
+    ''' <summary>Runs yap on the next modal form of type T once it shows, then closes it; a failure in yap fails the test.</summary>
+    Public Sub Diyalogda(Of T As Form)(yap As Action(Of T))
+        Dim z As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler z.Tick, Sub()
+                               Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso x.Modal)
+                               If f Is Nothing Then Return
+                               z.Stop()
+                               z.Dispose()
+                               Try
+                                   yap(f)
+                               Catch ex As Exception
+                                   diyalogHatasi = ex
+                               End Try
+                               f.Close()
+                           End Sub
+        z.Start()
     End Sub
 
     ''' <summary>Lets the forms handle what is queued for them.</summary>

@@ -1,0 +1,146 @@
+Imports System.Reflection
+Imports System.Xml
+Imports JALLEREN.My
+
+''' <summary>
+''' Voyage (JalviRo) invoices and cash vouchers, SDR (RalviLor) invoices and digitalfatura: each read
+''' from an export the test writes, checked against Logo rows seeded here, and written as Logo XML.
+''' </summary>
+Public Class JalviroTestleri
+    Private Shared ReadOnly Kok As String = Path.Combine(Path.GetTempPath(), "jalviro_test")
+
+    Private Shared Function Yaz(ad As String, metin As String) As String
+        Directory.CreateDirectory(Kok)
+        Dim p = Path.Combine(Kok, ad)
+        File.WriteAllText(p, metin)
+        Return p
+    End Function
+
+    ''' <summary>Logo: C001 (e-invoice, profile 2), C002 (none), item M1 in unit set 05 (ADET), invoice F001 already in.</summary>
+    Private Shared Sub LogoHazirla()
+        For Each t In {"LG_001_CLCARD", "LG_001_ITEMS", "LG_001_UNITSETF", "LG_001_UNITSETL", "LG_001_01_INVOICE", "L_LDOCNUM", "L_CAPIDIV", "LG_SLSMAN"}
+            LogoSql("DELETE FROM " & t)
+        Next
+        LogoSql("INSERT INTO LG_001_CLCARD (CARDTYPE,CODE,DEFINITION_,ACCEPTEINV,PROFILEID) VALUES (1,'C001','BIRINCI',1,2),(1,'C002','IKINCI',0,0)")
+        LogoSql("INSERT INTO LG_001_UNITSETF (CODE,NAME) VALUES ('05','ADET SETI')")
+        LogoSql("INSERT INTO LG_001_UNITSETL (UNITSETREF,LINENR,CODE,NAME) SELECT LOGICALREF,1,'ADET','ADET' FROM LG_001_UNITSETF")
+        LogoSql("INSERT INTO LG_001_ITEMS (ACTIVE,CARDTYPE,CODE,NAME,NAME3,UNITSETREF) SELECT 0,1,'M1','MALZEME 1','',LOGICALREF FROM LG_001_UNITSETF")
+        LogoSql("INSERT INTO LG_001_01_INVOICE (TRCODE,FICHENO) VALUES (8,@p0)", "F001")
+        LogoSql("INSERT INTO L_CAPIDIV (FIRMNR,NR,NAME) VALUES (1,0,'MERKEZ')")
+    End Sub
+
+    ''' <summary>The screen behind a nav link of anaform, opened as a user would with only that group licensed.</summary>
+    Private Shared Function Ac(Of T As Form)(modul As String, baslik As String) As T
+        degiskenler.lisansmodul = modul
+        Dim a = MyProject.Forms.anaform
+        a.HepsiniGizle()
+        a.Show()
+        Bekle()
+        LinkTikla(a.NavBarControl1, baslik)
+        Bekle()
+        Return Application.OpenForms.OfType(Of T).Single()
+    End Function
+
+    ''' <summary>Clicks a bar button with the next file dialog answered by dosya, and lets the job run.</summary>
+    Private Shared Sub Tikla(dugme As DevExpress.XtraBars.BarItem, Optional dosya As String = Nothing)
+        DosyaYolu = dosya
+        dugme.PerformClick()
+        Bekle(100)
+    End Sub
+
+    ''' <summary>Closes the next error form of this type, keeping what it listed.</summary>
+    Private Shared Function HataFormu(Of T As Form)() As List(Of String)
+        Dim metin As New List(Of String)
+        Diyalogda(Of T)(Sub(h) metin.Add(h.Controls.Find("MemoEdit1", True).First().Text))
+        Return metin
+    End Function
+
+    Private Shared Function Alan(nesne As Object, ad As String) As Object
+        Return nesne.GetType().GetField(ad, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).GetValue(nesne)
+    End Function
+
+    Private Shared Function Sutun(g As DevExpress.XtraGrid.Views.Grid.GridView, alan1 As String) As String()
+        Return Enumerable.Range(0, g.DataRowCount).Select(Function(i) CStr(g.GetRowCellValue(i, alan1))).ToArray()
+    End Function
+
+    Private Const JalviroDisa As String = "<?xml version=""1.0""?>" & vbLf &
+        "<FISLER>" &
+        "<FIS><FISTIPI>S</FISTIPI><FISNO>V1</FISNO><NO>F001</NO><IPTAL>0</IPTAL><TARIH>15.01.2026</TARIH><MUSKODU>C001</MUSKODU><MUSADI>A</MUSADI><TOPLAMBRUT>100</TOPLAMBRUT>" &
+        "<KALEMLER><KALEM><URUNKODU>M1</URUNKODU><URUNADI>U</URUNADI><MIKTAR>2</MIKTAR><BIRIM>ADET</BIRIM><BIRIMFIYAT>50</BIRIMFIYAT><ORAN>0</ORAN><KDV>20</KDV><FIYAT>100</FIYAT></KALEM></KALEMLER></FIS>" &
+        "<FIS><FISTIPI>S</FISTIPI><FISNO>V2</FISNO><NO>F002</NO><IPTAL>0</IPTAL><TARIH>16.01.2026</TARIH><MUSKODU>C999</MUSKODU><MUSADI>B</MUSADI><TOPLAMBRUT>10</TOPLAMBRUT>" &
+        "<KALEMLER><KALEM><URUNKODU>X9</URUNKODU><URUNADI>Y</URUNADI><MIKTAR>1</MIKTAR><BIRIM></BIRIM><BIRIMFIYAT>10</BIRIMFIYAT><ORAN>0</ORAN><KDV>20</KDV><FIYAT>10</FIYAT></KALEM></KALEMLER></FIS>" &
+        "<FIS><FISTIPI>S</FISTIPI><FISNO>V3</FISNO><NO>F003</NO><IPTAL>0</IPTAL><TARIH>17.01.2026</TARIH><MUSKODU>C002</MUSKODU><MUSADI>C</MUSADI><TOPLAMBRUT>300</TOPLAMBRUT>" &
+        "<KALEMLER><KALEM><URUNKODU>M1</URUNKODU><URUNADI>U</URUNADI><MIKTAR>3</MIKTAR><BIRIM>ADET</BIRIM><BIRIMFIYAT>100</BIRIMFIYAT><ORAN>0</ORAN><KDV>20</KDV><FIYAT>300</FIYAT>" &
+        "<ISKONTOLAR><ISKONTO><ORAN>10</ORAN><TUTAR>30</TUTAR></ISKONTO></ISKONTOLAR></KALEM></KALEMLER></FIS>" &
+        "<FIS><FISTIPI>S</FISTIPI><FISNO>V4</FISNO><NO>F004</NO><IPTAL>1</IPTAL><TARIH>17.01.2026</TARIH><MUSKODU>C002</MUSKODU><KALEMLER></KALEMLER></FIS>" &
+        "</FISLER>" & vbLf & "<URUNLER><URUN><KODU>M1</KODU><DEPOZITO>0</DEPOZITO></URUN></URUNLER>" & vbLf & "<MUSTERILER><MUSTERI><KODU>C001</KODU></MUSTERI></MUSTERILER>"
+
+    <Fact>
+    Public Sub JalviroFaturaOkunurAyarlaBulunurVeLogoXmlYazilir()
+        UI(Sub()
+               Baglan()
+               LogoHazirla()
+               Dim ayar = Path.Combine(Klasor, sqlservermodul.Rstfirma & "JalviRoFatSetting")
+               File.Delete(ayar)
+               Dim f = Ac(Of jalvirofatura)("00001000", "Fatura Aktarım")
+               Dim hatalar = HataFormu(Of jalvirofaturahalariform)()
+               Tikla(f.xmlac, Yaz("jalviro.txt", JalviroDisa))
+               ' Cancelled invoices (IPTAL 1) stay out; without [FatTur] no type is found.
+               Assert.Equal({"F001", "F002", "F003"}, Sutun(f.GridView1, "NO"))
+               Assert.Contains(Mesajlar, Function(m) m.StartsWith("Fatura Türü Bulunamadı"))
+               Assert.Equal({"1", "1", ""}, Sutun(f.GridView1, "HATA"))
+               Assert.Equal({"1", "0", "0"}, Sutun(f.GridView1, "VAR"))
+               Assert.Equal({"2", "0", "0"}, Sutun(f.GridView1, "EFAT"))
+               Assert.Contains("C999 Kodlu Cari Bulunamadı", hatalar.Single())
+               Assert.Contains("X9 Kodlu Malzeme Bulunamadı", hatalar.Single())
+               Assert.Contains("F001 Numaralı Fatura Daha Önce Aktarılmış", hatalar.Single())
+               f.GridView1.FocusedRowHandle = 2
+               f.faturasatiryukle()
+               Assert.Equal({"0", "2"}, Sutun(f.GridView2, "TUR"))
+
+               ' Seçenekler: toptan satış (8) is the export's type S; the list is reloaded with it.
+               Diyalogda(Of jalvirofaturaparametreform)(Sub(pf)
+                                                                  pf.GridView1.SetRowCellValue(7, "XMLKOD", "S")
+                                                                  pf.fattakip.Checked = True
+                                                                  pf.SimpleButton1.PerformClick()
+                                                              End Sub)
+               HataFormu(Of jalvirofaturahalariform)()
+               Tikla(f.BarLargeButtonItem2)
+               Assert.True(jalvirofaturaparametretamam)
+               Assert.Equal("S", degiskenler.ReadINI("FatTur", "8", ayar))
+               Assert.Equal({"8", "8", "8"}, Sutun(f.GridView1, "TUR"))
+
+               ' Bul: customer C00 leaves F001 and F003.
+               Diyalogda(Of jalvirofaturabulform)(Sub(b)
+                                                       b.tex.Text = "C00"
+                                                       b.SimpleButton1.PerformClick()
+                                                   End Sub)
+               HataFormu(Of jalvirofaturahalariform)()
+               Tikla(f.BarLargeButtonItem7)
+               Assert.Equal({"F001", "F003"}, Sutun(f.GridView1, "NO"))
+
+               ' Logo Xml Kaydet: the ticked F003, its discount as a line of its own.
+               f.GridView1.SetRowCellValue(1, "SEC", "1")
+               Dim cikti = Path.Combine(Kok, "jalviro_logo.xml")
+               File.Delete(cikti)
+               Tikla(f.xmlkaydetbuton, cikti)
+               Assert.Contains("Xml Dosyası Oluşturuldu.", Mesajlar)
+               Dim x As New XmlDocument
+               x.Load(cikti)
+               Assert.Equal("SALES_INVOICES", x.DocumentElement.Name)
+               Dim fatura = x.SelectSingleNode("/SALES_INVOICES/INVOICE")
+               Assert.Equal(1, x.SelectNodes("//INVOICE").Count)
+               Assert.Equal("8", fatura("TYPE").InnerText)
+               Assert.Equal("F003", fatura("NUMBER").InnerText)
+               Assert.Equal("F003", fatura("DOC_TRACK_NR").InnerText)
+               Assert.Equal("17.01.2026", fatura("DATE").InnerText)
+               Assert.Equal("C002", fatura("ARP_CODE").InnerText)
+               Assert.Equal("V3", fatura("NOTES1").InnerText)
+               Dim satirlar = fatura.SelectNodes("TRANSACTIONS/TRANSACTION")
+               Assert.Equal(2, satirlar.Count)
+               Assert.Equal({"0", "M1", "3", "100", "ADET"}, {satirlar(0)("TYPE").InnerText, satirlar(0)("MASTER_CODE").InnerText, satirlar(0)("QUANTITY").InnerText, satirlar(0)("PRICE").InnerText, satirlar(0)("UNIT_CODE").InnerText})
+               Assert.Equal({"2", "10"}, {satirlar(1)("TYPE").InnerText, satirlar(1)("DISCOUNT_RATE").InnerText})
+               Assert.Null(fatura("EINVOICE"))
+           End Sub)
+    End Sub
+End Class
