@@ -143,4 +143,92 @@ Public Class JalviroTestleri
                Assert.Null(fatura("EINVOICE"))
            End Sub)
     End Sub
+
+    Private Shared Function RalviLorFatura(no As String, cari As String, satir As String) As String
+        Return "<INVOICE><TYPE>S</TYPE><TXTMUSTERIKOD>" & cari & "</TXTMUSTERIKOD><TXTMATBUNO>" & no & "</TXTMATBUNO><TRHISLEMTARIHI>15.01.2026</TRHISLEMTARIHI>" &
+            "<DBLISKONTOTUTARI>0</DBLISKONTOTUTARI><DBLBRUTTUTAR>100</DBLBRUTTUTAR><DBLKDVTUTARI>20</DBLKDVTUTARI><DBLNETTUTAR>120</DBLNETTUTAR><SOURCE_WH>0</SOURCE_WH><PAYMENT_CODE></PAYMENT_CODE><LNGSTKOD></LNGSTKOD>" &
+            "<TRANSACTIONS><TRANSACTION><TYPE>0</TYPE>" & satir & "<DBLKDVORANI>20</DBLKDVORANI></TRANSACTION><TRANSACTION><TYPE>2</TYPE><DBLMIKTAR>9</DBLMIKTAR></TRANSACTION></TRANSACTIONS></INVOICE>"
+    End Function
+
+    <Fact>
+    Public Sub RalviLorFaturaOkunurAyarlaBulunurVeLogoXmlYazilir()
+        UI(Sub()
+               Baglan()
+               LogoHazirla()
+               Dim ayar = Path.Combine(Klasor, sqlservermodul.Rstfirma & "RALVILORFatSetting")
+               File.Delete(ayar)
+               Dim f = Ac(Of ralvilorfatura)("00000100", "Fatura Aktarım")
+               Dim hatalar = HataFormu(Of ralvilorfaturahalariform)()
+               Tikla(f.xmlac, Yaz("ralvilor.xml", "<?xml version=""1.0""?><SALES_INVOICES>" &
+                   RalviLorFatura("F001", "C001", "<TXTURUNKOD>M1</TXTURUNKOD><DBLMIKTAR>2</DBLMIKTAR><TXTURUNBIRIM>ADET</TXTURUNBIRIM><DBLBIRIMFIYAT>50</DBLBIRIMFIYAT>") &
+                   RalviLorFatura("F002", "C999", "<TXTURUNKOD>X9</TXTURUNKOD><DBLMIKTAR>1</DBLMIKTAR><TXTURUNBIRIM></TXTURUNBIRIM><DBLBIRIMFIYAT>10</DBLBIRIMFIYAT>") &
+                   RalviLorFatura("F003", "C002", "<TXTURUNKOD>M1</TXTURUNKOD><DBLMIKTAR>3</DBLMIKTAR><TXTURUNBIRIM>ADET</TXTURUNBIRIM><DBLBIRIMFIYAT>12,5</DBLBIRIMFIYAT><DBLISKYUZDE1>10</DBLISKYUZDE1><DBLISKYUZDE2>5</DBLISKYUZDE2>") &
+                   "</SALES_INVOICES>"))
+               Assert.Equal({"F001", "F002", "F003"}, Sutun(f.GridView1, "NO"))
+               Assert.Contains(Mesajlar, Function(m) m.StartsWith("Fatura Türü Bulunamadı"))
+               Assert.Equal({"1", "1", ""}, Sutun(f.GridView1, "HATA"))
+               Assert.Equal({"1", "0", "0"}, Sutun(f.GridView1, "VAR"))
+               Assert.Equal({"2", "0", "0"}, Sutun(f.GridView1, "EFAT"))
+               Assert.Contains("C999 Kodlu Cari Bulunamadı", hatalar.Single())
+               Assert.Contains("X9 Kodlu", hatalar.Single())
+
+               Diyalogda(Of ralvilorfaturaparametreform)(Sub(p)
+                                                            p.GridView1.SetRowCellValue(7, "XMLKOD", "S")
+                                                            p.SimpleButton1.PerformClick()
+                                                        End Sub)
+               HataFormu(Of ralvilorfaturahalariform)()
+               Tikla(f.BarLargeButtonItem2)
+               Assert.Equal("S", degiskenler.ReadINI("FatTur", "8", ayar))
+               Assert.Equal({"8", "8", "8"}, Sutun(f.GridView1, "TUR"))
+
+               Diyalogda(Of ralvilorfaturabulform)(Sub(b)
+                                                      b.tex.Text = "C00"
+                                                      b.SimpleButton1.PerformClick()
+                                                  End Sub)
+               HataFormu(Of ralvilorfaturahalariform)()
+               Tikla(f.BarLargeButtonItem7)
+               Assert.Equal({"F001", "F003"}, Sutun(f.GridView1, "NO"))
+
+               ' F001's account takes e-invoices with profile 2; F003's discounts 10 and 5 are lines of their own.
+               f.GridView1.SetRowCellValue(0, "SEC", "1")
+               f.GridView1.SetRowCellValue(1, "SEC", "1")
+               Dim cikti = Path.Combine(Kok, "ralvilor_logo.xml")
+               File.Delete(cikti)
+               Tikla(f.xmlkaydetbuton, cikti)
+               Assert.Contains("Xml Dosyası Oluşturuldu.", Mesajlar)
+               Dim x As New XmlDocument
+               x.Load(cikti)
+               Dim ft = x.SelectNodes("/SALES_INVOICES/INVOICE")
+               Assert.Equal(2, ft.Count)
+               Assert.Equal({"8", "F001", "C001", "1", "2"}, {ft(0)("TYPE").InnerText, ft(0)("NUMBER").InnerText, ft(0)("ARP_CODE").InnerText, ft(0)("EINVOICE").InnerText, ft(0)("PROFILE_ID").InnerText})
+               Assert.Null(ft(1)("EINVOICE"))
+               Dim sat = ft(1).SelectNodes("TRANSACTIONS/TRANSACTION")
+               Assert.Equal({"0", "2", "2"}, sat.Cast(Of XmlNode).Select(Function(n) n("TYPE").InnerText))
+               Assert.Equal({"M1", "3", "12.5"}, {sat(0)("MASTER_CODE").InnerText, sat(0)("QUANTITY").InnerText, sat(0)("PRICE").InnerText})
+               Assert.Equal({"10", "5"}, {sat(1)("DISCOUNT_RATE").InnerText, sat(2)("DISCOUNT_RATE").InnerText})
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub IptalUzunYuklemeyiDurdurur()
+        UI(Sub()
+               Baglan()
+               LogoHazirla()
+               Dim f = Ac(Of jalvirofatura)("00001000", "Fatura Aktarım")
+               Dim fis = "<FIS><FISTIPI>S</FISTIPI><NO>N</NO><IPTAL>0</IPTAL><TARIH>15.01.2026</TARIH><MUSKODU>C001</MUSKODU><KALEMLER></KALEMLER></FIS>"
+               ' İptal is pressed on the progress window once ten records are loaded.
+               Dim t As New System.Windows.Forms.Timer With {.Interval = 5}
+               AddHandler t.Tick, Sub()
+                                      Dim p = Application.OpenForms.OfType(Of progresformu).FirstOrDefault()
+                                      If p IsNot Nothing AndAlso p.Progrestex.Text = "Yükleniyor..." AndAlso p.ProgressBarControl1.Position > 10 Then t.Stop() : p.SimpleButton1.PerformClick()
+                                  End Sub
+               t.Start()
+               Tikla(f.xmlac, Yaz("uzun.txt", "<?xml version=""1.0""?>" & vbLf & "<FISLER>" & String.Concat(Enumerable.Repeat(fis, 2000)) & "</FISLER>"))
+               t.Stop()
+               Assert.Empty(Mesajlar)
+               Assert.InRange(f.JALVIRO.Tables("BASLIK").Rows.Count, 10, 1999)
+               Assert.Equal(0, f.GridView1.DataRowCount)
+               Assert.False(Application.OpenForms.OfType(Of progresformu).Any())
+           End Sub)
+    End Sub
 End Class
