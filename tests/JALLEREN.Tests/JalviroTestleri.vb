@@ -231,4 +231,61 @@ Public Class JalviroTestleri
                Assert.False(Application.OpenForms.OfType(Of progresformu).Any())
            End Sub)
     End Sub
+
+    <Fact>
+    Public Sub CariFisOkunurAyarlaBulunurArpVeKasaXmlYazilirSayacArtar()
+        UI(Sub()
+               Baglan()
+               LogoHazirla()
+               LogoSql("INSERT INTO LG_SLSMAN (CODE,DEFINITION_) VALUES ('SM1','SATICI')")
+               Dim ayar = Path.Combine(Klasor, sqlservermodul.Rstfirma & "jalviroCarifisSetting")
+               File.Delete(ayar)
+               File.WriteAllText(Path.Combine(Klasor, "jalvirocarifisno"), "5")
+               Dim f = Ac(Of jalvirocarihesapfisform)("00001000", "Cari Hesap Fiş Aktarımı")
+               Dim hatalar = HataFormu(Of jalvirocarifishatalariform)()
+               Dim tahsilat = Function(cari As String, tutar As String, ack As String, st As String) "<NAKITTAHSILAT><TARIH>15.01.2026</TARIH><TUTAR>" & tutar &
+                   "</TUTAR><ACIKLAMA>" & ack & "</ACIKLAMA><CARIKODU>" & cari & "</CARIKODU><MAKBUZNO>M-" & cari & "</MAKBUZNO><STKODU>" & st & "</STKODU></NAKITTAHSILAT>"
+               Tikla(f.xmlac, Yaz("tahsilat.xml", "<?xml version=""1.0""?><NAKITTAHSILATLAR>" & tahsilat("C001", "100,5", "TAHSILAT A", "") &
+                   tahsilat("C999", "20", "TAHSILAT B", "") & tahsilat("C002", "30", "TAHSILAT C", "SM1") & "</NAKITTAHSILATLAR>"))
+               Assert.Equal({"SOLRETOR000000000006", "SOLRETOR000000000007", "SOLRETOR000000000008"}, Sutun(f.GridView1, "FISNO"))
+               Assert.Equal({"", "1", ""}, Sutun(f.GridView1, "HATA"))
+               Assert.Contains("C999 Kodlu Cari Bulunamadı", hatalar.Single())
+
+               Diyalogda(Of jalvirocarifisparametreform)(Sub(p)
+                                                            p.ozkod.Text = "OZ1"
+                                                            p.kasakod.Text = "K01"
+                                                            p.SimpleButton1.PerformClick()
+                                                        End Sub)
+               HataFormu(Of jalvirocarifishatalariform)()
+               Tikla(f.BarLargeButtonItem4)
+               Assert.True(jalvirocarifisparametretamam)
+               Assert.Equal("K01", degiskenler.ReadINI("CarifisSetting", "KasaKod", ayar))
+
+               Diyalogda(Of jalvirocarifisbulform)(Sub(b)
+                                                      b.tex.Text = "TAHSILAT C"
+                                                      b.SimpleButton1.PerformClick()
+                                                  End Sub)
+               Tikla(f.BarLargeButtonItem7)
+               Assert.Equal({"SOLRETOR000000000008"}, Sutun(f.GridView1, "FISNO"))
+
+               f.GridView1.SetRowCellValue(0, "SEC", "1")
+               Dim arp = Path.Combine(Kok, "arp.xml"), kasa = Path.Combine(Kok, "kasa.xml")
+               File.Delete(arp) : File.Delete(kasa)
+               Assert.Equal("5", File.ReadAllText(Path.Combine(Klasor, "jalvirocarifisno")))
+               Tikla(f.xmlkaydetbuton, arp)
+               Assert.Equal("8", File.ReadAllText(Path.Combine(Klasor, "jalvirocarifisno")))
+               Tikla(f.kasanakitbuton, kasa)
+               Assert.Equal(2, Mesajlar.Where(Function(m) m = "Xml Dosyası Oluşturuldu.").Count())
+               Dim x As New XmlDocument
+               x.Load(arp)
+               Dim fis = x.SelectSingleNode("/ARP_VOUCHERS/ARP_VOUCHER")
+               Assert.Equal({"SOLRETOR000000000008", "15.01.2026", "1", "OZ1", "TAHSILAT C"}, {fis("NUMBER").InnerText, fis("DATE").InnerText, fis("TYPE").InnerText, fis("AUXIL_CODE").InnerText, fis("NOTES1").InnerText})
+               Dim hr = fis.SelectSingleNode("TRANSACTIONS/TRANSACTION")
+               Assert.Equal({"C002", "M-C002", "30", "SM1"}, {hr("ARP_CODE").InnerText, hr("DOC_NUMBER").InnerText, hr("CREDIT").InnerText, hr("SALESMAN_CODE").InnerText})
+               x.Load(kasa)
+               Dim sd = x.SelectSingleNode("/SD_TRANSACTIONS/SD_TRANSACTION")
+               Assert.Equal({"11", "K01", "SOLRETOR000000000008", "30"}, {sd("TYPE").InnerText, sd("SD_CODE").InnerText, sd("NUMBER").InnerText, sd("AMOUNT").InnerText})
+               Assert.Equal({"C002", "IKINCI", "30"}, {sd("ATTACHMENT_ARP")("TRANSACTION")("ARP_CODE").InnerText, sd("ATTACHMENT_ARP")("TRANSACTION")("DESCRIPTION").InnerText, sd("ATTACHMENT_ARP")("TRANSACTION")("CREDIT").InnerText})
+           End Sub)
+    End Sub
 End Class
