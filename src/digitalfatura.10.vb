@@ -126,7 +126,6 @@ Partial Public Class digitalfatura
             xmlWrite.WriteEndElement()
             xmlWrite.WriteEndDocument()
             xmlWrite.Close()
-            progresKapat()
         Catch
             progresKapat()
             XtraMessageBox.Show("Cari Kartlar Xml Dosyası Oluşturma Hatası" & vbCrLf & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -288,4 +288,80 @@ Public Class JalviroTestleri
                Assert.Equal({"C002", "IKINCI", "30"}, {sd("ATTACHMENT_ARP")("TRANSACTION")("ARP_CODE").InnerText, sd("ATTACHMENT_ARP")("TRANSACTION")("DESCRIPTION").InnerText, sd("ATTACHMENT_ARP")("TRANSACTION")("CREDIT").InnerText})
            End Sub)
     End Sub
+
+    Private Shared Function Numara(modul As Integer) As String
+        Using c As New SqlClient.SqlConnection(LogoBaglanti)
+            c.Open()
+            Return CStr(New SqlClient.SqlCommand("SELECT LASTASGND FROM L_LDOCNUM WHERE APPMODULE=" & modul, c).ExecuteScalar())
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub DigitalFaturaOkunurNumaralanirFaturaKartVeIrsaliyeDosyalariYazilir()
+        UI(Sub()
+               Baglan()
+               LogoHazirla()
+               Dim yil = Now.Year & "-01-01"
+               LogoSql("INSERT INTO L_LDOCNUM (FIRMID,APPMODULE,DOCIDEN,EFFSDATE,LASTASGND) VALUES (1,35,1,@p0,'EFA2026000000010'),(1,44,2,@p0,'EAR2026000000020'),(1,46,1,@p0,'EIR2026000000030')", yil)
+               Dim ayar = Path.Combine(Klasor, sqlservermodul.Rstfirma & "digitalFatSetting")
+               File.Delete(ayar)
+               Dim fis = Function(no As String, cari As String, kalem As String) "<FIS><FISTIPI>S</FISTIPI><FISNO>" & no & "</FISNO><KAYITNO>K" & no & "</KAYITNO><IPTAL>0</IPTAL><TARIH>15.01.2026</TARIH><MUSKODU>" & cari &
+                   "</MUSKODU><MUSADI>AD " & cari & "</MUSADI><SEVKNO>SV1</SEVKNO><ARACPLAKA>34AB</ARACPLAKA><ODEMETIPI>1</ODEMETIPI><KALEMLER><KALEM>" & kalem & "</KALEM></KALEMLER></FIS>"
+               Dim disa = Yaz("digital.txt", "<?xml version=""1.0""?>" & vbLf & "<FISLER>" &
+                   fis("D001", "C001", "<URUNKODU>M1</URUNKODU><MIKTAR>2</MIKTAR><BIRIM>ADET</BIRIM><BIRIMFIYAT>50</BIRIMFIYAT><ORAN>0</ORAN><KDV>20</KDV><FIYAT>100</FIYAT>") &
+                   fis("D002", "C999", "<URUNKODU>X9</URUNKODU><MIKTAR>1</MIKTAR><BIRIM></BIRIM><BIRIMFIYAT>10</BIRIMFIYAT><ORAN>0</ORAN><KDV>20</KDV><FIYAT>10</FIYAT>") &
+                   fis("D003", "C002", "<URUNKODU>M1</URUNKODU><MIKTAR>3</MIKTAR><BIRIM>ADET</BIRIM><BIRIMFIYAT>100</BIRIMFIYAT><ORAN>0</ORAN><KDV>20</KDV><FIYAT>300</FIYAT><ISKONTOLAR><ISKONTO><ORAN>10</ORAN><TUTAR>30</TUTAR></ISKONTO></ISKONTOLAR>") &
+                   "</FISLER>" & vbLf & "<URUNLER><URUN><KODU>X9</KODU><ADI>YENI URUN</ADI><KDV>20</KDV><DEPOZITO>0</DEPOZITO></URUN></URUNLER>" & vbLf &
+                   "<MUSTERILER><MUSTERI><KODU>C999</KODU><ADI>YENI CARI</ADI><ADRESI>CAD</ADRESI><ILCE>MERKEZ</ILCE><IL>ANKARA</IL><TELEFON>1</TELEFON><FAKS>2</FAKS><POSTAKODU>06000</POSTAKODU><VERGIDAIRESI>VD</VERGIDAIRESI><VERGINO>123</VERGINO><ILGILI>KISI</ILGILI></MUSTERI></MUSTERILER>")
+               LogoSql("INSERT INTO LG_001_01_INVOICE (TRCODE,FICHENO) VALUES (8,'D001')")
+               Dim f As New digitalfatura
+               f.Show()
+               Bekle()
+               Dim hatalar = HataFormu(Of jalvirofaturahalariform)()
+               Tikla(f.xmlac, disa)
+               Assert.Equal({"D001", "D002", "D003"}, Sutun(f.GridView1, "NO"))
+               Assert.Equal({"1", "1", ""}, Sutun(f.GridView1, "HATA"))
+               ' Profile 2 account: e-invoice; no e-invoice: e-archive (3); unknown account: 0.
+               Assert.Equal({"2", "0", "3"}, Sutun(f.GridView1, "EFAT"))
+               Assert.Equal({"ÖDEME TİPİ:NAKİT", "DAGITICI:SV1/34AB"}, {CStr(f.GridView1.GetRowCellValue(0, "NOTES2")), CStr(f.GridView1.GetRowCellValue(0, "NOTES1"))})
+               Assert.Contains("C999 Kodlu Cari Bulunamadı", hatalar.Single())
+               Assert.Equal({"", "", ""}, Sutun(f.GridView1, "TUR"))
+
+               ' Seçenekler re-reads the settings file: type S is toptan satış (8), numbering from Logo on.
+               degiskenler.WriteINI("FatTur", "8", "S", ayar)
+               degiskenler.WriteINI("EFatSetting", "lgsblon", "1", ayar)
+               HataFormu(Of jalvirofaturahalariform)()
+               Tikla(f.BarLargeButtonItem2)
+               Assert.Equal({"8", "8", "8"}, Sutun(f.GridView1, "TUR"))
+
+               f.tumunusecmenu.PerformClick()
+               Assert.Equal({"EFA2026000000011", "D002", "EAR2026000000021"}, Sutun(f.GridView1, "NO"))
+               Assert.Equal({"EIR2026000000031", "D002", "EIR2026000000032"}, Sutun(f.GridView1, "IRSNO"))
+               Dim cikti = Path.Combine(Kok, "digital.xml"), irs = Path.Combine(Kok, "digital_irs.xml")
+               For Each d In {cikti, irs, Path.Combine(Kok, "digital_CariKartlar.xml"), Path.Combine(Kok, "digital_StokKartları.xml")}
+                   File.Delete(d)
+               Next
+               Tikla(f.xmlkaydetbuton, cikti)
+               Assert.Equal("EFA2026000000011", Numara(35))
+               Assert.Equal("EAR2026000000021", Numara(44))
+               Dim x As New XmlDocument
+               x.Load(cikti)
+               Dim ft = x.SelectNodes("/SALES_INVOICES/INVOICE")
+               Assert.Equal({"EFA2026000000011", "D002", "EAR2026000000021"}, ft.Cast(Of XmlNode).Select(Function(n) n("NUMBER").InnerText))
+               Assert.Equal({"8", "C002", "ÖDEME TİPİ:NAKİT"}, {ft(2)("TYPE").InnerText, ft(2)("ARP_CODE").InnerText, ft(2)("NOTES2").InnerText})
+               Assert.Contains("2", ft(2).SelectNodes("TRANSACTIONS/TRANSACTION").Cast(Of XmlNode).Select(Function(n) n("TYPE").InnerText))
+               x.Load(Path.Combine(Kok, "digital_CariKartlar.xml"))
+               Assert.Equal({"C999", "YENI CARI"}, {x.SelectSingleNode("//AR_AP/CODE").InnerText, x.SelectSingleNode("//AR_AP/TITLE").InnerText})
+               Assert.Equal(1, x.SelectNodes("//AR_AP").Count)
+               x.Load(Path.Combine(Kok, "digital_StokKartları.xml"))
+               Assert.Equal({"X9"}, x.SelectNodes("//ITEM/CODE").Cast(Of XmlNode).Select(Function(n) n.InnerText))
+
+               Tikla(f.BarLargeButtonItem3, irs)
+               Assert.Equal("EIR2026000000032", Numara(46))
+               x.Load(irs)
+               Dim irsaliyeler = x.SelectNodes("/SALES_DISPATCHES/DISPATCH")
+               Assert.Equal({"EIR2026000000031", "D002", "EIR2026000000032"}, irsaliyeler.Cast(Of XmlNode).Select(Function(n) n("NUMBER").InnerText))
+               Assert.False(Application.OpenForms.OfType(Of progresformu).Any())
+           End Sub)
+    End Sub
 End Class
