@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Xml
 Imports JALLEREN.My
 
@@ -53,10 +52,6 @@ Public Class JalviroTestleri
         Dim metin As New List(Of String)
         Diyalogda(Of T)(Sub(h) metin.Add(h.Controls.Find("MemoEdit1", True).First().Text))
         Return metin
-    End Function
-
-    Private Shared Function Alan(nesne As Object, ad As String) As Object
-        Return nesne.GetType().GetField(ad, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).GetValue(nesne)
     End Function
 
     Private Shared Function Sutun(g As DevExpress.XtraGrid.Views.Grid.GridView, alan1 As String) As String()
