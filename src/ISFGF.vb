@@ -13,7 +13,7 @@ Public Class ISFGF
         Try
             ' Takes the third space-separated token, so "[Sipariş No] 12345" gives "12345". With
             ' no match or too few tokens, the number falls back to DOCUMENT_UNIQUE_KEY.
-            inv.NUMBER = element.Elements.Where(Function(x) x.Elements(0).Value.Contains("[Sipariş No]")).First().Elements(0).Value.Split(" ")(2)
+            inv.NUMBER = element.Elements.Where(Function(x) x.Elements()(0).Value.Contains("[Sipariş No]")).First().Elements()(0).Value.Split(" ")(2)
         Catch
             inv.NUMBER = element.Element("_-ISISTR_-EF_REFERENCE").Element("DOCUMENT_UNIQUE_KEY").Value
         End Try

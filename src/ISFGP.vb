@@ -11,7 +11,7 @@ Public Class ISFGP
         inv.TYPE = 8
         ' Throws when no child carries "[Sipariş No]" or its text has fewer than three
         ' space-separated tokens. "[Sipariş No] 12345" gives "12345".
-        inv.NUMBER = element.Elements.Where(Function(x) x.Elements(0).Value.Contains("[Sipariş No]")).First().Elements(0).Value.Split(" ")(2)
+        inv.NUMBER = element.Elements.Where(Function(x) x.Elements()(0).Value.Contains("[Sipariş No]")).First().Elements()(0).Value.Split(" ")(2)
         inv.DATE = Date.ParseExact(issueDate, "yyyy-MM-dd", Nothing)
         inv.TIME = Date.ParseExact(issueTime, "HHmmss", Nothing)
         If element.Element("_-ISISTR_-EF_HEADER").Element("INVOICEID") IsNot Nothing Then

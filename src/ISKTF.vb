@@ -8,7 +8,7 @@ Public Class ISKTF
         Dim issueTime = element.Element("_-ISISTR_-EF_HEADER").Element("ISSUETIME").Value
         inv.Columns("Modul") = "Servis Kampanya Faturası"
         inv.TYPE = 8
-        inv.NUMBER = element.Elements.Where(Function(x) x.Elements(0).Value.Contains("[Sipariş No]")).First().Elements(0).Value.Split(" ")(2)
+        inv.NUMBER = element.Elements.Where(Function(x) x.Elements()(0).Value.Contains("[Sipariş No]")).First().Elements()(0).Value.Split(" ")(2)
         inv.DATE = Date.ParseExact(issueDate, "yyyy-MM-dd", Nothing)
         inv.TIME = Date.ParseExact(issueTime, "HHmmss", Nothing)
         If element.Element("_-ISISTR_-EF_HEADER").Element("INVOICEID") IsNot Nothing Then

@@ -25,7 +25,7 @@ Public Class SOLRETORXmlReader
         Dim tevkifatPay As Integer = DRAVIRIOAyarlar.Read(DRAVIRIOAyarlar.TevkifatPay)
         Dim tevkifatPayda As Integer = DRAVIRIOAyarlar.Read(DRAVIRIOAyarlar.TevkifatPayda)
         Dim boslukTemizle As Boolean = StokAyarlar.BoslukTemizle()
-        Dim adet As Integer = StokAyarlar.BoslukTemizleAdet()
+        Dim adet As Integer = If(boslukTemizle, StokAyarlar.BoslukTemizleAdet(), -1)
         Dim inbound As Integer = 0
 
         For Each header As XElement In xml.Descendants("_-FO_-EF_UBL21TR12")
@@ -205,7 +205,7 @@ Public Class SOLRETORXmlReader
     ''' </summary>
     Private Function TevkifatVarMi(element As XElement) As Boolean
         Try
-            Dim v = element.Elements("_-ISISTR_-EF_HEADERNOTE").Where(Function(x) x.Elements.ElementAtOrDefault(0).Value.Contains("[KDV Tevkifatı]")).First.Elements(0).Value.Split(" ")(2)
+            Dim v = element.Elements("_-ISISTR_-EF_HEADERNOTE").Where(Function(x) x.Elements.ElementAtOrDefault(0).Value.Contains("[KDV Tevkifatı]")).First.Elements()(0).Value.Split(" ")(2)
             If v = "0" Then
                 Return False
             Else
@@ -215,7 +215,7 @@ Public Class SOLRETORXmlReader
         End Try
 
         Try
-            Dim v = element.Elements("_-FO_-EF_HEADERNOTE").Where(Function(x) x.Elements.ElementAtOrDefault(0).Value.Contains("[KDV Tevkifatı]")).First.Elements(0).Value.Split(" ")(2)
+            Dim v = element.Elements("_-FO_-EF_HEADERNOTE").Where(Function(x) x.Elements.ElementAtOrDefault(0).Value.Contains("[KDV Tevkifatı]")).First.Elements()(0).Value.Split(" ")(2)
             If v = "0" Then
                 Return False
             Else

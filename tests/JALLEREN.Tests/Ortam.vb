@@ -13,6 +13,10 @@ Imports System.Threading
 Public Module Ortam
     Public ReadOnly Mesajlar As New List(Of String)
     Public Cevap As DialogResult = DialogResult.OK
+    ''' <summary>The path the next file dialog is answered with (OK, then cleared); Nothing cancels it.</summary>
+    Public DosyaYolu As String
+    ''' <summary>Other modal forms the program showed (e.g. DRAVIRIOBilinmeyenTurler), each closed once seen.</summary>
+    Public ReadOnly Pencereler As New List(Of Form)
     Private ReadOnly isler As New BlockingCollection(Of Action)
     Private uiThread As Thread
 
@@ -38,6 +42,8 @@ Public Module Ortam
                           Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("tr-TR")
                           Mesajlar.Clear()
                           Cevap = DialogResult.OK
+                          DosyaYolu = Nothing
+                          Pencereler.Clear()
                           govde()
                       Catch ex As Exception
                           hata = ex
@@ -56,7 +62,19 @@ Public Module Ortam
     ' closed with Cevap.
     Private Sub MesajKapat(sender As Object, e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name <> "MessageBoxForm" Then Continue For
+            If f.GetType().Name = "DialogForm" Then ' Mono's file dialogs run as this form; its owner is the dialog
+                Dim d = TryCast(f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), FileDialog)
+                If d Is Nothing Then Continue For
+                Dim uye = Function(ad As String) GetType(FileDialog).GetField(ad, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
+                If DosyaYolu IsNot Nothing Then DirectCast(uye("fileNameComboBox"), ComboBox).Text = DosyaYolu
+                DirectCast(uye(If(DosyaYolu Is Nothing, "cancelButton", "openSaveButton")), Button).PerformClick()
+                DosyaYolu = Nothing
+                Continue For
+            End If
+            If f.GetType().Name <> "MessageBoxForm" Then
+                If f.Modal AndAlso Not Pencereler.Contains(f) Then Pencereler.Add(f) : f.Close()
+                Continue For
+            End If
             Dim alan = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Mesajlar.Add(If(alan IsNot Nothing, CStr(alan.GetValue(f)), f.Text))
             f.DialogResult = Cevap
