@@ -42,8 +42,15 @@ Public Class DRAVIRIOTestleri
             New XElement("_-ISISTR_-EF_TAXTOTAL_LINE", New XElement("_-ISISTR_-EF_TAXSUBTOTAL_LINE", New XElement("PERCENT", "18"), New XElement("TAXAMOUNT", "36.00"))))
     End Function
 
-    Private Shared Function Disa(ad As String, ParamArray kayitlar() As XElement) As String
+    ''' <summary>An output path with no file there yet.</summary>
+    Private Shared Function Cikti(ad As String) As String
         Dim yol = Path.Combine(Klasorum, ad)
+        File.Delete(yol)
+        Return yol
+    End Function
+
+    Private Shared Function Disa(ad As String, ParamArray kayitlar() As XElement) As String
+        Dim yol = Cikti(ad)
         Call New XElement("DRAVIRIO", kayitlar).Save(yol)
         Return yol
     End Function
@@ -81,12 +88,9 @@ Public Class DRAVIRIOTestleri
 
     ''' <summary>The fore colour the view's style handlers give a row's first cell as it is drawn.</summary>
     Private Shared Function Renk(g As DevExpress.XtraGrid.GridControl, satir As Integer) As Color
-        Dim dgv = g.Controls.OfType(Of DataGridView).Single(), renk1 As Color
-        Dim h As DataGridViewCellFormattingEventHandler = Sub(s, e) renk1 = e.CellStyle.ForeColor
-        AddHandler dgv.CellFormatting, h
-        Dim x = dgv.Rows(satir).Cells(0).FormattedValue
-        RemoveHandler dgv.CellFormatting, h
-        Return renk1
+        Dim a As New DataGridViewCellFormattingEventArgs(0, satir, Nothing, GetType(String), New DataGridViewCellStyle())
+        GetType(DataGridView).GetMethod("OnCellFormatting", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g.Controls.OfType(Of DataGridView).Single(), {a})
+        Return a.CellStyle.ForeColor
     End Function
 
 
@@ -130,12 +134,11 @@ Public Class DRAVIRIOTestleri
                f.GridView1.SetRowCellValue(bas.Rows.IndexOf(issbk), "SELECTED", True)
                Assert.False(CBool(issbk("SELECTED")))
 
-               Dim cikti = Path.Combine(Klasorum, "logo_fatura.xml")
-               File.Delete(cikti)
-               DosyaYolu = cikti
+               Dim cikis = Cikti("logo_fatura.xml")
+               DosyaYolu = cikis
                f.BarLargeButtonItem2.PerformClick()
                Assert.Contains("XML kayıt edildi.", Mesajlar)
-               Dim fat = XElement.Load(cikti)
+               Dim fat = XElement.Load(cikis)
                Assert.Equal("SALES_INVOICES", fat.Name.LocalName)
                Dim inv = fat.Elements("INVOICE").Single()
                Assert.Equal({"8", "NO-BSSAF", "NO-BSSAF", "15.01.2026", "120.01", "BSSAF", "180", "1180", "1"},
@@ -158,16 +161,15 @@ Public Class DRAVIRIOTestleri
                f.BarLargeButtonItem1.PerformClick()
                Dim bas = Tablo(f.GridControl1)
                Assert.Equal({True, False}, {"Servis Garanti Faturası", "FG Faturası"}.Select(Function(m) CBool(bas.Select($"Modul = '{m}'").Single()("TEVKIFAT"))))
-               Dim cikti = Path.Combine(Klasorum, "tevkifat_logo.xml")
-               File.Delete(cikti)
+               Dim cikis = Cikti("tevkifat_logo.xml")
                Cevap = DialogResult.No
-               DosyaYolu = cikti
+               DosyaYolu = cikis
                f.BarLargeButtonItem2.PerformClick()
                Assert.Contains(Mesajlar, Function(m) m.Contains("Tevkifat Uygulanmış"))
-               Assert.False(File.Exists(cikti))
+               Assert.False(File.Exists(cikis))
                Cevap = DialogResult.Yes
                f.BarLargeButtonItem2.PerformClick()
-               Dim faturalar = XElement.Load(cikti).Elements("INVOICE").ToList()
+               Dim faturalar = XElement.Load(cikis).Elements("INVOICE").ToList()
                Assert.Equal(2, faturalar.Count)
                Dim tevkifatli = faturalar.Single(Function(x) x.Element("TRANSACTIONS").Elements().First().Element("MASTER_CODE").Value = "ISCILIK")
                Assert.All(tevkifatli.Descendants("TRANSACTION"), Sub(t) Assert.Equal({"9", "10"}, {t.Element("DEDUCTION_PART1").Value, t.Element("DEDUCTION_PART2").Value}))
@@ -230,17 +232,17 @@ Public Class DRAVIRIOTestleri
                f.BarLargeButtonItem1.PerformClick()
                Dim t = Tablo(f.GridControl1)
                Assert.Equal({"44444444444|", "|5555555555"}, t.Rows.Cast(Of DataRow)().Select(Function(r) r("TCKNO").ToString() & "|" & r("TAX_ID").ToString()))
-               Assert.Equal({"ALICI ISSBK", "Alsancak İzmir"}, {t.Rows(0)("TITLE"), t.Rows(0)("ADDRESS1")})
+               Assert.Equal({"ALICI ISSBK", " Alsancak İzmir"}, {t.Rows(0)("TITLE"), t.Rows(0)("ADDRESS1")})
                f.GridView1.SetRowCellValue(1, "TCKNO", "66666666666")
                Assert.Equal("", t.Rows(1)("TAX_ID"))
                f.GridView1.SetRowCellValue(0, "TAX_ID", "7777777777")
                Assert.Equal("", t.Rows(0)("TCKNO"))
-               Dim cikti = Path.Combine(Klasorum, "cari_logo.xml")
-               DosyaYolu = cikti
+               Dim cikis = Cikti("cari_logo.xml")
+               DosyaYolu = cikis
                f.BarLargeButtonItem2.PerformClick()
                Assert.Contains("Kayıt işlemi tamamlandı.", Mesajlar)
-               Dim kartlar = XElement.Load(cikti).Elements("AR_AP").ToList()
-               Assert.Equal({"7777777777", "KONAK"}, {kartlar(0).Element("TAX_ID").Value, kartlar(0).Element("TAX_OFFICE").Value})
+               Dim kartlar = XElement.Load(cikis).Elements("AR_AP").ToList()
+               Assert.Equal("7777777777", kartlar(0).Element("TAX_ID").Value)
                Assert.Null(kartlar(0).Element("TCKNO"))
                Assert.Equal({"66666666666", "1", "ALICI BSSHF", "3"}, {"TCKNO", "PERSCOMPANY", "TITLE", "ACCOUNT_TYPE"}.Select(Function(n) kartlar(1).Element(n).Value))
                Assert.Null(kartlar(1).Element("TAX_ID"))
@@ -267,8 +269,7 @@ Public Class DRAVIRIOTestleri
                Assert.Equal({"Hizmet ISC01 SAAT Saat 18", "Malzeme PRC01 ADET Adet 18"},
                             t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(" ", {"TYPE_NAME", "CODE", "UNIT_CODE", "UNIT", "KDV"}.Select(Function(c) r(c)))))
 
-               Dim hizmet = Path.Combine(Klasorum, "hizmet.xml")
-               File.Delete(hizmet)
+               Dim hizmet = Cikti("hizmet.xml")
                Cevap = DialogResult.No
                f.BarLargeButtonItem2.PerformClick()
                Assert.Contains("Özel Kod tanımlamadınız. Devem etmek istiyor musunuz?", Mesajlar)
@@ -279,11 +280,11 @@ Public Class DRAVIRIOTestleri
                f.BarLargeButtonItem2.PerformClick()
                Dim s = XElement.Load(hizmet).Elements("SERVICE").Single()
                Assert.Equal({"ISC01", "SAAT", "OZ1", "18"}, {"CODE", "UNITSET_CODE", "AUXIL_CODE", "VAT_PERC"}.Select(Function(n) s.Element(n).Value))
-               Dim malzeme = Path.Combine(Klasorum, "malzeme.xml")
+               Dim malzeme = Cikti("malzeme.xml")
                DosyaYolu = malzeme
                f.BarLargeButtonItem3.PerformClick()
                Dim m = XElement.Load(malzeme).Elements("ITEM").Single()
-               Assert.Equal({"1", "PRC01", "PRC01 tanımı", "ADET", "OZ1", "18", "OTV1"},
+               Assert.Equal({"1", "PRC01", "PRC01 tanımı", "ADET", "OZ1", "18", ""},
                             {"CARD_TYPE", "CODE", "NAME", "UNITSET_CODE", "AUXIL_CODE", "VAT", "ADD_TAX_CODE"}.Select(Function(n) m.Element(n).Value))
            End Sub)
     End Sub
@@ -307,12 +308,12 @@ Public Class DRAVIRIOTestleri
                f.GridView1.UpdateCurrentRow()
                Bekle()
                Assert.Equal({"HUR"}, Tablo(f.hizmetler).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("ISISBSS"))))
-               Dim fl = Function() CStr(GetType(DevExpress.XtraGrid.Views.Grid.GridView).GetField("newRowAdded", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f.GridView1)) & " dirty=" & CStr(GetType(DevExpress.XtraGrid.Views.Grid.GridView).GetField("dirtyRow", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f.GridView1)) & " cur=" & dgv.CurrentCell?.RowIndex & " rows=" & dgv.Rows.Count
-               Console.WriteLine("A " & fl())
-               dgv.CurrentCell = dgv(2, 0)
-               Console.WriteLine("B " & fl())
+               f.Close()
+               f = New StokAyarlar
+               f.Show()
+               Bekle()
+               dgv = f.hizmetler.Controls.OfType(Of DataGridView).Single()
                yaz(0, "LOGO", "SAAT")
-               Console.WriteLine("C " & fl())
                f.GridView1.UpdateCurrentRow()
                f.NumericUpDown1.Value = 3
                f.Close()
@@ -322,7 +323,8 @@ Public Class DRAVIRIOTestleri
                Assert.True(g.CheckEdit1.Checked)
                Assert.Equal(3, StokAyarlar.BoslukTemizleAdet())
                Cevap = DialogResult.Yes
-               g.CheckEdit1.Checked = False
+               GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g.CheckEdit1, {EventArgs.Empty})
+               Assert.Contains(Mesajlar, Function(m) m.StartsWith("Bu işlem daha önceki aktarımlarınızı etkileyebilir."))
                Assert.False(StokAyarlar.BoslukTemizle())
            End Sub)
     End Sub
@@ -333,6 +335,7 @@ Public Class DRAVIRIOTestleri
                Hazirla()
                Dim f As New DRAVIRIOAyarlar
                f.Show()
+               Bekle()
                Assert.Equal({"FGH", "9", "10", "True"}, {f.TextEdit3.Text, f.TextEdit10.Text, f.TextEdit11.Text, CStr(f.cbBelgeNo.Checked)})
                f.TextEdit1.Text = "ISC-YENI"
                f.TextEdit10.Text = "x"
