@@ -107,7 +107,7 @@ Public Class DRAVIRIOTestleri
                                 Kayit("ISZZZ", "1234567890"))
                Dim f = Ekran(Of CsWinFormsBlackApp.DRAVIRIOForm)("Fatura Aktarımı")
                f.BarLargeButtonItem2.PerformClick()
-               Assert.Contains("Açık XML bulunamadı!", Mesajlar)
+               Assert.Equal({"Açık XML bulunamadı!"}, Mesajlar)
 
                DosyaYolu = dosya
                f.BarLargeButtonItem1.PerformClick()
