@@ -13,8 +13,10 @@ Imports System.Threading
 Public Module Ortam
     Public ReadOnly Mesajlar As New List(Of String)
     Public Cevap As DialogResult = DialogResult.OK
-    ''' <summary>The path an Open/SaveFileDialog is answered with; Nothing cancels it.</summary>
+    ''' <summary>The path file dialogs are answered with (OK); Nothing cancels them.</summary>
     Public DosyaYolu As String
+    ''' <summary>The DRAVIRIOBilinmeyenTurler lists the program showed, each closed once seen.</summary>
+    Public ReadOnly Pencereler As New List(Of Form)
     Private diyalogHatasi As Exception
     Private ReadOnly isler As New BlockingCollection(Of Action)
     Private uiThread As Thread
@@ -43,6 +45,7 @@ Public Module Ortam
                           Cevap = DialogResult.OK
                           DosyaYolu = Nothing
                           diyalogHatasi = Nothing
+                          Pencereler.Clear()
                           govde()
                           If diyalogHatasi IsNot Nothing Then Throw diyalogHatasi
                       Catch ex As Exception
@@ -66,16 +69,18 @@ Public Module Ortam
     ' its Open/Save button pressed, or is cancelled.
     Private Sub MesajKapat(sender As Object, e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name = "DialogForm" AndAlso f.Visible Then
-                Dim sahip = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-                If TypeOf sahip Is FileDialog AndAlso DosyaYolu IsNot Nothing Then
-                    DirectCast(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(sahip), ComboBox).Text = DosyaYolu
-                    GetType(FileDialog).GetMethod("OnClickOpenSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(sahip, {Nothing, EventArgs.Empty})
-                ElseIf TypeOf sahip Is FileDialog Then
-                    f.DialogResult = DialogResult.Cancel
-                End If
+            If f.GetType().Name = "DialogForm" Then ' Mono's file dialogs run as this form; its owner is the dialog
+                Dim d = TryCast(f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), FileDialog)
+                If d Is Nothing Then Continue For
+                Dim uye = Function(ad As String) GetType(FileDialog).GetField(ad, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
+                If DosyaYolu IsNot Nothing Then DirectCast(uye("fileNameComboBox"), ComboBox).Text = DosyaYolu
+                DirectCast(uye(If(DosyaYolu Is Nothing, "cancelButton", "openSaveButton")), Button).PerformClick()
+                Continue For
             End If
-            If f.GetType().Name <> "MessageBoxForm" Then Continue For
+            If f.GetType().Name <> "MessageBoxForm" Then
+                If TypeOf f Is DRAVIRIOBilinmeyenTurler AndAlso f.Modal AndAlso Not Pencereler.Contains(f) Then Pencereler.Add(f) : f.Close()
+                Continue For
+            End If
             Dim alan = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Mesajlar.Add(If(alan IsNot Nothing, CStr(alan.GetValue(f)), f.Text))
             f.DialogResult = Cevap
@@ -91,7 +96,7 @@ Public Module Ortam
                                If f Is Nothing Then Return
                                z.Stop()
                                z.Dispose()
-                               Try
+                                    Try
                                    yap(f)
                                Catch ex As Exception
                                    diyalogHatasi = ex
