@@ -651,7 +651,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Friend Sub Bind()
             If GridControl Is Nothing OrElse initializing Then Return
             Dim ds = GridControl.DataSource
-            list = If(ds Is Nothing, Nothing, TryCast(ListBindingHelper.GetList(ds, GridControl.DataMember), IList))
+            ' A DataMember the new source lacks (a plain DataTable after a DataSet) binds the source itself.
+            Dim m = GridControl.DataMember
+            If ds IsNot Nothing AndAlso Not String.IsNullOrEmpty(m) AndAlso ListBindingHelper.GetListItemProperties(ds).Find(m, True) Is Nothing Then m = ""
+            list = If(ds Is Nothing, Nothing, TryCast(ListBindingHelper.GetList(ds, m), IList))
             props = If(list Is Nothing, Nothing, ListBindingHelper.GetListItemProperties(list))
             If autoColumns OrElse Columns.Count = 0 Then PopulateColumns()
             Dim sortable = TryCast(list, IBindingListView)

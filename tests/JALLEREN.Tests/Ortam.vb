@@ -13,6 +13,10 @@ Imports System.Threading
 Public Module Ortam
     Public ReadOnly Mesajlar As New List(Of String)
     Public Cevap As DialogResult = DialogResult.OK
+    ''' <summary>The path an open/save file dialog is answered with; Nothing cancels it.</summary>
+    Public Dosya As String
+    ''' <summary>Called on each timer tick for every other modal form (options, search, errors) to read, fill and close it.</summary>
+    Public Diyalog As Action(Of Form)
     Private ReadOnly isler As New BlockingCollection(Of Action)
     Private uiThread As Thread
 
@@ -38,6 +42,8 @@ Public Module Ortam
                           Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("tr-TR")
                           Mesajlar.Clear()
                           Cevap = DialogResult.OK
+                          Dosya = Nothing
+                          Diyalog = Nothing
                           govde()
                       Catch ex As Exception
                           hata = ex
@@ -56,12 +62,24 @@ Public Module Ortam
     ' closed with Cevap.
     Private Sub MesajKapat(sender As Object, e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name = "DialogForm" Then DosyaSec(f) : Continue For
+            If f.Modal AndAlso Diyalog IsNot Nothing AndAlso f.GetType().Name <> "MessageBoxForm" Then Diyalog(f) : Continue For
             If f.GetType().Name <> "MessageBoxForm" Then Continue For
             Dim alan = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Mesajlar.Add(If(alan IsNot Nothing, CStr(alan.GetValue(f)), f.Text))
             f.DialogResult = Cevap
             f.Close()
         Next
+    End Sub
+
+    ' Mono's FileDialog runs as a DialogForm: the file name box gets Dosya and Open/Save is pressed.
+    Private Sub DosyaSec(f As Form)
+        Dim fd = TryCast(f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), FileDialog)
+        If fd Is Nothing Then Return
+        Dim alan = Function(ad As String) CType(GetType(FileDialog).GetField(ad, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fd), Control)
+        If Dosya Is Nothing Then CType(alan("cancelButton"), Button).PerformClick() : Return
+        alan("fileNameComboBox").Text = Dosya
+        CType(alan("openSaveButton"), Button).PerformClick()
     End Sub
 
     ''' <summary>Lets the forms handle what is queued for them.</summary>
