@@ -181,20 +181,38 @@ Namespace DevExpress.XtraEditors
     Public Class DateEdit
         Inherits DateTimePicker
         Public ReadOnly Property Properties As New RepositoryItemDateEdit With {.Owner = Me}
+        ' Until a date is set or picked the editor is empty: EditValue Nothing, Text "" (a short date after).
+        Private bos As Boolean = True
+        Public Sub New()
+            Format = DateTimePickerFormat.Short
+        End Sub
+        Public Overrides Property Text As String
+            Get
+                Return If(bos, "", MyBase.Text)
+            End Get
+            Set(v As String)
+                MyBase.Text = v
+            End Set
+        End Property
+        Protected Overrides Sub OnValueChanged(e As EventArgs)
+            bos = False
+            MyBase.OnValueChanged(e)
+        End Sub
         Public Property DateTime As Date
             Get
                 Return Value
             End Get
             Set(v As Date)
-                Value = v
+                Value = v : bos = False
             End Set
         End Property
         Public Property EditValue As Object
             Get
-                Return Value
+                Return If(bos, Nothing, CObj(Value))
             End Get
             Set(v As Object)
-                If v IsNot Nothing AndAlso Not IsDBNull(v) Then Value = CDate(v)
+                bos = v Is Nothing OrElse IsDBNull(v) OrElse v.ToString() = ""
+                If Not bos Then Value = CDate(v)
             End Set
         End Property
     End Class

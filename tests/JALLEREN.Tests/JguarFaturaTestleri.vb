@@ -139,4 +139,77 @@ Public Class JguarFaturaTestleri
                Assert.Equal({"0|M1|2|12,5|ADET|18", "4|H1|2|10|ADET|18"}, satirlar.Select(Function(t) String.Join("|", {"TYPE", "MASTER_CODE", "QUANTITY", "PRICE", "UNIT_CODE", "VAT_RATE"}.Select(Function(e) t.Element(e).Value))))
            End Sub)
     End Sub
+
+    <Fact>
+    Public Sub SeceneklerBulSilSecimYenileListe()
+        LogoKur()
+        UI(Sub()
+               File.Delete(Path.Combine(Klasor, sqlservermodul.Rstfirma & "FatSetting"))
+               Dim bul As String = "F00"
+               Diyalog = Sub(d)
+                             If TypeOf d Is progresformu Then Return
+                             If TypeOf d Is jgfaturahalariform Then d.Close()
+                             If TypeOf d Is ozelkodform Then
+                                 Dim o = CType(d, ozelkodform)
+                                 If o.GridView1.RowCount <> 1 Then Return
+                                 o.SimpleButton1.PerformClick()
+                             End If
+                             If TypeOf d Is jgfaturabulform Then CType(d, jgfaturabulform).fatno.Text = bul : CType(d, jgfaturabulform).SimpleButton1.PerformClick()
+                             If TypeOf d Is jgfaturaparametreform Then
+                                 Dim p = CType(d, jgfaturaparametreform)
+                                 p.RadioGroup1.EditValue = "1" : p.RadioGroup2.EditValue = "2" : p.RadioGroup3.EditValue = "2"
+                                 p.isyr.SelectedIndex = 2
+                                 p.ambar.SelectedIndex = 2
+                                 p.fozkod.PerformButtonClick()
+                                 p.fyetkod.PerformButtonClick()
+                                 p.SimpleButton1.PerformClick()
+                             End If
+                         End Sub
+               Dim f = Ac(Of jgfaturaaktarimform)("Fatura Aktarım")
+               Tikla(f.xmlac, FaturaDosyasi())
+               ' Seçenekler: INI written, the list reloaded with it.
+               Tikla(f.BarLargeButtonItem2)
+               Bekle(1500)
+               Dim ini = Path.Combine(Klasor, sqlservermodul.Rstfirma & "FatSetting")
+               Assert.Equal({"245", "OZ1", "YT1", "001,ŞUBE", "002, DEPO 2"}, {"PostFlag", "Ozkod", "Yetkod", "Isyeri", "Ambar"}.Select(Function(k) degiskenler.ReadINI("FatSetting", k, ini)))
+               Assert.Equal(4, f.GridView1.RowCount)
+               f.GridView1.SetRowCellValue(2, "SEC", "1")
+               Dim cikti = Yeni("secenekli.xml")
+               Tikla(f.xmlkaydetbuton, cikti)
+               Bekle(1500)
+               Dim fat = XDocument.Load(cikti).Root.Element("INVOICE")
+               Assert.Equal({"245", "OZ1", "YT1", "1", "2"}, {"POST_FLAGS", "AUXIL_CODE", "AUTH_CODE", "DIVISION", "SOURCE_WH"}.Select(Function(e) fat.Element(e).Value))
+               ' Purchase types write the PURCHASE root.
+               Tikla(f.xmlac, FaturaDosyasi("1"))
+               f.GridView1.SetRowCellValue(2, "SEC", "1")
+               cikti = Yeni("alis.xml")
+               Tikla(f.xmlkaydetbuton, cikti)
+               Bekle(1500)
+               Assert.Equal("PURCHASE_INVOICES", XDocument.Load(cikti).Root.Name.LocalName)
+               ' Popup selection, Sil, Yenile.
+               Tikla(f.tumunusecmenu)
+               Assert.All(Enumerable.Range(0, 4), Sub(i) Assert.Equal("1", f.GridView1.GetRowCellValue(i, "SEC")))
+               Tikla(f.tumseckaldirmenu)
+               Assert.All(Enumerable.Range(0, 4), Sub(i) Assert.Equal("0", f.GridView1.GetRowCellValue(i, "SEC")))
+               SatirTikla(f.GridControl1, 1)
+               Cevap = DialogResult.Yes
+               Tikla(f.BarLargeButtonItem6)
+               Assert.Equal({"F001", "F003", "F004"}, Enumerable.Range(0, f.GridView1.RowCount).Select(Function(i) CStr(f.GridView1.GetRowCellValue(i, "NO"))))
+               Tikla(f.yenilebuton)
+               Bekle(1500)
+               Assert.Equal(4, f.GridView1.RowCount)
+               ' Bul narrows the list.
+               bul = "F003"
+               Tikla(f.BarLargeButtonItem7)
+               Bekle(1500)
+               Assert.Equal("F003", f.GridView1.GetRowCellValue(0, "NO"))
+               Assert.Equal(1, f.GridView1.RowCount)
+               ' List export and print preview.
+               Dim liste = Yeni("liste.txt")
+               Tikla(f.textkaydetmenu, liste)
+               Assert.Contains("F003", File.ReadAllText(liste))
+               Tikla(f.BarLargeButtonItem9)
+               Assert.Equal("Print preview is not available in this build.", Mesajlar.Last())
+           End Sub)
+    End Sub
 End Class

@@ -15,8 +15,9 @@ Public Module Ortam
     Public Cevap As DialogResult = DialogResult.OK
     ''' <summary>The path an open/save file dialog is answered with; Nothing cancels it.</summary>
     Public Dosya As String
-    ''' <summary>Called on each timer tick for every other modal form (options, search, errors) to read, fill and close it.</summary>
+    ''' <summary>Called once for every other modal form (options, search, errors), from its message loop, to read, fill and close it.</summary>
     Public Diyalog As Action(Of Form)
+    Private ReadOnly verilen As New HashSet(Of Form)
     Private ReadOnly isler As New BlockingCollection(Of Action)
     Private uiThread As Thread
 
@@ -63,7 +64,10 @@ Public Module Ortam
     Private Sub MesajKapat(sender As Object, e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
             If f.GetType().Name = "DialogForm" Then DosyaSec(f) : Continue For
-            If f.Modal AndAlso Diyalog IsNot Nothing AndAlso f.GetType().Name <> "MessageBoxForm" Then Diyalog(f) : Continue For
+            If f.Modal AndAlso Diyalog IsNot Nothing AndAlso f.GetType().Name <> "MessageBoxForm" Then
+                If verilen.Add(f) Then f.BeginInvoke(Diyalog, f)
+                Continue For
+            End If
             If f.GetType().Name <> "MessageBoxForm" Then Continue For
             Dim alan = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Mesajlar.Add(If(alan IsNot Nothing, CStr(alan.GetValue(f)), f.Text))
