@@ -90,7 +90,7 @@ Public Class JguarFaturaTestleri
     Public Sub XmlAcKontrolEdipLogoXmlYazar()
         LogoKur()
         UI(Sub()
-               File.Delete(Path.Combine(Klasor, sqlservermodul.Rstfirma & "FatSetting"))
+               Baglan() : File.Delete(Path.Combine(Klasor, sqlservermodul.Rstfirma & "FatSetting"))
                Dim hatalar As String = Nothing
                Diyalog = Sub(d)
                              If TypeOf d Is progresformu Then Return
@@ -144,7 +144,7 @@ Public Class JguarFaturaTestleri
     Public Sub SeceneklerBulSilSecimYenileListe()
         LogoKur()
         UI(Sub()
-               File.Delete(Path.Combine(Klasor, sqlservermodul.Rstfirma & "FatSetting"))
+               Baglan() : File.Delete(Path.Combine(Klasor, sqlservermodul.Rstfirma & "FatSetting"))
                Dim bul As String = "F00"
                Diyalog = Sub(d)
                              If TypeOf d Is progresformu Then Return

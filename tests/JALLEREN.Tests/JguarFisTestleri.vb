@@ -1,0 +1,67 @@
+Imports System.Xml
+Imports JALLEREN.Tests.JguarFaturaTestleri
+
+''' <summary>Issue 7: the J-guar voucher, cash and cheque screens, opened from anaform's nav bar.</summary>
+Public Class JguarFisTestleri
+    Shared Function Fis(ref As String, tip As String, no As String, satirlar As String) As String
+        Return $"<FIBOVoucherHeader><Internal_Reference value=""{ref}""/><BOStatus value=""1""/><VTCode value=""{tip}""/><SlipNo value=""{no}""/><SlipDate value=""1772361000""/>" &
+            $"<TotalDebit value=""50""/><TotalCredit value=""0""/><Footnote value=""Not {no}""/><Division value=""1""/><Transactions>{satirlar}</Transactions></FIBOVoucherHeader>"
+    End Function
+
+    Shared Function FisSatir(ref As String, cari As String, isaret As String, tutar As String, Optional banka As String = "") As String
+        Return $"<FIBOTransaction><Internal_Reference value=""{ref}1""/><BOStatus value=""1""/><SourceSlipRef value=""{ref}""/><ARPRef Code=""{cari}""/><Sign value=""{isaret}""/>" &
+            $"<Amount value=""{tutar}""/><SalePersonRef Code=""""/><CrossBankAccRefBankRef. Code=""{If(banka = "", "", "BNK1")}""/><CrossBankAccRef Code=""{banka}""/></FIBOTransaction>"
+    End Function
+
+    <Fact>
+    Public Sub CariFisXmlAcSeceneklerBulKaydet()
+        LogoKur()
+        Dim dosya = Dosyaya("carifis.xml", "<?xml version=""1.0""?><Vouchers>" & Fis("11", "3", "CF1", FisSatir("11", "120.01", "0", "50")) &
+                            Fis("12", "3", "CF2", FisSatir("12", "999", "1", "20")) & Fis("13", "70", "CF3", FisSatir("13", "120.02", "1", "75,5", "100")) & "</Vouchers>")
+        UI(Sub()
+               Baglan() : File.Delete(Path.Combine(Klasor, sqlservermodul.Rstfirma & "CarifisSetting"))
+               Dim bul As String = ""
+               Diyalog = Sub(d)
+                             If TypeOf d Is jgcarifishatalariform Then d.Close()
+                             If TypeOf d Is jgcarifisbulform Then CType(d, jgcarifisbulform).tex.Text = bul : CType(d, jgcarifisbulform).SimpleButton1.PerformClick()
+                             If TypeOf d Is jgcarifisparametreform Then
+                                 Dim p = CType(d, jgcarifisparametreform)
+                                 p.ozkod.Text = "OZ1" : p.isyr.SelectedIndex = 2 : p.hesaplar.Text = "BNK1 100=LB.100"
+                                 p.SimpleButton1.PerformClick()
+                             End If
+                         End Sub
+               Dim f = Ac(Of jgcarifisform)("Cari Hesap Fiş Aktarım")
+               Tikla(f.xmlac, dosya)
+               Bekle(1000)
+               Assert.Equal({"CF1|", "CF2|1", "CF3|1"}, Enumerable.Range(0, f.GridView1.RowCount).Select(Function(i) f.GridView1.GetRowCellValue(i, "FISNO") & "|" & f.GridView1.GetRowCellValue(i, "HATA")))
+               Assert.Contains("999 Kodlu Cari Bulunamadı", String.Join("|", degiskenler.CARIFISCARIHATALIST))
+               Assert.Contains("BNK1 100 J-guar Banka Hesap No", String.Join("|", degiskenler.CARIFISBANKAHATALIST))
+               ' The lines of a voucher: credit by sign 1, debit otherwise.
+               SatirTikla(f.GridControl1, 2)
+               Assert.Equal({"120.02", "", "75,5", "BNK1 100"}, {"CRKOD", "BORC", "ALACAK", "JBNKHSPKOD"}.Select(Function(c) f.GridView2.GetRowCellValue(0, c) & ""))
+               ' Seçenekler maps the bank account; the reload resolves it.
+               Tikla(f.BarLargeButtonItem4)
+               Bekle(1500)
+               Dim ini = Path.Combine(Klasor, sqlservermodul.Rstfirma & "CarifisSetting")
+               Assert.Equal({"OZ1", "001,ŞUBE"}, {"Ozkod", "Isyeri"}.Select(Function(k) degiskenler.ReadINI("CarifisSetting", k, ini)))
+               Assert.Equal({"1", "BNK1 100", "LB.100"}, {"hspcount", "jkod1", "lkod1"}.Select(Function(k) degiskenler.ReadINI("CarifisBnk", k, ini)))
+               Assert.Equal("", f.GridView1.GetRowCellValue(2, "HATA"))
+               f.GridView1.SetRowCellValue(0, "SEC", "1")
+               f.GridView1.SetRowCellValue(2, "SEC", "1")
+               Dim cikti = Yeni("carifis_logo.xml")
+               Tikla(f.xmlkaydetbuton, cikti)
+               Bekle(1500)
+               Dim fisler = XDocument.Load(cikti).Root.Elements("ARP_VOUCHER").ToList()
+               Assert.Equal({"CF1|3|OZ1", "CF3|70|OZ1"}, fisler.Select(Function(x) x.Element("NUMBER").Value & "|" & x.Element("TYPE").Value & "|" & x.Element("AUXIL_CODE").Value))
+               Assert.Equal("1.03.2026", fisler(0).Element("DATE").Value)
+               Dim t1 = fisler(0).Descendants("TRANSACTION").Single(), t3 = fisler(1).Descendants("TRANSACTION").Single()
+               Assert.Equal({"120.01", "50"}, {t1.Element("ARP_CODE").Value, t1.Element("DEBIT").Value})
+               Assert.Equal({"120.02", "75,5", "LB.100"}, {t3.Element("ARP_CODE").Value, t3.Element("CREDIT").Value, t3.Element("BANKACC_CODE").Value})
+               ' Bul narrows the list by a line's account.
+               bul = "999"
+               Tikla(f.BarLargeButtonItem7)
+               Bekle(1500)
+               Assert.Equal({"CF2"}, Enumerable.Range(0, f.GridView1.RowCount).Select(Function(i) CStr(f.GridView1.GetRowCellValue(i, "FISNO"))))
+           End Sub)
+    End Sub
+End Class
