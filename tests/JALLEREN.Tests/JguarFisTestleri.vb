@@ -64,4 +64,52 @@ Public Class JguarFisTestleri
                Assert.Equal({"CF2"}, Enumerable.Range(0, f.GridView1.RowCount).Select(Function(i) CStr(f.GridView1.GetRowCellValue(i, "FISNO"))))
            End Sub)
     End Sub
+
+    Shared Function KasaFis(ref As String, no As String, kasa As String, cari As String, tip As String, tutar As String) As String
+        Return $"<FIBOSafeDepositSlipExchange><Reference value=""{ref}""/><BOStatus value=""1""/><FNumber value=""{no}""/><FDate value=""1772361000""/><Debit value=""{tutar}""/>" &
+            $"<Notes value=""Kasa {no}""/><CardRef Code=""{kasa}""/><OrgUnitRef value=""1""/><lines><FIBOSafeDepositTrans><Reference value=""{ref}1""/><BOStatus value=""1""/><SlipRef value=""{ref}""/>" &
+            $"<TransType value=""{tip}""/><ARPRef Code=""{cari}""/><TransNumber value=""T{no}""/><CardRef Code=""{kasa}""/><Amount value=""{tutar}""/><SalePersonRef Code=""""/></FIBOSafeDepositTrans></lines></FIBOSafeDepositSlipExchange>"
+    End Function
+
+    <Fact>
+    Public Sub KasaFisXmlAcSeceneklerBulKaydet()
+        LogoKur()
+        Dim dosya = Dosyaya("kasa.xml", "<?xml version=""1.0""?><Slips>" & KasaFis("21", "KF1", "K1", "120.01", "11", "40") & KasaFis("22", "KF2", "K1", "999", "12", "15") &
+                            KasaFis("23", "KF3", "K9", "120.02", "12", "25,5") & "</Slips>")
+        UI(Sub()
+               Baglan() : File.Delete(Path.Combine(Klasor, sqlservermodul.Rstfirma & "KasafisSetting"))
+               Dim bul As String = "", kasalar As String = "K1=LK.01"
+               Diyalog = Sub(d)
+                             If TypeOf d Is jgkasafishatalariform Then d.Close()
+                             If TypeOf d Is jgkasafisbulform Then CType(d, jgkasafisbulform).tex.Text = bul : CType(d, jgkasafisbulform).SimpleButton1.PerformClick()
+                             If TypeOf d Is jgkasafisparametreform Then CType(d, jgkasafisparametreform).hesaplar.Text = kasalar : CType(d, jgkasafisparametreform).SimpleButton1.PerformClick()
+                         End Sub
+               Dim f = Ac(Of jgkasafisform)("Kasa İşlemleri Aktarım")
+               Tikla(f.BarLargeButtonItem4)
+               Tikla(f.xmlac, dosya)
+               Bekle(1000)
+               Assert.Equal({"KF1|", "KF2|1", "KF3|1"}, Enumerable.Range(0, f.GridView1.RowCount).Select(Function(i) f.GridView1.GetRowCellValue(i, "FISNO") & "|" & f.GridView1.GetRowCellValue(i, "HATA")))
+               Assert.Contains("999 Kodlu Cari Bulunamadı", String.Join("|", degiskenler.KASAFISCARIHATALIST))
+               Assert.Contains("K9 J-guar Kasa kodu Eşleştirmesi Bulunamadı", String.Join("|", degiskenler.KASAFISKASAHATALIST))
+               ' Mapping K9 too; the reload resolves it.
+               kasalar = "K1=LK.01" & vbCrLf & "K9=LK.09"
+               Tikla(f.BarLargeButtonItem4)
+               Bekle(1500)
+               Assert.Equal("", f.GridView1.GetRowCellValue(2, "HATA"))
+               SatirTikla(f.GridControl1, 2)
+               Assert.Equal({"120.02", "K9", "LK.09", "25,5"}, {"CRKOD", "JKASAKOD", "KASAKOD", "TUTAR"}.Select(Function(c) f.GridView2.GetRowCellValue(0, c) & ""))
+               f.GridView1.SetRowCellValue(0, "SEC", "1")
+               f.GridView1.SetRowCellValue(2, "SEC", "1")
+               Dim cikti = Yeni("kasa_logo.xml")
+               Tikla(f.xmlkaydetbuton, cikti)
+               Bekle(1500)
+               Dim h = XDocument.Load(cikti).Root.Elements("SD_TRANSACTION").ToList()
+               Assert.Equal({"11|LK.01|01.03.2026|40|120.01|CREDIT", "12|LK.09|01.03.2026|25,5|120.02|DEBIT"}, h.Select(Function(x) String.Join("|", x.Element("TYPE").Value, x.Element("SD_CODE").Value, x.Element("DATE").Value, x.Element("AMOUNT").Value,
+                   x.Descendants("ARP_CODE").Single().Value, x.Element("ATTACHMENT_ARP").Element("TRANSACTION").Elements().Single(Function(e) e.Name = "CREDIT" OrElse e.Name = "DEBIT").Name.LocalName)))
+               bul = "999"
+               Tikla(f.BarLargeButtonItem7)
+               Bekle(1500)
+               Assert.Equal({"KF2"}, Enumerable.Range(0, f.GridView1.RowCount).Select(Function(i) CStr(f.GridView1.GetRowCellValue(i, "FISNO"))))
+           End Sub)
+    End Sub
 End Class
