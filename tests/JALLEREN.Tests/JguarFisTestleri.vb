@@ -112,4 +112,54 @@ Public Class JguarFisTestleri
                Assert.Equal({"KF2"}, Enumerable.Range(0, f.GridView1.RowCount).Select(Function(i) CStr(f.GridView1.GetRowCellValue(i, "FISNO"))))
            End Sub)
     End Sub
+
+    Shared Function Bordro(ref As String, no As String, modul As String, hesap As String, tutar As String) As String
+        Dim banka = If(modul = "7", $"<BankAccRefBankRef. Code=""BNK1""/><BankAccRef Code=""{hesap}""/>", $"<CardRef Code=""{hesap}""/>")
+        Return $"<FIBOChqPrnRoll><Internal_Reference value=""{ref}""/><Op_Status value=""1""/><FType value=""1""/><FNumber value=""{no}""/><FDate value=""1772361000""/>" &
+            $"<Master_Module value=""{modul}""/>{banka}<Total value=""{tutar}""/><Division value=""1""/><SalePersonRef Code=""""/><Transactions><FIBORollChqPrnTransaction><ChqPrnInfo><FIBOChequePromNote>" &
+            $"<Internal_Reference value=""N{ref}""/><FNumber value=""CEK0000{ref}""/><Owing value=""Borçlu {ref}""/><CustBankAccountNo value=""HS{ref}""/><Serial_Number value=""SR{ref}""/><TransList><FIBOChqPrnTransaction>" &
+            $"<Internal_Reference value=""T{ref}""/><BOStatus value=""1""/><RollRef value=""{ref}""/><TrCode value=""1""/><TrStatus value=""1""/><DocType value=""1""/><ChequePromNoteRef value=""N{ref}""/><DueDate value=""1775039400""/><FDate value=""1772361000""/><Amount value=""{tutar}""/>" &
+            "</FIBOChqPrnTransaction></TransList></FIBOChequePromNote></ChqPrnInfo></FIBORollChqPrnTransaction></Transactions></FIBOChqPrnRoll>"
+    End Function
+
+    <Fact>
+    Public Sub CekSenetXmlAcSeceneklerBulKaydet()
+        LogoKur()
+        Dim dosya = Dosyaya("ceksenet.xml", "<?xml version=""1.0""?><Rolls>" & Bordro("31", "CS00000031", "5", "120.01", "100") & Bordro("32", "CS00000032", "5", "999", "20") &
+                            Bordro("33", "CS00000033", "7", "100", "300") & "</Rolls>")
+        UI(Sub()
+               Baglan() : File.Delete(Path.Combine(Klasor, sqlservermodul.Rstfirma & "ceksenetSetting"))
+               Dim bul As String = ""
+               Diyalog = Sub(d)
+                             If TypeOf d Is jgceksenethatalariform Then d.Close()
+                             If TypeOf d Is jgceksenetbulform Then CType(d, jgceksenetbulform).tex.Text = bul : CType(d, jgceksenetbulform).SimpleButton1.PerformClick()
+                             If TypeOf d Is jgceksenetparametreform Then CType(d, jgceksenetparametreform).hesaplar.Text = "BNK1 100=LB.100" : CType(d, jgceksenetparametreform).SimpleButton1.PerformClick()
+                         End Sub
+               Dim f = Ac(Of jgceksenetform)("Çek/Senet Aktarım")
+               Tikla(f.xmlac, dosya)
+               Bekle(1000)
+               Assert.Equal({"CS00000031|120.01|", "CS00000032||1", "CS00000033||1"}, Enumerable.Range(0, f.GridView1.RowCount).Select(Function(i) String.Join("|", {"BORDNO", "LHESAP", "HATA"}.Select(Function(c) f.GridView1.GetRowCellValue(i, c) & ""))))
+               Assert.Contains("999 Kodlu Cari Bulunamadı", String.Join("|", degiskenler.CEKSENETCARIHATALIST))
+               Assert.NotEmpty(degiskenler.CEKSENETBANKAHATALIST)
+               Tikla(f.BarLargeButtonItem4)
+               Bekle(1500)
+               Assert.Equal({"", "LB.100"}, {f.GridView1.GetRowCellValue(2, "HATA") & "", f.GridView1.GetRowCellValue(2, "LHESAP") & ""})
+               SatirTikla(f.GridControl1, 2)
+               Assert.Equal({"CEK000033", "Borçlu 33", "300"}, {"PORTFOY", "BORCLU", "TUTAR"}.Select(Function(c) f.GridView2.GetRowCellValue(0, c) & ""))
+               f.GridView1.SetRowCellValue(0, "SEC", "1")
+               f.GridView1.SetRowCellValue(2, "SEC", "1")
+               Dim cikti = Yeni("ceksenet_logo.xml")
+               Tikla(f.xmlkaydetbuton, cikti)
+               Bekle(1500)
+               Dim r = XDocument.Load(cikti).Root.Elements("CHQPN_ROLL").ToList()
+               ' The roll number is the last 8 characters of FNumber.
+               Assert.Equal({"00000031|5|120.01|01.03.2026|100", "00000033|7|LB.100|01.03.2026|300"}, r.Select(Function(x) String.Join("|", {"NUMBER", "MASTER_MODULE", "MASTER_CODE", "DATE", "TOTAL"}.Select(Function(e) x.Element(e).Value))))
+               Dim t = r(1).Descendants("TRANSACTION").Single()
+               Assert.Equal({"EK000033", "Borçlu 33", "01.04.2026", "300"}, {"NUMBER", "OWING", "DUE_DATE", "AMOUNT"}.Select(Function(e) t.Element(e).Value))
+               bul = "999"
+               Tikla(f.BarLargeButtonItem7)
+               Bekle(1500)
+               Assert.Equal({"CS00000032"}, Enumerable.Range(0, f.GridView1.RowCount).Select(Function(i) CStr(f.GridView1.GetRowCellValue(i, "BORDNO"))))
+           End Sub)
+    End Sub
 End Class
