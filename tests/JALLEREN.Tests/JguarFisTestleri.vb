@@ -162,4 +162,52 @@ Public Class JguarFisTestleri
                Assert.Equal({"CS00000032"}, Enumerable.Range(0, f.GridView1.RowCount).Select(Function(i) CStr(f.GridView1.GetRowCellValue(i, "BORDNO"))))
            End Sub)
     End Sub
+
+    <Fact>
+    Public Sub VoyageCekSenetVeHavaleDosyalari()
+        LogoKur()
+        LogoSql("DELETE FROM LG_001_BNCARD") : LogoSql("DELETE FROM LG_001_BANKACC")
+        LogoSql("INSERT INTO LG_SLSMAN (CODE,DEFINITION_) VALUES ('S1','SATICI BİR')")
+        LogoSql("INSERT INTO LG_001_BNCARD (CODE,DEFINITION_,BRANCH) VALUES ('BNK1','BANKA BİR','MERKEZ')")
+        LogoSql("INSERT INTO LG_001_BANKACC (BANKREF,CARDTYPE,CODE,DEFINITION_) SELECT LOGICALREF,1,'LB.100','VADESİZ' FROM LG_001_BNCARD")
+        Dim cek = Dosyaya("voyage.xml", "<CEKSENETLER><CEKSENET><TUR>CEK</TUR><CARIKODU>120.01</CARIKODU><STKODU>S1</STKODU><DAGKODU>D</DAGKODU><TARIH>01.03.2026</TARIH>" &
+                          "<TUTAR>150</TUTAR><ACIKLAMA>A</ACIKLAMA><NO>1</NO><BANKA>B</BANKA><SUBE>S</SUBE><BORCLU>Veli</BORCLU><VADETARIHI>01.04.2026</VADETARIHI></CEKSENET>" &
+                          "<CEKSENET><TUR>SENET</TUR><CARIKODU>999</CARIKODU><STKODU>S1</STKODU><TARIH>02.03.2026</TARIH><TUTAR>60</TUTAR><BORCLU>Can</BORCLU><VADETARIHI>02.04.2026</VADETARIHI></CEKSENET></CEKSENETLER>")
+        Dim havale = Dosyaya("havale.xml", "<HAVALELER><HAVALE><CARIKODU>120.01</CARIKODU><STKODU>S1</STKODU><TARIH>03.03.2026</TARIH><TUTAR>500</TUTAR><ACIKLAMA>H1</ACIKLAMA><MAKBUZNO>M1</MAKBUZNO></HAVALE>" &
+                             "<HAVALE><CARIKODU>120.02</CARIKODU><STKODU></STKODU><TARIH>04.03.2026</TARIH><TUTAR>70</TUTAR><ACIKLAMA>H2</ACIKLAMA><MAKBUZNO>M2</MAKBUZNO></HAVALE></HAVALELER>")
+        UI(Sub()
+               Baglan()
+               Dim f As New voyageceksenetform
+               f.Show()
+               Bekle()
+               Tikla(f.xmlac, cek)
+               Assert.Equal({"120.01|ALFA LTD|SATICI BİR", "999||SATICI BİR"}, Enumerable.Range(0, f.GridView1.RowCount).Select(Function(i) String.Join("|", {"CARIKODU", "CARI", "SATICI"}.Select(Function(c) f.GridView1.GetRowCellValue(i, c) & ""))))
+               Assert.Matches("^R[0-9A-F]{7}$", CStr(f.GridView1.GetRowCellValue(0, "FISNO")))
+               f.GridView1.SetRowCellValue(0, "SEC", "1")
+               Dim cikti = Yeni("voyage_cek.xml")
+               Tikla(f.xmlkaydetbuton, cikti)
+               Dim r = XDocument.Load(cikti).Root.Elements("CHQPN_ROLL").Single()
+               Assert.Equal({"1", "120.01", "150", "S1"}, {"TYPE", "MASTER_CODE", "TOTAL", "SALESMAN_CODE"}.Select(Function(e) r.Element(e).Value))
+               Assert.Equal({"01.04.2026", "Veli"}, {"DUE_DATE", "OWING"}.Select(Function(e) r.Descendants(e).Single().Value))
+               ' Transfers: each row needs its bank account; the one picked in the BANKA cell stays there.
+               Tikla(f.BarLargeButtonItem5, havale)
+               Assert.Equal({"ALFA LTD", "BETA AŞ"}, Enumerable.Range(0, f.GridView1.RowCount).Select(Function(i) CStr(f.GridView1.GetRowCellValue(i, "CARI"))))
+               f.GridView1.SetRowCellValue(0, "SEC", "1")
+               Tikla(f.xmlkaydetbuton, Yeni("yok.xml"))
+               Assert.Equal("Satırlara Banka Hesabı Seçiniz.", Mesajlar.Last())
+               Dim d = f.GridControl1.Controls.OfType(Of DataGridView).Single()
+               For s = 0 To 1
+                   d.CurrentCell = d(d.Columns.Cast(Of DataGridViewColumn).First(Function(c) CType(c.Tag, DevExpress.XtraGrid.Columns.GridColumn).FieldName = "BANKA").Index, s)
+                   d.BeginEdit(True)
+                   d.EditingControl.Text = "LB.100"
+                   d.EndEdit()
+               Next
+               Bekle()
+               Assert.Equal("LB.100", f.GridView1.GetRowCellValue(0, "BANKA"))
+               cikti = Yeni("voyage_havale.xml")
+               Tikla(f.xmlkaydetbuton, cikti)
+               Dim b = XDocument.Load(cikti).Root.Elements("BANK_VOUCHER").Single()
+               Assert.Equal({"LB.100", "120.01", "500", "M1"}, {"BANKACC_CODE", "ARP_CODE", "AMOUNT", "DOC_NUMBER"}.Select(Function(e) b.Descendants(e).Single().Value))
+           End Sub)
+    End Sub
 End Class
