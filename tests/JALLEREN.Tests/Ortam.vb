@@ -18,6 +18,9 @@ Public Module Ortam
     ''' <summary>The DRAVIRIOBilinmeyenTurler lists the program showed, each closed once seen.</summary>
     Public ReadOnly Pencereler As New List(Of Form)
     Private diyalogHatasi As Exception
+    ''' <summary>Called once for every other modal form (options, search, errors), from its message loop, to read, fill and close it.</summary>
+    Public Diyalog As Action(Of Form)
+    Private ReadOnly verilen As New HashSet(Of Form)
     Private ReadOnly isler As New BlockingCollection(Of Action)
     Private uiThread As Thread
 
@@ -45,6 +48,7 @@ Public Module Ortam
                           Cevap = DialogResult.OK
                           DosyaYolu = Nothing
                           diyalogHatasi = Nothing
+                          Diyalog = Nothing
                           Pencereler.Clear()
                           govde()
                           If diyalogHatasi IsNot Nothing Then Throw diyalogHatasi
@@ -75,6 +79,10 @@ Public Module Ortam
                 Dim uye = Function(ad As String) GetType(FileDialog).GetField(ad, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
                 If DosyaYolu IsNot Nothing Then DirectCast(uye("fileNameComboBox"), ComboBox).Text = DosyaYolu
                 DirectCast(uye(If(DosyaYolu Is Nothing, "cancelButton", "openSaveButton")), Button).PerformClick()
+                Continue For
+            End If
+            If f.Modal AndAlso Diyalog IsNot Nothing AndAlso f.GetType().Name <> "MessageBoxForm" Then
+                If verilen.Add(f) Then f.BeginInvoke(Diyalog, f)
                 Continue For
             End If
             If f.GetType().Name <> "MessageBoxForm" Then
