@@ -148,8 +148,14 @@ Namespace DevExpress.XtraEditors
         End Property
     End Class
 
+    ' EditValue is the picked item's Value, Nothing while no item is picked.
     Public Class ImageComboBoxEdit
         Inherits ComboBoxEdit
+        Public Shadows ReadOnly Property EditValue As Object
+            Get
+                Return TryCast(SelectedItem, ImageComboBoxItem)?.Value
+            End Get
+        End Property
     End Class
 
     ' Checked items are kept in Properties.Items; Text and EditValue list the checked values, comma separated.
@@ -181,14 +187,14 @@ Namespace DevExpress.XtraEditors
     Public Class DateEdit
         Inherits DateTimePicker
         Public ReadOnly Property Properties As New RepositoryItemDateEdit With {.Owner = Me}
-        ' Until a date is set or picked the editor is empty: EditValue Nothing, Text "" (a short date after).
+        ' Until a date is set or picked the editor is empty: EditValue Nothing, Text "" (the culture's short date after).
         Private bos As Boolean = True
         Public Sub New()
             Format = DateTimePickerFormat.Short
         End Sub
         Public Overrides Property Text As String
             Get
-                Return If(bos, "", MyBase.Text)
+                Return If(bos, "", Value.ToShortDateString())
             End Get
             Set(v As String)
                 MyBase.Text = v
@@ -306,14 +312,22 @@ Namespace DevExpress.XtraEditors
         End Property
     End Class
 
-    ' The list's items; the image index given with an item is not drawn.
+    ' The list's items; the image index given with an item is kept, not drawn.
     Public Class ImageListBoxItemCollection
         Inherits ListBox.ObjectCollection
         Public Sub New(owner As ListBox)
             MyBase.New(owner)
         End Sub
         Public Overloads Function Add(item As Object, imageIndex As Integer) As Integer
-            Return Add(item)
+            Return Add(New ImageListBoxItem With {.Value = item, .ImageIndex = imageIndex})
+        End Function
+    End Class
+
+    Public Class ImageListBoxItem
+        Public Property Value As Object
+        Public Property ImageIndex As Integer
+        Public Overrides Function ToString() As String
+            Return CStr(Value)
         End Function
     End Class
 

@@ -32,7 +32,7 @@ Public Module Engine
     End Sub
 
     ' Splits a batch into statements (';' or a GO line outside quotes, comments dropped); string
-    ' literals are masked as \u0001n\u0001 while the T-SQL rewrites run, then put back.
+    ' literals are masked as \u0001n\u0001 ('' as \u0002) while the T-SQL rewrites run, then put back.
     Public Function Statements(sql As String) As List(Of String)
         Dim list As New List(Of String), lits As New List(Of String), cur As New StringBuilder
         Dim i = 0
@@ -44,7 +44,7 @@ Public Module Engine
                     j += If(sql(j) = "'"c, 2, 1)
                 End While
                 lits.Add(sql.Substring(i, Math.Min(j + 1, sql.Length) - i))
-                cur.Append(ChrW(1) & (lits.Count - 1) & ChrW(1))
+                cur.Append(If(lits.Last() = "''", ChrW(2), ChrW(1) & (lits.Count - 1) & ChrW(1)))
                 i = j + 1
             ElseIf ch = "-"c AndAlso i + 1 < sql.Length AndAlso sql(i + 1) = "-"c Then
                 While i < sql.Length AndAlso sql(i) <> vbLf : i += 1 : End While
@@ -59,7 +59,7 @@ Public Module Engine
         For Each part In list
             For Each s In Regex.Split(part, "^\s*GO\s*$", RegexOptions.Multiline Or RegexOptions.IgnoreCase)
                 s = Rewrite(s.Trim())
-                If s <> "" Then outList.Add(Regex.Replace(s, ChrW(1) & "(\d+)" & ChrW(1), Function(m) lits(CInt(m.Groups(1).Value))))
+                If s <> "" Then outList.Add(Regex.Replace(s, ChrW(1) & "(\d+)" & ChrW(1), Function(m) lits(CInt(m.Groups(1).Value))).Replace(ChrW(2), "''"))
             Next
         Next
         Return outList
@@ -67,7 +67,7 @@ Public Module Engine
 
     Private ReadOnly Rules As String(,) = {
         {"\bWITH\s*\(\s*NOLOCK\s*\)", ""},
-        {"\bN(?=" & ChrW(1) & ")", ""},
+        {"\bN(?=[" & ChrW(1) & ChrW(2) & "])", ""},
         {"\bISNULL\s*\(", "IFNULL("},
         {"\bGETDATE\s*\(\s*\)", "strftime('%Y-%m-%d %H:%M:%f','now','localtime')"},
         {"\bYEAR\s*\(([^()]*)\)", "CAST(strftime('%Y',$1) AS INTEGER)"},
@@ -78,9 +78,19 @@ Public Module Engine
         For r = 0 To Rules.GetLength(0) - 1
             s = Regex.Replace(s, Rules(r, 0), Rules(r, 1), RegexOptions.IgnoreCase)
         Next
+        s = EmptyAsZero(s, ChrW(2))
         Dim top = Regex.Match(s, "^(SELECT\s+(DISTINCT\s+)?)TOP\s*\(?\s*(\d+)\s*\)?\s*", RegexOptions.IgnoreCase)
         If top.Success Then s = top.Groups(1).Value & s.Substring(top.Length) & " LIMIT " & top.Groups(3).Value
         Return s.Trim()
+    End Function
+
+    ' SQL Server compares '' (a literal, or a parameter holding it) with a number column as 0: each
+    ' "col = ''" after WHERE matches 0 in a column that holds numbers.
+    Private Function EmptyAsZero(s As String, empty As String) As String
+        Dim w = Regex.Match(s, "\bWHERE\b", RegexOptions.IgnoreCase)
+        If Not w.Success Then Return s
+        Return s.Substring(0, w.Index) & Regex.Replace(s.Substring(w.Index), "([\w.\[\]]+)\s*=\s*" & Regex.Escape(empty) & "(?!\w)",
+                                                       "$1 = CASE WHEN typeof($1) IN ('integer', 'real') THEN 0 ELSE '' END")
     End Function
 
     ' Runs every statement of the batch; stops at the first that fails (its Result carries the error).
@@ -91,6 +101,9 @@ Public Module Engine
             results.Add(res)
             ' SET options (DATEFORMAT, ARITHABORT, NO_BROWSETABLE, NOCOUNT ...) are accepted and ignored.
             If Regex.IsMatch(stmt, "^SET\s", RegexOptions.IgnoreCase) Then Continue For
+            For Each p In If(params, New List(Of KeyValuePair(Of String, Object))).Where(Function(x) TypeOf x.Value Is String AndAlso CStr(x.Value) = "")
+                stmt = EmptyAsZero(stmt, p.Key)
+            Next
             Try
                 Using cmd As New SQLiteCommand(stmt, db)
                     For Each p In If(params, New List(Of KeyValuePair(Of String, Object)))

@@ -15,9 +15,9 @@ Public Class JalviroTestleri
         Return p
     End Function
 
-    ''' <summary>Logo: C001 (e-invoice, profile 2), C002 (none), item M1 in unit set 05 (ADET), invoice F001 already in.</summary>
+    ''' <summary>Logo: C001 (e-invoice, profile 2), C002 (none), item M1 in unit set 05 (ADET), invoice F001 already in, warehouse 3 of division 0.</summary>
     Private Shared Sub LogoHazirla()
-        For Each t In {"LG_001_CLCARD", "LG_001_ITEMS", "LG_001_UNITSETF", "LG_001_UNITSETL", "LG_001_01_INVOICE", "L_LDOCNUM", "L_CAPIDIV", "LG_SLSMAN"}
+        For Each t In {"LG_001_CLCARD", "LG_001_ITEMS", "LG_001_UNITSETF", "LG_001_UNITSETL", "LG_001_01_INVOICE", "L_LDOCNUM", "L_CAPIDIV", "L_CAPIWHOUSE", "LG_SLSMAN"}
             LogoSql("DELETE FROM " & t)
         Next
         LogoSql("INSERT INTO LG_001_CLCARD (CARDTYPE,CODE,DEFINITION_,ACCEPTEINV,PROFILEID) VALUES (1,'C001','BIRINCI',1,2),(1,'C002','IKINCI',0,0)")
@@ -26,6 +26,7 @@ Public Class JalviroTestleri
         LogoSql("INSERT INTO LG_001_ITEMS (ACTIVE,CARDTYPE,CODE,NAME,NAME3,UNITSETREF) SELECT 0,1,'M1','MALZEME 1','',LOGICALREF FROM LG_001_UNITSETF")
         LogoSql("INSERT INTO LG_001_01_INVOICE (TRCODE,FICHENO) VALUES (8,@p0)", "F001")
         LogoSql("INSERT INTO L_CAPIDIV (FIRMNR,NR,NAME) VALUES (1,0,'MERKEZ')")
+        LogoSql("INSERT INTO L_CAPIWHOUSE (FIRMNR,DIVISNR,NR,NAME) VALUES (1,0,3,'DEPO 3')")
     End Sub
 
     ''' <summary>The screen behind a nav link of anaform, opened as a user would with only that group licensed.</summary>
@@ -64,7 +65,7 @@ Public Class JalviroTestleri
         "<KALEMLER><KALEM><URUNKODU>M1</URUNKODU><URUNADI>U</URUNADI><MIKTAR>2</MIKTAR><BIRIM>ADET</BIRIM><BIRIMFIYAT>50</BIRIMFIYAT><ORAN>0</ORAN><KDV>20</KDV><FIYAT>100</FIYAT></KALEM></KALEMLER></FIS>" &
         "<FIS><FISTIPI>S</FISTIPI><FISNO>V2</FISNO><NO>F002</NO><IPTAL>0</IPTAL><TARIH>16.01.2026</TARIH><MUSKODU>C999</MUSKODU><MUSADI>B</MUSADI><TOPLAMBRUT>10</TOPLAMBRUT>" &
         "<KALEMLER><KALEM><URUNKODU>X9</URUNKODU><URUNADI>Y</URUNADI><MIKTAR>1</MIKTAR><BIRIM></BIRIM><BIRIMFIYAT>10</BIRIMFIYAT><ORAN>0</ORAN><KDV>20</KDV><FIYAT>10</FIYAT></KALEM></KALEMLER></FIS>" &
-        "<FIS><FISTIPI>S</FISTIPI><FISNO>V3</FISNO><NO>F003</NO><IPTAL>0</IPTAL><TARIH>17.01.2026</TARIH><MUSKODU>C002</MUSKODU><MUSADI>C</MUSADI><TOPLAMBRUT>300</TOPLAMBRUT>" &
+        "<FIS><FISTIPI>S</FISTIPI><FISNO>V3</FISNO><NO>F003</NO><IPTAL>0</IPTAL><TARIH>17.01.2026</TARIH><MUSKODU>C002</MUSKODU><MUSADI>C</MUSADI><TOPLAMBRUT>300</TOPLAMBRUT><DEPOKODU>3</DEPOKODU>" &
         "<KALEMLER><KALEM><URUNKODU>M1</URUNKODU><URUNADI>U</URUNADI><MIKTAR>3</MIKTAR><BIRIM>ADET</BIRIM><BIRIMFIYAT>100</BIRIMFIYAT><ORAN>0</ORAN><KDV>20</KDV><FIYAT>300</FIYAT>" &
         "<ISKONTOLAR><ISKONTO><ORAN>10</ORAN><TUTAR>30</TUTAR></ISKONTO></ISKONTOLAR></KALEM></KALEMLER></FIS>" &
         "<FIS><FISTIPI>S</FISTIPI><FISNO>V4</FISNO><NO>F004</NO><IPTAL>1</IPTAL><TARIH>17.01.2026</TARIH><MUSKODU>C002</MUSKODU><KALEMLER></KALEMLER></FIS>" &
@@ -77,10 +78,12 @@ Public Class JalviroTestleri
                LogoHazirla()
                Dim ayar = Path.Combine(Klasor, sqlservermodul.Rstfirma & "JalviRoFatSetting")
                File.Delete(ayar)
+               degiskenler.WriteINI("FatSetting", "Ambflag", "1", ayar)
                Dim f = Ac(Of jalvirofatura)("00001000", "Fatura Aktarım")
                Dim hatalar = HataFormu(Of jalvirofaturahalariform)()
                Tikla(f.xmlac, Yaz("jalviro.txt", JalviroDisa))
-               ' Cancelled invoices (IPTAL 1) stay out; without [FatTur] no type is found.
+               ' Cancelled invoices (IPTAL 1) stay out; without [FatTur] no type is found. F003 has no
+               ' division: its warehouse 3 is found under division 0.
                Assert.Equal({"F001", "F002", "F003"}, Sutun(f.GridView1, "NO"))
                Assert.Contains(Mesajlar, Function(m) m.StartsWith("Fatura Türü Bulunamadı"))
                Assert.Equal({"1", "1", ""}, Sutun(f.GridView1, "HATA"))
@@ -105,8 +108,18 @@ Public Class JalviroTestleri
                Assert.Equal("S", degiskenler.ReadINI("FatTur", "8", ayar))
                Assert.Equal({"8", "8", "8"}, Sutun(f.GridView1, "TUR"))
 
-               ' Bul: customer C00 leaves F001 and F003.
+               ' Bul: one date leaves F001; after Temizle, customer C00 leaves F001 and F003.
                Diyalogda(Of jalvirofaturabulform)(Sub(b)
+                                                       b.tarih1.DateTime = #1/15/2026#
+                                                       b.SimpleButton1.PerformClick()
+                                                   End Sub)
+               HataFormu(Of jalvirofaturahalariform)()
+               Tikla(f.BarLargeButtonItem7)
+               Assert.Equal({"F001"}, Sutun(f.GridView1, "NO"))
+               Diyalogda(Of jalvirofaturabulform)(Sub(b)
+                                                       b.tarih1.DateTime = #1/16/2026#
+                                                       b.fattur.SelectedIndex = 0
+                                                       b.SimpleButton2.PerformClick()
                                                        b.tex.Text = "C00"
                                                        b.SimpleButton1.PerformClick()
                                                    End Sub)
@@ -241,7 +254,7 @@ Public Class JalviroTestleri
                Dim tahsilat = Function(cari As String, tutar As String, ack As String, st As String) "<NAKITTAHSILAT><TARIH>15.01.2026</TARIH><TUTAR>" & tutar &
                    "</TUTAR><ACIKLAMA>" & ack & "</ACIKLAMA><CARIKODU>" & cari & "</CARIKODU><MAKBUZNO>M-" & cari & "</MAKBUZNO><STKODU>" & st & "</STKODU></NAKITTAHSILAT>"
                Tikla(f.xmlac, Yaz("tahsilat.xml", "<?xml version=""1.0""?><NAKITTAHSILATLAR>" & tahsilat("C001", "100,5", "TAHSILAT A", "") &
-                   tahsilat("C999", "20", "TAHSILAT B", "") & tahsilat("C002", "30", "TAHSILAT C", "SM1") & "</NAKITTAHSILATLAR>"))
+                   tahsilat("C999", "20", "TAHSILAT B", "").Replace("15.01", "16.01") & tahsilat("C002", "30", "TAHSILAT C", "SM1") & "</NAKITTAHSILATLAR>"))
                Assert.Equal({"SOLRETOR000000000006", "SOLRETOR000000000007", "SOLRETOR000000000008"}, Sutun(f.GridView1, "FISNO"))
                Assert.Equal({"", "1", ""}, Sutun(f.GridView1, "HATA"))
                Assert.Contains("C999 Kodlu Cari Bulunamadı", hatalar.Single())
@@ -256,7 +269,16 @@ Public Class JalviroTestleri
                Assert.True(jalvirocarifisparametretamam)
                Assert.Equal("K01", degiskenler.ReadINI("CarifisSetting", "KasaKod", ayar))
 
+               ' Bul by one date, then by text.
                Diyalogda(Of jalvirocarifisbulform)(Sub(b)
+                                                      b.tarih1.Text = "16.01.2026"
+                                                      b.SimpleButton1.PerformClick()
+                                                  End Sub)
+               HataFormu(Of jalvirocarifishatalariform)()
+               Tikla(f.BarLargeButtonItem7)
+               Assert.Equal({"SOLRETOR000000000007"}, Sutun(f.GridView1, "FISNO"))
+               Diyalogda(Of jalvirocarifisbulform)(Sub(b)
+                                                      b.tarih1.Text = ""
                                                       b.tex.Text = "TAHSILAT C"
                                                       b.SimpleButton1.PerformClick()
                                                   End Sub)

@@ -14,11 +14,18 @@ Public Class KabukTestleri
                Assert.Equal("JALLEREN 2.0", f.Text)
                Assert.True(Directory.Exists(Path.Combine(Klasor, "liste")))
                Assert.Same(f, f.XtraTabbedMdiManager1.MdiParent)
-               DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName = "Office 2019 Colorful"
+               ' "Program Tema": the second theme picked and applied, its item marked.
+               DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName = "Black"
+               Diyalogda(Of temalar)(Sub(t)
+                                         t.l1.SelectedIndex = 1
+                                         t.SimpleButton1.PerformClick()
+                                         Assert.Equal(0, t.l1.Items.Item(1).ImageIndex)
+                                     End Sub)
+               f.BarButtonItem25.PerformClick()
                f.Close()
                Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(Klasor, "data.dbs"))
                    c.Open()
-                   Assert.Equal("Office 2019 Colorful", New System.Data.SQLite.SQLiteCommand("select tema from tema", c).ExecuteScalar())
+                   Assert.Equal("Office 2013", New System.Data.SQLite.SQLiteCommand("select tema from tema", c).ExecuteScalar())
                End Using
            End Sub)
     End Sub
