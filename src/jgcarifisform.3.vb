@@ -355,9 +355,9 @@ Partial Public Class jgcarifisform
                 Exit Sub
             End If
             Dim bulkar() As DataRow = carifissatirdata.Select("BOStatusvalue = '1' AND SourceSlipRefvalue='" & konrtoledilendata.Rows(i)("REF") & "'")
+            konrtoledilendata.Rows(i)("HATA") = ""
             For Each satirrow As DataRow In bulkar
                 satirrow("HATA") = ""
-                konrtoledilendata.Rows(i)("HATA") = ""
                 Try
                     sqlservermodul.cmd.Connection = sqlservermodul.con
                     ' Cards of type 22 are excluded, so such a code counts as not found.

@@ -131,10 +131,10 @@ Partial Public Class jgfaturaaktarimform
                         konrtoledilendata.Rows(j)("ODPLN") = rs("CODE").ToString
 
                     Else
-                        ' Cleared so an unmatched plan code is not carried into the import.
-                        konrtoledilendata.Rows(j)("ODPLN") = ""
                         konrtoledilendata.Rows(j)("HATA") = "1"
                         Hatakaydet(False, Hatayeri.ODMPLANHATA, "<1>" & konrtoledilendata.Rows(j)("ODPLN") & "<1>" & konrtoledilendata.Rows(j)("ODPLN") & " Kodlu Ödeme Planı Bulunamadı" & "<1>" & konrtoledilendata.Rows(j)("ID"))
+                        ' Cleared so an unmatched plan code is not carried into the import.
+                        konrtoledilendata.Rows(j)("ODPLN") = ""
                     End If
                     rs.Close()
                 Catch
@@ -158,9 +158,9 @@ Partial Public Class jgfaturaaktarimform
                         konrtoledilendata.Rows(j)("TICISLGRP") = rs("GCODE").ToString
 
                     Else
-                        konrtoledilendata.Rows(j)("TICISLGRP") = ""
                         konrtoledilendata.Rows(j)("HATA") = "1"
                         Hatakaydet(False, Hatayeri.TICISLGRPHATA, "<1>" & konrtoledilendata.Rows(j)("TICISLGRP") & "<1>" & konrtoledilendata.Rows(j)("TICISLGRP") & " Kodlu Ticari İslem Grubu Bulunamadı" & "<1>" & konrtoledilendata.Rows(j)("ID"))
+                        konrtoledilendata.Rows(j)("TICISLGRP") = ""
                     End If
                     rs.Close()
                 Catch
@@ -184,10 +184,10 @@ Partial Public Class jgfaturaaktarimform
                         konrtoledilendata.Rows(j)("SATICI") = rs("CODE").ToString
 
                     Else
-                        konrtoledilendata.Rows(j)("SATICI") = ""
                         konrtoledilendata.Rows(j)("HATA") = "1"
                         konrtoledilendata.Rows(j)("HATA") = "1"
                         Hatakaydet(False, Hatayeri.SATELHATA, "<1>" & konrtoledilendata.Rows(j)("SATICI") & "<1>" & konrtoledilendata.Rows(j)("SATICI") & " Kodlu Satış Elemanı Bulunamadı" & "<1>" & konrtoledilendata.Rows(j)("ID"))
+                        konrtoledilendata.Rows(j)("SATICI") = ""
                     End If
                     rs.Close()
                 Catch

@@ -377,9 +377,9 @@ Partial Public Class jgkasafisform
                 Dim filterrule As String = "BOStatusvalue = '1' AND SlipRefvalue='" & Trim(konrtoledilendata.Rows(sayi).Item("REF").ToString) & "'"
 
                 Dim genelrows As DataRow() = kasafissatirdata.Select(filterrule)
+                konrtoledilendata.Rows(sayi)("HATA") = ""
                 For Each genelrow As DataRow In genelrows
                     genelrow("HATA") = ""
-                    konrtoledilendata.Rows(sayi)("HATA") = ""
 
                     'hatalarda Kontrol Başlıyor
                     'cari kontrol

@@ -285,6 +285,7 @@ Partial Public Class jgstokaktarimform
 
             End Try
         Catch
+            progresKapat()
             ' Clearing the path makes both refresh buttons refuse to run until a new file is
             ' chosen.
             stokxmlyolu = ""
@@ -348,6 +349,7 @@ Partial Public Class jgstokaktarimform
         Catch
             stokxmlyolu = ""
             GridControl1.DataSource = Nothing
+            progresKapat()
             XtraMessageBox.Show("Xml Yükleme Hatası." & vbCrLf & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub

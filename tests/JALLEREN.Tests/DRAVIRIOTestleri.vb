@@ -55,7 +55,7 @@ Public Class DRAVIRIOTestleri
         Return yol
     End Function
 
-    ''' <summary>Logo tables emptied and the settings of a user who saved DRAVIRIOAyarlar and opened StokAyarlar once.</summary>
+    ''' <summary>Logo tables emptied, the settings of a user who saved DRAVIRIOAyarlar, and isisbssstok as it ships.</summary>
     Private Shared Sub Hazirla()
         Baglan()
         For Each t In {"CLCARD", "ITEMS", "SRVCARD"}
@@ -66,10 +66,7 @@ Public Class DRAVIRIOTestleri
                        "ISCILIK_INDIRIMI=IND1", "PARCA_INDIRIMI=IND2", "KAMPANYA_INDIRIMI=IND3", "ADDTAX=OTV1"}
             DRAVIRIOAyarlar.Write(a.Split("="c)(0), a.Split("="c)(1))
         Next
-        File.Delete(StokAyarlar.DbName)
-        Using f As New StokAyarlar
-            f.Show()
-        End Using
+        File.Copy(Path.Combine(Klasor, "yeni", StokAyarlar.DbName), StokAyarlar.DbName, True)
     End Sub
 
     Private Shared Function Ekran(Of T As Form)(baslik As String) As T
@@ -296,6 +293,8 @@ Public Class DRAVIRIOTestleri
                Dim f As New StokAyarlar
                f.Show()
                Bekle()
+               ' The shipped file opens as it is, without the damaged-file warning.
+               Assert.DoesNotContain(Mesajlar, Function(m) m.StartsWith("Bilgiler okunamadı"))
                Dim dgv = f.hizmetler.Controls.OfType(Of DataGridView).Single()
                Dim yaz = Sub(satir As Integer, kolon As String, deger As String)
                              dgv.CurrentCell = dgv(dgv.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.DataPropertyName = kolon).Index, satir)

@@ -76,13 +76,15 @@ Public Class JguarFaturaTestleri
         LogoSql("INSERT INTO LG_001_SPECODES (CODETYPE,SPECODETYPE,SPECODE,DEFINITION_) VALUES (1,0,'OZ1','ÖZEL 1'),(2,0,'YT1','YETKİ 1')")
     End Sub
 
-    ' F001 already in Logo, F002 with an unknown account, F003 clean (item, service, unit lines), F004 with bad item/unit set/unit.
+    ' F001 already in Logo, F002 with an unknown account, F003 clean (item, service, unit lines), F004 with bad item/unit set/unit,
+    ' payment plan, trading group and salesman.
     Shared Function FaturaDosyasi(Optional tur As String = "8") As String
         Return Dosyaya("fatura" & tur & ".xml", "<?xml version=""1.0"" encoding=""utf-8""?><LOBOInvoices>" &
             Fatura("R1", tur, "120.01", "F001", Satir("R1", "0", "M1", "05", "ADET")) &
             Fatura("R2", tur, "999", "F002", Satir("R2", "0", "M1", "05", "ADET")) &
             Fatura("R3", tur, "120.01", "F003", Satir("R3", "0", "M1", "05", "ADET", "12,5") & Satir("R3", "4", "H1", "05", "ADET")) &
-            Fatura("R4", tur, "120.02", "F004", Satir("R4", "0", "YOK", "99", "ADET") & Satir("R4", "3", "D1", "", "") & Satir("R4", "0", "M1", "05", "KOLI")) &
+            Fatura("R4", tur, "120.02", "F004", Satir("R4", "0", "YOK", "99", "ADET") & Satir("R4", "3", "D1", "", "") & Satir("R4", "0", "M1", "05", "KOLI")).Replace(
+                "<PayPlanRef Code=""""/><TradingGrpCode value=""""/><SalePersonRef Code=""""/>", "<PayPlanRef Code=""PP99""/><TradingGrpCode value=""TG9""/><SalePersonRef Code=""SP9""/>") &
             "</LOBOInvoices>")
     End Function
 
@@ -160,6 +162,7 @@ Public Class JguarFaturaTestleri
                                  p.RadioGroup1.EditValue = "1" : p.RadioGroup2.EditValue = "2" : p.RadioGroup3.EditValue = "2"
                                  p.isyr.SelectedIndex = 2
                                  p.ambar.SelectedIndex = 2
+                                 p.odmpln.Checked = True : p.tcrislm.Checked = True : p.satel.Checked = True
                                  p.fozkod.PerformButtonClick()
                                  p.fyetkod.PerformButtonClick()
                                  p.SimpleButton1.PerformClick()
@@ -173,6 +176,10 @@ Public Class JguarFaturaTestleri
                Dim ini = Path.Combine(Klasor, sqlservermodul.Rstfirma & "FatSetting")
                Assert.Equal({"245", "OZ1", "YT1", "001,ŞUBE", "002, DEPO 2"}, {"PostFlag", "Ozkod", "Yetkod", "Isyeri", "Ambar"}.Select(Function(k) degiskenler.ReadINI("FatSetting", k, ini)))
                Assert.Equal(4, f.GridView1.RowCount)
+               ' F004's unknown payment plan, trading group and salesman are reported with their codes.
+               Assert.Contains("PP99 Kodlu Ödeme Planı Bulunamadı", String.Join("|", degiskenler.ODMPLANHATALIST))
+               Assert.Contains("TG9 Kodlu Ticari İslem Grubu Bulunamadı", String.Join("|", degiskenler.TICISLGRPHATALIST))
+               Assert.Contains("SP9 Kodlu Satış Elemanı Bulunamadı", String.Join("|", degiskenler.SATELHATALIST))
                f.GridView1.SetRowCellValue(2, "SEC", "1")
                Dim cikti = Yeni("secenekli.xml")
                Tikla(f.xmlkaydetbuton, cikti)

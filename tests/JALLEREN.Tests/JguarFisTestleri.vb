@@ -17,7 +17,7 @@ Public Class JguarFisTestleri
     Public Sub CariFisXmlAcSeceneklerBulKaydet()
         LogoKur()
         Dim dosya = Dosyaya("carifis.xml", "<?xml version=""1.0""?><Vouchers>" & Fis("11", "3", "CF1", FisSatir("11", "120.01", "0", "50")) &
-                            Fis("12", "3", "CF2", FisSatir("12", "999", "1", "20")) & Fis("13", "70", "CF3", FisSatir("13", "120.02", "1", "75,5", "100")) & "</Vouchers>")
+                            Fis("12", "3", "CF2", FisSatir("12", "999", "1", "20") & FisSatir("12", "120.01", "1", "20")) & Fis("13", "70", "CF3", FisSatir("13", "120.02", "1", "75,5", "100")) & "</Vouchers>")
         UI(Sub()
                Baglan() : File.Delete(Path.Combine(Klasor, sqlservermodul.Rstfirma & "CarifisSetting"))
                Dim bul As String = ""
@@ -74,7 +74,9 @@ Public Class JguarFisTestleri
     <Fact>
     Public Sub KasaFisXmlAcSeceneklerBulKaydet()
         LogoKur()
-        Dim dosya = Dosyaya("kasa.xml", "<?xml version=""1.0""?><Slips>" & KasaFis("21", "KF1", "K1", "120.01", "11", "40") & KasaFis("22", "KF2", "K1", "999", "12", "15") &
+        ' KF2's first line has an unknown account, its second is clean.
+        Dim temiz = Text.RegularExpressions.Regex.Match(KasaFis("22", "KF2", "K1", "120.01", "12", "15"), "<FIBOSafeDepositTrans>.*</lines>").Value
+        Dim dosya = Dosyaya("kasa.xml", "<?xml version=""1.0""?><Slips>" & KasaFis("21", "KF1", "K1", "120.01", "11", "40") & KasaFis("22", "KF2", "K1", "999", "12", "15").Replace("</lines>", temiz) &
                             KasaFis("23", "KF3", "K9", "120.02", "12", "25,5") & "</Slips>")
         UI(Sub()
                Baglan() : File.Delete(Path.Combine(Klasor, sqlservermodul.Rstfirma & "KasafisSetting"))

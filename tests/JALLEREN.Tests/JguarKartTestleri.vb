@@ -109,6 +109,10 @@ Public Class JguarKartTestleri
                Assert.Contains("M3", File.ReadAllText(liste))
                Tikla(f.BarLargeButtonItem9)
                Assert.Equal("Print preview is not available in this build.", Mesajlar.Last())
+               ' A malformed file is reported and the progress window closes.
+               Tikla(f.xmlac, Dosyaya("bozuk.xml", "<Items><MMBOItemExchange>"))
+               Assert.StartsWith("Xml Okuma Hatası.", Mesajlar.Last())
+               Assert.False(Application.OpenForms.OfType(Of progresformu).Any())
            End Sub)
     End Sub
 End Class
