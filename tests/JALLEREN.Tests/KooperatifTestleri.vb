@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Xml.Linq
 Imports JALLEREN.My
 
@@ -17,24 +16,9 @@ Public Class KooperatifTestleri
         Return Application.OpenForms.OfType(Of PELRELIXMustahsilMakbuzu)().Single()
     End Function
 
-    ''' <summary>The sheet as Jet gives it: 20 text columns, six title rows, then one producer a row.</summary>
-    Private Shared Function Sayfa(ParamArray ureticiler As String()()) As DataTable
-        Dim t As New DataTable
-        For i = 1 To 20
-            t.Columns.Add("F" & i)
-        Next
-        For i = 0 To 5
-            t.Rows.Add("SÜT TEŞVİK LİSTESİ " & i)
-        Next
-        For Each u In ureticiler
-            Dim r = t.NewRow()
-            ' u: ad, TC, miktar, fiyat, brüt, yem kesintisi, diğer kesinti
-            r(0) = "1" : r(3) = "X" : r(4) = u(0) : r(6) = u(1) : r(7) = "ÖRNEK KOOP." : r(9) = "MERKEZ" : r(12) = "12"
-            r(14) = u(2) : r(15) = u(3) : r(17) = u(4) : r(18) = u(5) : r(19) = u(6)
-            t.Rows.Add(r)
-        Next
-        t.Rows.Add("", "", "", "", "TOPLAM")
-        Return t
+    ''' <summary>A workbook kept with the tests (Veri\), beside the runner.</summary>
+    Private Shared Function Kitap(ad As String) As String
+        Return Path.Combine(Klasor, "Veri", ad)
     End Function
 
     Private Shared Sub CarileriKur()
@@ -44,18 +28,31 @@ Public Class KooperatifTestleri
     End Sub
 
     <Fact>
-    Public Sub EkranAcilirExcelAcJetYoklugunuGosterir()
-        Dim xls = Path.Combine(Path.GetTempPath(), "sutTesvik_test.xls")
-        File.WriteAllBytes(xls, New Byte() {&HD0, &HCF, &H11, &HE0})
+    Public Sub ExcelAcUreticileriCariyleListelerXmlKaydeder()
+        CarileriKur()
+        Dim xml = Path.Combine(Path.GetTempPath(), "mustahsil_" & Guid.NewGuid().ToString("N") & ".xml")
         UI(Sub()
                Dim f = EkraniAc()
                Assert.Equal("  MÜSTAHSİL MAKBUZU AKTARIMI  ", f.Text)
-               DosyaYolu = xls
+               DosyaYolu = Kitap("sutTesvik.xls")
                f.BarLargeButtonItem1.PerformClick()
-               ' Jet OLE DB is Windows only: Mono's OleDb error reaches the screen's own Catch.
-               Assert.Equal({"OleDb is not implemented."}, Mesajlar)
-               Assert.Null(f.GridControl1.DataSource)
+               Assert.Equal({"1 adet Cari Kodu olmayan satır bulunmaktadır." & Environment.NewLine & "Bu satırlar aktarılamayacaktır."}, Mesajlar)
+               Dim g = f.GridView1
+               Assert.Equal({"AYŞE KAYA|320.KB.001", "VELİ ŞEN|", "ALİ DEMİR|320.KB.002"}, Enumerable.Range(0, g.DataRowCount).Select(Function(i) g.GetRowCellValue(i, "AdSoyad") & "|" & g.GetRowCellValue(i, "ARP_CODE")))
+
+               ' A workbook without the sutTesvik sheet: the screen's message, and the list stays.
+               Mesajlar.Clear()
+               DosyaYolu = Kitap("Sayfa1.xls")
+               f.BarLargeButtonItem1.PerformClick()
+               Assert.Contains("sutTesvik", Assert.Single(Mesajlar))
+               Assert.Equal(3, g.DataRowCount)
+
+               Mesajlar.Clear()
+               DosyaYolu = xml
+               f.BarLargeButtonItem3.PerformClick()
+               Assert.Equal({"Dosya kaydedildi."}, Mesajlar)
            End Sub)
+        Assert.Equal({"320.KB.001", "320.KB.002"}, XDocument.Load(xml).Root.Elements("INVOICE").Select(Function(e) e.Element("ARP_CODE").Value))
     End Sub
 
     <Fact>
@@ -76,16 +73,11 @@ Public Class KooperatifTestleri
                Assert.Equal("0,5", OBVAVOSettings.SSDF)
                Mesajlar.Clear()
 
-               ' What "Excel Aç" does once Jet has filled the table.
-               Dim okuyucu As New XLSReader(Sayfa({"AYŞE KAYA", "11111111110", "1,250.5", "10.40", "12,000.00", "1,200.00", "null"},
-                                                  {"VELİ ŞEN", "99999999990", "100", "10", "1000", "", ""},
-                                                  {"ALİ DEMİR", "22222222220", "800", "10.5", "8400", "420", "84"}))
-               GetType(PELRELIXMustahsilMakbuzu).GetField("_reader", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, okuyucu)
-               f.GridControl1.DataSource = okuyucu.GetDataTable()
-               Assert.Equal(1, okuyucu.NotAllowedRowsCount)
+               DosyaYolu = Kitap("sutTesvik.xls")
+               f.BarLargeButtonItem1.PerformClick()
+               Mesajlar.Clear()
                Dim g = f.GridView1
                Assert.Equal(3, g.DataRowCount)
-               Assert.Equal({"320.KB.001", "", "320.KB.002"}, Enumerable.Range(0, 3).Select(Function(i) CStr(g.GetRowCellValue(i, "ARP_CODE"))))
                Assert.Equal("1|AYŞE KAYA|11111111110|ÖRNEK KOOP.|MERKEZ|12|1250,5|10,4|12000|1200|0|AYŞE KAYA",
                             String.Join("|", {"Sira", "AdSoyad", "TCNo", "Firma", "ToplamaMerkezi", "KuruMadde", "Miktar", "BirimFiyat", "BrutTutar", "YemKesin", "DigerKesin", "ARP_DEF"}.Select(Function(n) g.GetRowCellValue(0, n))))
                Assert.Equal({True, False, True}, Enumerable.Range(0, 3).Select(Function(i) CBool(g.GetRowCellValue(i, "Aktar"))))
