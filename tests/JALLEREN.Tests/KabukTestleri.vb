@@ -31,6 +31,54 @@ Public Class KabukTestleri
     End Sub
 
     <Fact>
+    Public Sub GorusVeOneriPostaylaGonderilir()
+        Directory.CreateDirectory(SmtpKlasoru)
+        Dim onceki = Directory.GetFiles(SmtpKlasoru, "*.eml")
+        UI(Sub()
+               Baglan()
+               Dim f = MyProject.Forms.anaform
+               f.Show()
+               Bekle()
+               Diyalogda(Of oneriform)(Sub(o)
+                                           o.SimpleButton1.PerformClick()
+                                           Assert.Equal({"Konu Boş Bırakılamaz."}, Mesajlar)
+                                           o.TextEdit1.Text = "Kur farkı"
+                                           o.MemoEdit1.Text = "Döviz çeki İŞĞÜ kurla gelsin."
+                                           Mesajlar.Clear()
+                                           o.SimpleButton1.PerformClick()
+                                           Assert.Equal({"Gönderim Tamamlandı." & vbNewLine & "Görüş Ve Önerileriniz En Kısa Zamanda Değerlendirilecektir. Teşekkür Ederiz."}, Mesajlar)
+                                           Assert.False(o.Visible)
+                                       End Sub)
+               f.BarButtonItem26.PerformClick()
+           End Sub)
+        ' The message the stand-in took: both recipients, the fixed subject, the subject and description as body.
+        Dim eml = File.ReadAllText(Assert.Single(Directory.GetFiles(SmtpKlasoru, "*.eml").Except(onceki)))
+        Dim baslik = eml.Substring(0, eml.IndexOf(vbCrLf & vbCrLf))
+        Assert.Contains("To: destek@vendor.example, gelistirici@vendor.example" & vbCrLf, baslik)
+        Dim konu = Text.RegularExpressions.Regex.Match(baslik, "Subject: =\?utf-8\?([BQ])\?(.*)\?=", Text.RegularExpressions.RegexOptions.IgnoreCase)
+        Assert.Equal("GÖRÜŞ/ÖNERİ(SOLRETOR LOGO AKTARIM)", MimeCoz(konu.Groups(2).Value, konu.Groups(1).Value.ToUpper()))
+        Dim kodlama = Text.RegularExpressions.Regex.Match(baslik, "Content-Transfer-Encoding: (\S+)").Groups(1).Value
+        Assert.Equal("Kur farkı" & vbCrLf & vbCrLf & "Döviz çeki İŞĞÜ kurla gelsin.", MimeCoz(eml.Substring(baslik.Length + 4).Trim(), kodlama))
+    End Sub
+
+    ''' <summary>UTF-8 text from base64 ("B"), or from quoted-printable and an encoded word's "Q".</summary>
+    Private Shared Function MimeCoz(metin As String, kodlama As String) As String
+        If kodlama.StartsWith("B", StringComparison.OrdinalIgnoreCase) Then Return Text.Encoding.UTF8.GetString(Convert.FromBase64String(metin))
+        Dim bayt As New List(Of Byte)
+        Dim i = 0
+        While i < metin.Length
+            If metin(i) = "="c AndAlso metin.Substring(i + 1).StartsWith(vbCrLf) Then
+                i += 3
+            ElseIf metin(i) = "="c Then
+                bayt.Add(Convert.ToByte(metin.Substring(i + 1, 2), 16)) : i += 3
+            Else
+                bayt.Add(CByte(AscW(If(metin(i) = "_"c AndAlso kodlama = "Q", " "c, metin(i))))) : i += 1
+            End If
+        End While
+        Return Text.Encoding.UTF8.GetString(bayt.ToArray())
+    End Function
+
+    <Fact>
     Public Sub YalnizLisansliModulGruplariGorunur()
         UI(Sub()
                Baglan()

@@ -152,6 +152,13 @@ Public Module Ortam
         End Get
     End Property
 
+    ''' <summary>The SMTP stand-in's --data folder: JALLEREN_SMTPDATA (the temp folder's smtp if unset).</summary>
+    Public ReadOnly Property SmtpKlasoru As String
+        Get
+            Return If(Environment.GetEnvironmentVariable("JALLEREN_SMTPDATA"), Path.Combine(Path.GetTempPath(), "smtp"))
+        End Get
+    End Property
+
     Public ReadOnly Property LogoBaglanti As String
         Get
             Return "Server=" & Sunucu & ";Database=LOGO;User ID=sa;Password=standin"
