@@ -50,10 +50,7 @@ Module Program
                     Select Case komut
                         Case "EHLO"
                             Yaz(akim, "250-127.0.0.1" & If(tls, "", vbCrLf & "250-STARTTLS") & vbCrLf & "250 AUTH LOGIN PLAIN")
-                        Case "HELO", "NOOP"
-                            Yaz(akim, "250 OK")
                         Case "STARTTLS"
-                            If tls Then Yaz(akim, "503 TLS already active") : Continue Do
                             Yaz(akim, "220 Ready to start TLS")
                             Dim ssl As New SslStream(akim, False)
                             ssl.AuthenticateAsServer(sertifika, False, SslProtocols.Tls Or SslProtocols.Tls11 Or SslProtocols.Tls12, False)
@@ -77,9 +74,6 @@ Module Program
                             Console.WriteLine("message from {0} to {1}: {2}", gonderen, String.Join(", ", alicilar), dosya)
                             gonderen = Nothing : alicilar.Clear()
                             Yaz(akim, "250 OK queued as " & Path.GetFileName(dosya))
-                        Case "RSET"
-                            gonderen = Nothing : alicilar.Clear()
-                            Yaz(akim, "250 OK")
                         Case "QUIT"
                             Yaz(akim, "221 Bye")
                             Return
