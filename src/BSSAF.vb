@@ -30,10 +30,13 @@ Public Class BSSAF
         logoinvoice.TOTAL_NET = CDbl(element.Element("_-FO_-EF_LEGALMONETARYTOT").Element("PAYABLEAMOUNT").Value.Replace(".", ","))
 
         Dim kdv As Double = CDbl(element.Element("_-FO_-EF_TAXTOTAL").Element("TAXAMOUNT").Value.Replace(".", ","))
-        Dim otv As Double = CDbl(element.Element("_-FO_-EF_TAXTOTAL").Elements("_-FO_-EF_TAXSUBTOTAL")(0).Element("TAXAMOUNT").Value.Replace(".", ","))
-        Dim otvPercent As Double = CDbl(element.Element("_-FO_-EF_TAXTOTAL").Elements("_-FO_-EF_TAXSUBTOTAL")(0).Element("PERCENT").Value.Replace(".", ","))
-        Dim ozel As Double = CDbl(element.Element("_-FO_-EF_TAXTOTAL").Elements("_-FO_-EF_TAXSUBTOTAL")(1).Element("TAXAMOUNT").Value.Replace(".", ","))
-        Dim ozelPercent As Double = CDbl(element.Element("_-FO_-EF_TAXTOTAL").Elements("_-FO_-EF_TAXSUBTOTAL")(1).Element("PERCENT").Value.Replace(".", ","))
+        Try
+            Dim otv As Double = CDbl(element.Element("_-FO_-EF_TAXTOTAL").Elements("_-FO_-EF_TAXSUBTOTAL")(0).Element("TAXAMOUNT").Value.Replace(".", ","))
+            Dim otvPercent As Double = CDbl(element.Element("_-FO_-EF_TAXTOTAL").Elements("_-FO_-EF_TAXSUBTOTAL")(0).Element("PERCENT").Value.Replace(".", ","))
+            Dim ozel As Double = CDbl(element.Element("_-FO_-EF_TAXTOTAL").Elements("_-FO_-EF_TAXSUBTOTAL")(1).Element("TAXAMOUNT").Value.Replace(".", ","))
+            Dim ozelPercent As Double = CDbl(element.Element("_-FO_-EF_TAXTOTAL").Elements("_-FO_-EF_TAXSUBTOTAL")(1).Element("PERCENT").Value.Replace(".", ","))
+        Catch ex As Exception
+        End Try
 
         Dim transaction As New TRANSACTION()
         transaction.TYPE = TransactionType.HIZMET
@@ -53,7 +56,7 @@ Public Class BSSAF
         ' Failures here are swallowed, so a record without an OTV subtotal still converts with
         ' no additional tax.
         Try
-            transaction.ADD_TAX_RATE = CDbl(element.Element("_-FO_-EF_TAXTOTAL").Elements("_-FO_-EF_TAXSUBTOTAL").Where(Function(x) x.Element("TAXCATEGORYCODE").Value.Contains("OTV")).First().Element("TAXAMOUNT").Value.Replace(".", ","))
+            transaction.ADD_TAX_RATE = CDbl(element.Element("_-FO_-EF_TAXTOTAL").Elements("_-FO_-EF_TAXSUBTOTAL").Where(Function(x) x.Element("TAXCATEGORYCODE").Value.Contains("OTV")).First().Element("PERCENT").Value.Replace(".", ","))
             transaction.ADD_TAX_AMOUNT = CDbl(element.Element("_-FO_-EF_TAXTOTAL").Elements("_-FO_-EF_TAXSUBTOTAL").Where(Function(x) x.Element("TAXCATEGORYCODE").Value.Contains("OTV")).First().Element("TAXAMOUNT").Value.Replace(".", ","))
             transaction.ADD_TAX_AMNT_IS_UPD = True
             transaction.ADD_TAX_EFFECT_KDV = True
