@@ -947,7 +947,7 @@ Partial Class DRAVIRIOForm
         Me.LineTOTAL_NET.Caption = "NET TUTAR"
         Me.LineTOTAL_NET.ColumnEdit = Me.RepositoryItemTextEdit2
         Me.LineTOTAL_NET.FieldName = "TOTAL_NET"
-        Me.LineTOTAL_NET.MaxWidth = 5
+        Me.LineTOTAL_NET.MaxWidth = 75
         Me.LineTOTAL_NET.MinWidth = 75
         Me.LineTOTAL_NET.Name = "LineTOTAL_NET"
         Me.LineTOTAL_NET.OptionsColumn.AllowEdit = False
