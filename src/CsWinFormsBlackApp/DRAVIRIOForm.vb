@@ -12,6 +12,9 @@ Public Class DRAVIRIOForm
     ''' </summary>
     Dim reader As SOLRETORXmlReader
 
+    Private italicHeaderFont As Font
+    Private italicLineFont As Font
+
     Private Sub BarLargeButtonItem1_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarLargeButtonItem1.ItemClick
 
         Dim openss As New System.Windows.Forms.OpenFileDialog()
@@ -30,6 +33,9 @@ Public Class DRAVIRIOForm
             If Not GridView1.RowCount.Equals(0) Then
 
                 Dim selectedIndex As Integer = GridView1.GetSelectedRows(0)
+                If selectedIndex < 0 Then
+                    selectedIndex = GridView1.GetDataRowHandleByGroupRowHandle(selectedIndex)
+                End If
                 Dim docId As Integer = GridView1.GetDataRow(selectedIndex).Item("Id")
 
                 GridControl2.DataSource = reader.GetLinesDataTable(docId)
@@ -177,7 +183,10 @@ Public Class DRAVIRIOForm
         If THISROW <> "VAR" Then
 
             e.Appearance.ForeColor = Color.Red
-            e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Italic)
+            If italicHeaderFont Is Nothing Then
+                italicHeaderFont = New Font(e.Appearance.Font, FontStyle.Italic)
+            End If
+            e.Appearance.Font = italicHeaderFont
 
         End If
 
@@ -191,7 +200,10 @@ Public Class DRAVIRIOForm
         If THISROW = False Then
 
             e.Appearance.ForeColor = Color.Red
-            e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Italic)
+            If italicLineFont Is Nothing Then
+                italicLineFont = New Font(e.Appearance.Font, FontStyle.Italic)
+            End If
+            e.Appearance.Font = italicLineFont
 
         End If
 

@@ -575,6 +575,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub ExpandAllGroups()
         End Sub
 
+        ''' <summary>Rows stay flat, so there are no group rows: a data row's handle comes back as it is.</summary>
+        Public Function GetDataRowHandleByGroupRowHandle(groupRowHandle As Integer) As Integer
+            Return groupRowHandle
+        End Function
+
         ' ---- layout and exports ----
 
         Public Sub SaveLayoutToXml(path As String, Optional options As Object = Nothing)
