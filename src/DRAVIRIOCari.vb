@@ -123,7 +123,7 @@ Public Class DRAVIRIOCari
                 manager.SaveAsXML(saveFileDialog.FileName)
                 XtraMessageBox.Show("Kayıt işlemi tamamlandı.", "Bilgi", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As Exception
-
+                XtraMessageBox.Show(ex.Message, "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
 
@@ -136,7 +136,7 @@ Public Class DRAVIRIOCari
 
         rowCount = GridView1.DataRowCount
 
-        For rowIndex As Integer = 0 To rowCount
+        For rowIndex As Integer = 0 To rowCount - 1
 
             If GridView1.GetRowCellValue(rowIndex, "SELECTED") Then
                 Continue For
@@ -152,7 +152,7 @@ Public Class DRAVIRIOCari
 
         rowCount = GridView1.DataRowCount
 
-        For rowIndex As Integer = 0 To rowCount
+        For rowIndex As Integer = 0 To rowCount - 1
 
             If Not GridView1.GetRowCellValue(rowIndex, "SELECTED") Then
                 Continue For
