@@ -94,7 +94,7 @@ Public Class DRAVIRIOHizmetMalzeme
                         vinNoValue = SOLRETORHelper.ClearWhiteSpaces(vinNoValue, bosluktemziadet)
                     End If
 
-                    If malzemeleri.KontrolEt(vinNoValue) = True Then Continue For
+                    If hizmetleri.KontrolEt(vinNoValue) = True Then Continue For
 
                     newRow("Selected") = True
                     newRow("CODE") = vinNoValue
@@ -173,7 +173,7 @@ Public Class DRAVIRIOHizmetMalzeme
 
                         newRow("Selected") = True
                         newRow("CODE") = If(bosluktemizlepasifmi, SOLRETORHelper.ClearWhiteSpaces(aracVinNo.Value, bosluktemziadet), aracVinNo.Value)
-                        newRow("CODE_NAME") = aracVinNo.Descendants("NANME")(0).Value
+                        newRow("CODE_NAME") = row.Element("NAME").Value
                         newRow("UNIT_BASE") = row.Descendants("INVOICEDQUANTITYUNITCODE")(0).Value
                         newRow("UNIT_CODE") = GetUnitCode(kullanacagimizTable, newRow("UNIT_BASE"))(0)
                         newRow("UNIT") = GetUnitCode(kullanacagimizTable, row.Descendants("INVOICEDQUANTITYUNITCODE")(0).Value)(1)
@@ -301,6 +301,7 @@ Public Class DRAVIRIOHizmetMalzeme
                 Hizmetler(sfd.FileName)
                 XtraMessageBox.Show("Kayıt işlemi tamamlandı.", "Bilgi", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As Exception
+                XtraMessageBox.Show(ex.Message, "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
     End Sub
@@ -322,6 +323,7 @@ Public Class DRAVIRIOHizmetMalzeme
                 Malzemeler(sfd.FileName)
                 XtraMessageBox.Show("Kayıt işlemi tamamlandı.", "Bilgi", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As Exception
+                XtraMessageBox.Show(ex.Message, "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
         End If
