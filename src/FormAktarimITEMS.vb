@@ -72,32 +72,33 @@ Public Class FormAktarimITEMS
 
         Dim emuhaccMngr As New XXX_EMUHACCManager(Genel.Sql)
         emuhaccMngr.Read()
+        Dim alimHesap = If(String.IsNullOrWhiteSpace(malzemeAlimlarHesabi), Nothing, emuhaccMngr.List.FirstOrDefault(Function(y) y.CODE = malzemeAlimlarHesabi))
+        Dim satisHesap = If(String.IsNullOrWhiteSpace(malzemeSatislarHesabi), Nothing, emuhaccMngr.List.FirstOrDefault(Function(y) y.CODE = malzemeSatislarHesabi))
         Dim accRefManager As New XXX_CRDACREFManager(Genel.Sql)
 
         'emuhacctani arasını true işaretli itemoslar için yapmalıyız!
-        Dim accRefliskartlariAlis = malzemeKartlari.Where(Function(x) x.Selected).Select(Function(x)
+        Dim accRefliskartlariAlis = malzemeKartlari.Where(Function(x) x.Selected AndAlso alimHesap IsNot Nothing).Select(Function(x)
                                                           Dim xr As New XXX_CRDACREF
                                                           xr.Selected = True
                                                           xr.TRCODE = 1 'alış irsaliyesi
                                                           xr.TYP = 1
                                                           xr.RECSTATUS = 1
                                                           xr.CARDREF = x.LOGICALREF
-                                                          ' If no account has this code, FirstOrDefault
-                                                          ' returns Nothing and reading LOGICALREF throws. The
-                                                          ' caller catches this and shows an error.
-                                                          xr.ACCOUNTREF = emuhaccMngr.List.FirstOrDefault(Function(y) y.CODE = malzemeAlimlarHesabi).LOGICALREF
+                                                          ' If no account has this code, no link of this
+                                                          ' type is built.
+                                                          xr.ACCOUNTREF = alimHesap.LOGICALREF
                                                           Return xr
                                                       End Function).ToList()
         accRefliskartlariAlis.ForEach(Sub(x) accRefManager.List.Add(x))
 
-        Dim accRefliskartlariSatis = malzemeKartlari.Where(Function(x) x.Selected).Select(Function(x)
+        Dim accRefliskartlariSatis = malzemeKartlari.Where(Function(x) x.Selected AndAlso satisHesap IsNot Nothing).Select(Function(x)
                                                            Dim xr As New XXX_CRDACREF
                                                            xr.Selected = True
                                                            xr.TRCODE = 1 'alış irsaliyesi
                                                            xr.TYP = 3
                                                            xr.RECSTATUS = 1
                                                            xr.CARDREF = x.LOGICALREF
-                                                           xr.ACCOUNTREF = emuhaccMngr.List.FirstOrDefault(Function(y) y.CODE = malzemeSatislarHesabi).LOGICALREF
+                                                           xr.ACCOUNTREF = satisHesap.LOGICALREF
                                                            Return xr
                                                        End Function).ToList()
         accRefliskartlariSatis.ForEach(Sub(x) accRefManager.List.Add(x))
