@@ -17,7 +17,12 @@ Public Class FormTalraRelFautraAktarimi
     Private _clcard As List(Of XXX_CLCARD)
     Private _items As List(Of XXX_ITEMS)
     Private _srvcard As List(Of XXX_SRVCARD)
+    Private _italikFont As Font
 #End Region
+
+    Private Sub FormTalraRelFautraAktarimi_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        If _italikFont IsNot Nothing Then _italikFont.Dispose()
+    End Sub
 
     Private Sub FormTalraRelFautraAktarimi_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -453,7 +458,8 @@ Public Class FormTalraRelFautraAktarimi
         Dim exists As Boolean = GridView1.GetRowCellValue(e.RowHandle, "Exists")
         If Not exists Then
             e.Appearance.ForeColor = Color.Red
-            e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Italic)
+            If _italikFont Is Nothing Then _italikFont = New Font(e.Appearance.Font, FontStyle.Italic)
+            e.Appearance.Font = _italikFont
         End If
     End Sub
 
@@ -461,7 +467,8 @@ Public Class FormTalraRelFautraAktarimi
         Dim exists As Boolean = GridView2.GetRowCellValue(e.RowHandle, "Exists")
         If Not exists Then
             e.Appearance.ForeColor = Color.Red
-            e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Italic)
+            If _italikFont Is Nothing Then _italikFont = New Font(e.Appearance.Font, FontStyle.Italic)
+            e.Appearance.Font = _italikFont
         End If
     End Sub
 
@@ -524,7 +531,7 @@ Public Class FormTalraRelFautraAktarimi
 
     Private Sub TumunuIsaretleKaldirGrup(value As Boolean)
         Dim selectedRow() = GridView1.GetSelectedRows()
-        If selectedRow.Length = 0 Or selectedRow.First < 0 Then Exit Sub
+        If selectedRow.Length = 0 OrElse selectedRow.First < 0 Then Exit Sub
         ' The group is taken from the first selected row's TRCODE, the column the grid groups by.
         Dim trCode As INVOICEType = CType(GridView1.GetRowCellValue(selectedRow(0), "TRCODE"), Int16)
         Dim count = GridView1.DataRowCount
