@@ -37,7 +37,7 @@ Public Class ISKTF
             trans.MASTER_DEF = x.<BUYERSITEMIDENTIFICATION>.Value
             trans.QUANTITY = 1
             trans.UNIT_CODE = "ADET"
-            trans.PRICE = x.Element("_-ISISTR_-EF_TAXTOTAL_LINE").Element("_-ISISTR_-EF_TAXSUBTOTAL_LINE").Element("TAXAMOUNT").Value.Replace(".", ",")
+            trans.PRICE = x.Element("LINEEXTENSIONAMOUNT").Value.Replace(".", ",")
             trans.TOTAL = trans.PRICE
             trans.VAT_RATE = tax
             ' Line VAT and net are computed here, not read from the XML. For example, 100 at a
