@@ -119,7 +119,7 @@ Partial Public Class anaform
             End While
             rs.Close()
         Catch
-            rs.Close()
+            If rs IsNot Nothing Then rs.Close()
             ondalikno = 2
         End Try
     End Sub
