@@ -229,8 +229,10 @@ Public Class arama
             Do While SQLlitereader.Read()
                 aramasec.Text = CStr(SQLlitereader.Item("mtex"))
             Loop
+            SQLlitereader.Close()
             sqlservermodul.SQLliteconnect.Close()
         Catch
+            If SQLlitereader IsNot Nothing Then SQLlitereader.Close()
             sqlservermodul.SQLliteconnect.Close()
         End Try
     End Sub
@@ -244,6 +246,7 @@ Public Class arama
             sqlservermodul.SQLliteconnect.Close()
         Catch
             MsgBox(Err.Description)
+            sqlservermodul.SQLliteconnect.Close()
         End Try
     End Sub
 
