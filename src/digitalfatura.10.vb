@@ -61,10 +61,11 @@ Partial Public Class digitalfatura
             Next
 
         Next
+        Dim xmlWrite As Xml.XmlTextWriter = Nothing
         Try
             ' The output sits next to xmladi with its last four characters dropped. For example,
             ' C:\x\a.xml becomes C:\x\a_CariKartlar.xml.
-            Dim xmlWrite As New Xml.XmlTextWriter(Mid(xmladi, 1, Len(xmladi) - 4) & "_CariKartlar.xml", System.Text.Encoding.Default)
+            xmlWrite = New Xml.XmlTextWriter(Mid(xmladi, 1, Len(xmladi) - 4) & "_CariKartlar.xml", System.Text.Encoding.Default)
             xmlWrite.WriteStartDocument(True)
             xmlWrite.Formatting = Xml.Formatting.Indented
             xmlWrite.Indentation = 2
@@ -79,6 +80,7 @@ Partial Public Class digitalfatura
                 Application.DoEvents()
                 progresValue(i)
                 If yuklemeiptal = True Then
+                    xmlWrite.Close()
                     progresKapat()
                     Exit Sub
                 End If
@@ -127,6 +129,7 @@ Partial Public Class digitalfatura
             xmlWrite.WriteEndDocument()
             xmlWrite.Close()
         Catch
+            If xmlWrite IsNot Nothing Then xmlWrite.Close()
             progresKapat()
             XtraMessageBox.Show("Cari Kartlar Xml Dosyası Oluşturma Hatası" & vbCrLf & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -166,9 +169,10 @@ Partial Public Class digitalfatura
             Next
 
         Next
+        Dim xmlWrite As Xml.XmlTextWriter = Nothing
         Try
             ' For example, C:\x\a.xml becomes C:\x\a_StokKartları.xml.
-            Dim xmlWrite As New Xml.XmlTextWriter(Mid(xmladi, 1, Len(xmladi) - 4) & "_StokKartları.xml", System.Text.Encoding.Default)
+            xmlWrite = New Xml.XmlTextWriter(Mid(xmladi, 1, Len(xmladi) - 4) & "_StokKartları.xml", System.Text.Encoding.Default)
             xmlWrite.WriteStartDocument(True)
             xmlWrite.Formatting = Xml.Formatting.Indented
             xmlWrite.Indentation = 2
@@ -180,6 +184,7 @@ Partial Public Class digitalfatura
                 Application.DoEvents()
                 progresValue(i)
                 If yuklemeiptal = True Then
+                    xmlWrite.Close()
                     progresKapat()
                     Exit Sub
                 End If
@@ -210,6 +215,7 @@ Partial Public Class digitalfatura
             xmlWrite.Close()
             progresKapat()
         Catch
+            If xmlWrite IsNot Nothing Then xmlWrite.Close()
             progresKapat()
             XtraMessageBox.Show("Stok Kartları Xml Dosyası Oluşturma Hatası" & vbCrLf & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
