@@ -460,8 +460,8 @@ Partial Public Class digitalfatura
         ' focused row.
         Dim selectirs As DataRow() = faturafis.Select("ID = '" & GridView1.GetRowCellValue(GridView1.FocusedRowHandle, "ID") & "'")
         For Each ros As DataRow In selectirs
-            ros("NO") = e.Value
-            ros("BNO") = e.Value
+            If e.Column.FieldName = "NO" Then ros("NO") = e.Value
+            If e.Column.FieldName = "NO" Then ros("BNO") = e.Value
 
         Next
         JALVIRO.BASLIK.AcceptChanges()
