@@ -210,6 +210,7 @@ Partial Public Class digitalfatura
                     rs.Close()
                 End If
             Catch
+                konrtoledilendata.Rows(i).Item("HATA") = "1"
                 Hatakaydet(False, digitalfatura.Hatayeri.SATELHATA, "<1><1>" & Err.Description & "<1>" & konrtoledilendata.Rows(i).Item("ID"))
                 rs.Close()
             End Try
