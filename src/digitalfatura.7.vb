@@ -251,11 +251,9 @@ Partial Public Class digitalfatura
             ' non-empty TUR. One typed row among the selected ones is enough to go on.
             For i As Integer = 0 To Me.GridView1.DataRowCount - 1
                 If Me.GridView1.GetRowCellValue(i, "SEC") = "1" Then
-                    ' The view row handle i is used directly as the row index of
-                    ' konrtoledilendata, so this check relies on the grid showing the table's rows
-                    ' in their original order, with no sorting, filtering or deleted rows in
-                    ' between.
-                    If Me.konrtoledilendata.Rows(i).Item("TUR") <> "" Then
+                    ' TUR is read through the view with the same row handle as SEC, so sorting,
+                    ' filtering or deleted rows do not change which record is checked.
+                    If Me.GridView1.GetRowCellValue(i, "TUR") <> "" Then
                         ayks = 1
 
                     End If
@@ -331,9 +329,8 @@ Partial Public Class digitalfatura
 
             For i As Integer = 0 To Me.GridView1.DataRowCount - 1
                 If Me.GridView1.GetRowCellValue(i, "SEC") = "1" Then
-                    ' Same rule as the invoice path: row handle i must line up with row i of
-                    ' konrtoledilendata.
-                    If Me.konrtoledilendata.Rows(i).Item("TUR") <> "" Then
+                    ' Same rule as the invoice path: TUR is read from the same view row as SEC.
+                    If Me.GridView1.GetRowCellValue(i, "TUR") <> "" Then
                         ayks = 1
 
                     End If
