@@ -120,8 +120,9 @@ Partial Public Class jalvirocarihesapfisform
         Dim xmdeger As Integer = GridView1.DataRowCount - 1
         progresMax(xmdeger)
 
+        Dim writer As XmlTextWriter = Nothing
         Try
-            Dim writer As XmlTextWriter = New XmlTextWriter(xmladi, System.Text.Encoding.Default)
+            writer = New XmlTextWriter(xmladi, System.Text.Encoding.Default)
             ' Passing True writes standalone="yes". Encoding.Default is the system ANSI code page,
             ' and that code page is the one named in the XML declaration.
             writer.WriteStartDocument(True)
@@ -134,9 +135,10 @@ Partial Public Class jalvirocarihesapfisform
                 ' set yuklemeiptal between rows.
                 Application.DoEvents()
                 progresValue(ax)
-                ' On cancel the sub returns before the root element is ended, before the success
-                ' message and before the number file is written.
+                ' On cancel the writer is closed and the sub returns before the success message and
+                ' before the number file is written.
                 If yuklemeiptal = True Then
+                    writer.Close()
                     progresKapat()
                     Exit Sub
                 End If
@@ -246,6 +248,7 @@ Partial Public Class jalvirocarihesapfisform
             System.IO.File.WriteAllText(Application.StartupPath & "\jalvirocarifisno", ntfisnobul, Encoding.Default)  '-- Dosyayı yarat ve yaz.
             XtraMessageBox.Show("Xml Dosyası Oluşturuldu.", "Tamam", MessageBoxButtons.OK, MessageBoxIcon.None)
         Catch
+            If writer IsNot Nothing Then writer.Close()
             progresKapat()
             XtraMessageBox.Show("Xml Dosyası Oluşturma Hatası" & vbNewLine & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
@@ -262,8 +265,9 @@ Partial Public Class jalvirocarihesapfisform
         Dim xmdeger As Integer = GridView1.DataRowCount - 1
         progresMax(xmdeger)
 
+        Dim writer As XmlTextWriter = Nothing
         Try
-            Dim writer As XmlTextWriter = New XmlTextWriter(xmladi, System.Text.Encoding.Default)
+            writer = New XmlTextWriter(xmladi, System.Text.Encoding.Default)
             writer.WriteStartDocument(True)
             writer.Formatting = Formatting.Indented
             writer.Indentation = 2
@@ -273,6 +277,7 @@ Partial Public Class jalvirocarihesapfisform
                 Application.DoEvents()
                 progresValue(ax)
                 If yuklemeiptal = True Then
+                    writer.Close()
                     progresKapat()
                     Exit Sub
                 End If
@@ -342,6 +347,7 @@ Partial Public Class jalvirocarihesapfisform
             System.IO.File.WriteAllText(Application.StartupPath & "\jalvirocarifisno", ntfisnobul, Encoding.Default)  '-- Dosyayı yarat ve yaz.
             XtraMessageBox.Show("Xml Dosyası Oluşturuldu.", "Tamam", MessageBoxButtons.OK, MessageBoxIcon.None)
         Catch
+            If writer IsNot Nothing Then writer.Close()
             progresKapat()
             XtraMessageBox.Show("Xml Dosyası Oluşturma Hatası" & vbNewLine & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
