@@ -49,6 +49,7 @@ Partial Public Class jalvirofatura
         faturacari.Columns.Clear()
         faturacari.Columns.Add("ID")
 
+        faturaurun.Rows.Clear()
         faturaurun.Columns.Clear()
         faturaurun.Columns.Add("ID")
 
@@ -131,8 +132,8 @@ Partial Public Class jalvirofatura
             xmlHesDocCari.XmlResolver = Nothing
             xmlHesDoc.LoadXml(xmlbaslik2)
 
-            ' The maximum is the number of children of the root, not the number of FIS elements.
-            progresMax(xmlHesDoc.DocumentElement.ChildNodes.Count)
+            ' The maximum is the number of FIS elements.
+            progresMax(xmlHesDoc.SelectNodes("//RSTFATURA//FISLER//FIS").Count)
 
             For Each subNodes As XmlElement In xmlHesDoc.SelectNodes("//RSTFATURA//FISLER//FIS")
                 cntr = cntr + 1
