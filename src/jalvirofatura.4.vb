@@ -221,6 +221,7 @@ Partial Public Class jalvirofatura
                 End If
 
             Catch
+                konrtoledilendata.Rows(İ)("HATA") = "1"
                 Hatakaydet(False, Hatayeri.SATELHATA, "<1><1>" & Err.Description & "<1>" & konrtoledilendata.Rows(İ)("ID"))
                 rs.Close()
             End Try
@@ -296,7 +297,7 @@ Partial Public Class jalvirofatura
                         Dim stkmlzmiurndi As String = "0"
                         ' If faturaurun holds several rows with the same KODU, the last one
                         ' decides the deposit flag. No match leaves it "0".
-                        For Each stkurun As DataRow In faturaurun.Select("KODU = '" & FATSATfatura("URUNKODU").ToString & "'")
+                        For Each stkurun As DataRow In faturaurun.Select("KODU = '" & sqlmetin(FATSATfatura("URUNKODU")) & "'")
                             stkmlzmiurndi = stkurun("DEPOZITO").ToString
                         Next
 
@@ -317,6 +318,8 @@ Partial Public Class jalvirofatura
                         If rs.HasRows = True Then
                             If stkmlzmiurndi = "1" And stoktanfaturamalzemetipibul(rs("CARDTYPE")) <> "5" Then
                                 Hatakaydet(False, Hatayeri.MLZHATA, "<1>" & FATSATfatura("URUNKODU").ToString & "<1>" & FATSATfatura("URUNKODU").ToString & " Kodlu " & malzemetipibul(FATSATfatura("TUR").ToString) & " Türü Uygun Değil<1>" & konrtoledilendata.Rows(İ)("ID"))
+                                FATSATfatura("HATA") = "1"
+                                konrtoledilendata.Rows(İ)("HATA") = "1"
                             End If
                             ' This overwrites the deposit type "5" set above with the type derived
                             ' from the item card. The mismatch message was built from TUR before
