@@ -206,7 +206,7 @@ Partial Public Class jalvirofatura
         ' each check to pass.
         For I = 0 To GridView1.DataRowCount - 1
             If GridView1.GetRowCellValue(I, "SEC") = "1" Then
-                If konrtoledilendata.Rows(I).Item("TUR") <> "" Then
+                If GridView1.GetRowCellValue(I, "TUR") <> "" Then
                     faturasatir = 1
                 End If
                 secilisatir = 1
