@@ -4,6 +4,7 @@ Partial Public Class jalvirofatura
     Inherits DevExpress.XtraEditors.XtraForm
 
     Sub logoxmlkaydet()
+        Dim yaz As System.Xml.XmlTextWriter = Nothing
         Try
             Dim guncellemevar As Integer = 0
             Dim adettutari As Double = 0
@@ -17,7 +18,7 @@ Partial Public Class jalvirofatura
             guncellemetablo.Columns.Add("GENTUTAR")
             ' Encoding.Default is the machine's ANSI code page, and the XML declaration names that
             ' encoding. WriteStartDocument(True) also marks the file standalone.
-            Dim yaz As New System.Xml.XmlTextWriter(xmladi, System.Text.Encoding.Default)
+            yaz = New System.Xml.XmlTextWriter(xmladi, System.Text.Encoding.Default)
             yaz.WriteStartDocument(True)
             yaz.Formatting = Xml.Formatting.Indented
             yaz.Indentation = 2
@@ -135,7 +136,7 @@ Partial Public Class jalvirofatura
                     If ticislmflag = "1" And GridView1.GetRowCellValue(kntr, "TICISLGRP").ToString <> "" Then
                         yaz.WriteElementString("TRADING_GRP", GridView1.GetRowCellValue(kntr, "TICISLGRP").ToString)
                     End If
-                    If satelflag = "1" And GridView1.GetRowCellValue(kntr, "SATICI") <> "" Then
+                    If satelflag = "1" And GridView1.GetRowCellValue(kntr, "SATICI").ToString <> "" Then
                         yaz.WriteElementString("SALESMAN_CODE", GridView1.GetRowCellValue(kntr, "SATICI").ToString)
                     End If
                     ' Each invoice carries exactly one dispatch, built from the same grid row.
@@ -318,12 +319,12 @@ Partial Public Class jalvirofatura
                     ' This closes TRANSACTIONS. OP_STATUS and the e-invoice fields come after it,
                     ' still inside INVOICE.
                     yaz.WriteEndElement()
-                    If GridView1.GetRowCellValue(kntr, "ISLEM") <> "" Then
+                    If GridView1.GetRowCellValue(kntr, "ISLEM").ToString <> "" Then
                         yaz.WriteElementString("OP_STATUS", GridView1.GetRowCellValue(kntr, "ISLEM").ToString)
                     End If
                     ' EFAT "1" or "2" marks the invoice as an e-invoice, and that same value is
                     ' written as PROFILE_ID.
-                    If GridView1.GetRowCellValue(kntr, "EFAT") = "1" Or GridView1.GetRowCellValue(kntr, "EFAT").ToString = "2" Then
+                    If GridView1.GetRowCellValue(kntr, "EFAT").ToString = "1" Or GridView1.GetRowCellValue(kntr, "EFAT").ToString = "2" Then
                         yaz.WriteElementString("EINVOICE", "1")
                         yaz.WriteElementString("EDURATION_TYPE", "0")
                         yaz.WriteElementString("PROFILE_ID", GridView1.GetRowCellValue(kntr, "EFAT").ToString)
@@ -343,6 +344,10 @@ Partial Public Class jalvirofatura
             ' Any failure while writing closes the progress window and shows the error text.
             progresKapat()
             XtraMessageBox.Show("Xml Dosyası Oluşturma Hatası" & vbCrLf & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If yaz IsNot Nothing Then
+                yaz.Close()
+            End If
         End Try
     End Sub
 
