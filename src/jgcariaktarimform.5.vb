@@ -156,10 +156,11 @@ Partial Public Class jgcariaktarimform
     ''' </summary>
     Sub logoxmlkaydet()
         progresTex("Xml Oluşturuluyor...")
+        Dim tw As Xml.XmlTextWriter = Nothing
         Try
             ' Encoding.Default is the system ANSI code page, the same one used for
             ' carisavepath.xml.
-            Dim tw As New Xml.XmlTextWriter(xmladi, System.Text.Encoding.Default)
+            tw = New Xml.XmlTextWriter(xmladi, System.Text.Encoding.Default)
             tw.WriteStartDocument(True)
             tw.Formatting = Xml.Formatting.Indented
             tw.Indentation = 2
@@ -172,6 +173,7 @@ Partial Public Class jgcariaktarimform
                 Application.DoEvents()
                 progresValue(i)
                 If yuklemeiptal Then
+                    tw.Close()
                     progresKapat()
                     Exit Sub
                 End If
@@ -213,6 +215,8 @@ Partial Public Class jgcariaktarimform
             progresKapat()
             XtraMessageBox.Show("Xml Dosyası Oluşturuldu.", "Tamam")
         Catch
+            If tw IsNot Nothing Then tw.Close()
+            progresKapat()
             XtraMessageBox.Show("Xml Dosyası Oluşturma Hatası" & vbNewLine & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
