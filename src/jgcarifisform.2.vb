@@ -209,6 +209,7 @@ Partial Public Class jgcarifisform
         fisyetkod = ""
         fisisyeri = ""
         fisisyeriflag = "0"
+        fisOtoflag = "0"
 
         ' Without a settings file for the current company, the defaults set just above stay in
         ' force.
