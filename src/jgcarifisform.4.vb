@@ -159,6 +159,7 @@ Partial Public Class jgcarifisform
                 Application.DoEvents()
                 progresValue(k)
                 If yuklemeiptal = True Then
+                    xmlw.Close()
                     progresKapat()
                     Exit Sub
                 End If
@@ -255,6 +256,7 @@ Partial Public Class jgcarifisform
             progresKapat()
             XtraMessageBox.Show("Xml Dosyası Oluşturuldu.", "Tamam", MessageBoxButtons.OK)
         Catch ex As Exception
+            If xmlw IsNot Nothing Then xmlw.Close()
             progresKapat()
             XtraMessageBox.Show("Xml Dosyası Oluşturma Hatası" & vbNewLine & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
