@@ -42,6 +42,7 @@ Partial Public Class jgceksenetform
         TransList.Columns.Add("BnAccountRefBankRef.Code")
         TransList.Columns.Add("BnAccountRefCode")
         TransList.Columns.Add("CardRefCode")
+        TransList.Columns.Add("BOStatusvalue")
         ' HATA never comes from the XML; it is created here so satiryukle can read it for every
         ' row.
         TransList.Columns.Add("HATA")
@@ -225,6 +226,7 @@ Partial Public Class jgceksenetform
             ceksenetxmlyolu = ""
             GridControl1.DataSource = Nothing
             GridControl2.DataSource = Nothing
+            progresKapat()
             XtraMessageBox.Show("Xml Okuma Hatası." + vbCrLf + Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
@@ -343,6 +345,7 @@ Partial Public Class jgceksenetform
             Catch ex As Exception
 
                 ceksenetxmlyolu = ""
+                progresKapat()
 
                 XtraMessageBox.Show("Xml Yükleme Hatası." + vbCrLf + Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
@@ -395,7 +398,7 @@ Partial Public Class jgceksenetform
         If ceksenetxmlyolu = "" Then
             XtraMessageBox.Show("Çek/Senet Xml Dosyası Okutulmadı.", "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
-            If GridView1.RowCount = 0 Then
+            If FIBOChqPrnRoll.Rows.Count = 0 Then
                 XtraMessageBox.Show("Listede Kayıt Bulunamadı...", "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
 
@@ -445,7 +448,7 @@ Partial Public Class jgceksenetform
 
         ' Shows only the transactions whose RollRefvalue equals the focused payroll's REF (its
         ' Internal_Referencevalue) and whose BOStatusvalue is '1'.
-        filter = TransList.Select("BOStatusvalue = '1' AND RollRefvalue='" & GridView1.GetRowCellValue(GridView1.FocusedRowHandle, "REF") & "'")
+        filter = TransList.Select("BOStatusvalue = '1' AND RollRefvalue='" & Convert.ToString(GridView1.GetRowCellValue(GridView1.FocusedRowHandle, "REF")).Replace("'", "''") & "'")
 
         For Each row In filter
             genaktarim = FATURA.CEKSENETSATIR.NewRow()
