@@ -298,10 +298,11 @@ Partial Public Class jgceksenetform
         progresTex("Xml Oluşturuluyor.")
         ' The maximum is the last row index, matching the largest value passed to progresValue.
         progresMax(GridView1.DataRowCount - 1)
+        Dim write As XmlTextWriter = Nothing
         Try
             ' Written in the system ANSI code page, and WriteStartDocument(True) marks the
             ' document standalone.
-            Dim write As XmlTextWriter = New XmlTextWriter(xmladi, System.Text.Encoding.Default)
+            write = New XmlTextWriter(xmladi, System.Text.Encoding.Default)
             write.WriteStartDocument(True)
             write.Formatting = Formatting.Indented
             write.Indentation = 2
@@ -475,6 +476,12 @@ Partial Public Class jgceksenetform
         Catch
             progresKapat()
             XtraMessageBox.Show("Xml Dosyası Oluşturma Hatası" & vbCrLf & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If write IsNot Nothing Then
+                Try
+                    write.Close()
+                Catch
+                End Try
+            End If
         End Try
 
     End Sub
