@@ -66,6 +66,7 @@ Partial Public Class jgfaturaaktarimform
         irsaliye.Columns.Add("ShipmentLocRefCode")
         irsaliye.Columns.Add("ARPOfReceiptCode")
         irsaliye.Columns.Add("BOStatusvalue")
+        irsaliye.Columns.Add("InvoiceRefvalue")
 
         faturasatir.Columns.Clear()
         faturasatir.Columns.Add("ID")
@@ -312,9 +313,8 @@ Partial Public Class jgfaturaaktarimform
                 drw("SEVKCARINO") = ""
                 drw("SEVKCARI") = ""
                 drw("ISLEM") = ""
-                ' InvoiceRefvalue is not declared up front. It exists only if some dispatch header
-                ' has an InvoiceRef child with a value attribute; otherwise Select throws and the
-                ' load ends with the loading error.
+                ' InvoiceRefvalue is declared up front. When no dispatch header has an InvoiceRef
+                ' child with a value attribute, the column stays empty and Select matches nothing.
                 Dim row1() As DataRow = irsaliye.Select("InvoiceRefvalue='" & irow("Internal_Referencevalue").ToString & "'")
                 ' When several dispatches match, the last one wins.
                 For Each irsalow As DataRow In row1
