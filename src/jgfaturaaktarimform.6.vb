@@ -297,7 +297,11 @@ Partial Public Class jgfaturaaktarimform
 
         yolacik = Path.GetDirectoryName(SaveFileDialog1.FileName)
         ' The folder is saved as soon as a file name is accepted, before progresAc runs.
-        File.WriteAllText(Application.StartupPath & "\liste\fatsavepath.xml", Path.GetDirectoryName(SaveFileDialog1.FileName), Encoding.Default)
+        Try
+            File.WriteAllText(Application.StartupPath & "\liste\fatsavepath.xml", Path.GetDirectoryName(SaveFileDialog1.FileName), Encoding.Default)
+        Catch
+
+        End Try
 
         ' Reset on every save so the value from an earlier run does not carry over.
         yuklemeiptal = False
