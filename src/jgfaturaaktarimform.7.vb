@@ -6,8 +6,9 @@ Partial Public Class jgfaturaaktarimform
     Inherits DevExpress.XtraEditors.XtraForm
 
     Sub logoxmlkaydet()
+        Dim xmlwriter As XmlTextWriter = Nothing
         Try
-            Dim xmlwriter = New XmlTextWriter(xmladi, System.Text.Encoding.Default)
+            xmlwriter = New XmlTextWriter(xmladi, System.Text.Encoding.Default)
             xmlwriter.WriteStartDocument(True)
             xmlwriter.Formatting = Formatting.Indented
             xmlwriter.Indentation = 2
@@ -164,7 +165,7 @@ Partial Public Class jgfaturaaktarimform
                     xmlwriter.WriteElementString("TOTAL_EXPENSES", "0")
                     xmlwriter.WriteElementString("TOTAL_VAT", "0")
                     xmlwriter.WriteElementString("TOTAL_NET", "0")
-                    If odmplnflag = "1" And CStr(GridView1.GetRowCellValue(i, "ODPLN")) <> "" Then
+                    If odmplnflag = "1" And GridView1.GetRowCellValue(i, "ODPLN").ToString <> "" Then
                         xmlwriter.WriteElementString("PAYMENT_CODE", GridView1.GetRowCellValue(i, "ODPLN").ToString)
                     End If
 
@@ -251,7 +252,7 @@ Partial Public Class jgfaturaaktarimform
                     xmlwriter.WriteEndElement()
                     ' This is written after TRANSACTIONS is closed, so OP_STATUS is a child of
                     ' INVOICE, not of the lines.
-                    If GridView1.GetRowCellValue(i, "ISLEM") <> "" Then
+                    If GridView1.GetRowCellValue(i, "ISLEM").ToString <> "" Then
                         xmlwriter.WriteElementString("OP_STATUS", GridView1.GetRowCellValue(i, "ISLEM").ToString)
                     End If
                     ' EFAT 1 or 2 marks the invoice as an e-invoice and passes that same value
@@ -277,7 +278,8 @@ Partial Public Class jgfaturaaktarimform
 
             XtraMessageBox.Show("Xml Dosyası Oluşturuldu.", "Tamam", MessageBoxButtons.OK, MessageBoxIcon.None)
         Catch
-            ' Any error during writing closes the progress form and reports Err.Description.
+            ' Any error during writing closes the writer and the progress form and reports Err.Description.
+            If xmlwriter IsNot Nothing Then xmlwriter.Close()
             progresKapat()
             XtraMessageBox.Show("Xml Dosyası Oluşturma Hatası" & vbNewLine & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
