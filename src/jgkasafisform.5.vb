@@ -113,8 +113,9 @@ Partial Public Class jgkasafisform
         Dim MAX As Integer = GridView1.DataRowCount - 1
         Call progresMax(MAX)
 
+        Dim writer As XmlTextWriter = Nothing
         Try
-            Dim writer As New XmlTextWriter(xmladi, System.Text.Encoding.Default)
+            writer = New XmlTextWriter(xmladi, System.Text.Encoding.Default)
             writer.WriteStartDocument(True)
             writer.Formatting = Formatting.Indented
             writer.Indentation = 2
@@ -215,6 +216,7 @@ Partial Public Class jgkasafisform
             XtraMessageBox.Show("Xml Dosyası Oluşturuldu.", "Tamam", MessageBoxButtons.OK, MessageBoxIcon.None)
 
         Catch
+            If writer IsNot Nothing Then writer.Close()
             Call progresKapat()
             XtraMessageBox.Show("Xml Dosyası Oluşturma Hatası" & vbNewLine & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Stop)
         End Try
