@@ -39,19 +39,21 @@ Public Class oneriform
     ''' </summary>
     Sub mailgonder()
         Try
-            Dim mail As New System.Net.Mail.MailMessage
-            mail.Subject = "GÖRÜŞ/ÖNERİ(SOLRETOR LOGO AKTARIM)"
-            mail.[To].Add("destek@vendor.example")
-            mail.[To].Add("gelistirici@vendor.example")
-            mail.From = New System.Net.Mail.MailAddress("destek@vendor.example")
-            ' The mail subject is fixed, so the user's subject goes first in the body, then a
-            ' blank line, then the description.
-            mail.Body = TextEdit1.Text & vbNewLine & vbNewLine & MemoEdit1.Text
-            Dim smt As New System.Net.Mail.SmtpClient("smtp.yandex.ru")
-            smt.EnableSsl = True
-            smt.Credentials = New System.Net.NetworkCredential("destek@vendor.example", "SMTP_PASSWORD")
-            smt.Port = "587"
-            smt.Send(mail)
+            Using mail As New System.Net.Mail.MailMessage
+                mail.Subject = "GÖRÜŞ/ÖNERİ(SOLRETOR LOGO AKTARIM)"
+                mail.[To].Add("destek@vendor.example")
+                mail.[To].Add("gelistirici@vendor.example")
+                mail.From = New System.Net.Mail.MailAddress("destek@vendor.example")
+                ' The mail subject is fixed, so the user's subject goes first in the body, then a
+                ' blank line, then the description.
+                mail.Body = TextEdit1.Text & vbNewLine & vbNewLine & MemoEdit1.Text
+                Using smt As New System.Net.Mail.SmtpClient("smtp.yandex.ru")
+                    smt.EnableSsl = True
+                    smt.Credentials = New System.Net.NetworkCredential("destek@vendor.example", "SMTP_PASSWORD")
+                    smt.Port = "587"
+                    smt.Send(mail)
+                End Using
+            End Using
             DevExpress.XtraEditors.XtraMessageBox.Show("Gönderim Tamamlandı." & vbNewLine & "Görüş Ve Önerileriniz En Kısa Zamanda Değerlendirilecektir. Teşekkür Ederiz.", "Dikkat", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information)
             Me.Close()
         Catch
