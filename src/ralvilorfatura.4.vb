@@ -101,7 +101,7 @@ Partial Public Class ralvilorfatura
             ' The descendant axis finds INVOICE elements at any depth under SALES_INVOICES.
             For Each xElementCarilar As XmlElement In xdocumantackhayati.SelectNodes("//SALES_INVOICES//INVOICE")
                 sayacfis = sayacfis + 1 : progresValue(sayacfis) : rowfis = faturafis.NewRow()
-                rowfis("ID") = sayacfis : faturafis.Rows.Add(rowfis)
+                rowfis("ID") = sayacfis : faturafis.Rows.Add(rowfis) : satirxml = ""
                 For Each node As XmlNode In xElementCarilar.ChildNodes
                     ' Columns are created on demand from element names, so the table holds
                     ' whatever elements the file has. All columns are String-typed and every value
