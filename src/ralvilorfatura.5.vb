@@ -176,6 +176,7 @@ Partial Public Class ralvilorfatura
                     rs.Close()
                 End If
             Catch
+                konrtoledilendata.Rows(f)("HATA") = "1"
                 Hatakaydet(False, Hatayeri.SATELHATA, "<1><1>" & Err.Description & "<1>" & konrtoledilendata.Rows(f)("ID"))
                 rs.Close()
             End Try
@@ -315,7 +316,7 @@ kdv:
                             drw("BIRIMSETCODE") = rs("CODE").ToString
                             drw.AcceptChanges()
                         Else
-                            Hatakaydet(False, Hatayeri.BIRIMSETHATA, "<1>" & drw("BIRIMSETCODE").ToString & "<1>" & drw("BIRIMSETCODE").ToString & " Kodlu Birim Seti Bulunamadı" & "<1>" & konrtoledilendata.Rows(f)("ID"))
+                            Hatakaydet(False, Hatayeri.BIRIMSETHATA, "<1>" & drw("BIRIMSETREF").ToString & "<1>" & drw("BIRIMSETREF").ToString & " Kodlu Birim Seti Bulunamadı" & "<1>" & konrtoledilendata.Rows(f)("ID"))
                             drw("HATA") = "1"
                             konrtoledilendata.Rows(f)("HATA") = "1"
                             drw.AcceptChanges()
