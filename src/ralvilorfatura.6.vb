@@ -270,9 +270,9 @@ Partial Public Class ralvilorfatura
 
             ' SEC holds the strings "1" and "0"; only "1" counts as ticked.
             If GridView1.GetRowCellValue(i, "SEC") = "1" Then
-                ' Row handle i is used as the index into konrtoledilendata, so that table must
-                ' keep the same row order and count as the grid.
-                If konrtoledilendata.Rows(i).Item("TUR") <> "" Then
+                ' TUR is read from the same grid row as SEC, so sorting or filtering the grid
+                ' does not matter.
+                If GridView1.GetRowCellValue(i, "TUR") <> "" Then
                     kayitvarmi = 1
                 End If
                 selecttip = 1
