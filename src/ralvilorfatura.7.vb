@@ -7,8 +7,9 @@ Partial Public Class ralvilorfatura
     ''' file named by xmladi. faturasatir must already hold the item lines.
     ''' </summary>
     Sub logoxmlkaydet()
+        Dim xmlyaz As System.Xml.XmlTextWriter = Nothing
         Try
-            Dim xmlyaz As New System.Xml.XmlTextWriter(xmladi, System.Text.Encoding.Default)
+            xmlyaz = New System.Xml.XmlTextWriter(xmladi, System.Text.Encoding.Default)
             xmlyaz.WriteStartDocument(True)
             xmlyaz.Formatting = Formatting.Indented
             xmlyaz.Indentation = 2
@@ -33,6 +34,7 @@ Partial Public Class ralvilorfatura
                     Application.DoEvents()
                     progresValue(i)
                     If yuklemeiptal = True Then
+                        xmlyaz.Close()
                         progresKapat()
                         Exit Sub
                     End If
@@ -210,6 +212,7 @@ Partial Public Class ralvilorfatura
         Catch ex As Exception
             ' Any exception while writing ends here. The progress display is closed, and
             ' Err.Description carries the exception's message.
+            If xmlyaz IsNot Nothing Then xmlyaz.Close()
             progresKapat()
             DevExpress.XtraEditors.XtraMessageBox.Show("Xml Dosyası Oluşturma Hatası" & vbNewLine & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
