@@ -78,7 +78,7 @@ Public Class ralvilorfaturabulform
                 qury = qury & "AND (CRKOD LIKE '%" & tex.Text.Replace("'", "''") & "%' OR CARI LIKE '%" & tex.Text.Replace("'", "''") & "%')"
             End If
             If qury = "" Then
-                qury = qury & "CRKOD LIKE '%" & tex.Text.Replace("'", "''") & "%' OR CARI LIKE '%" & tex.Text.Replace("'", "''") & "%'"
+                qury = qury & "(CRKOD LIKE '%" & tex.Text.Replace("'", "''") & "%' OR CARI LIKE '%" & tex.Text.Replace("'", "''") & "%')"
             End If
         End If
         ' Unchecked adds no clause, so it does not limit results to non-e-invoices.
