@@ -208,6 +208,7 @@ Partial Public Class ralvilorfatura
                 ralvilorTICISLGRPHATALIST.Clear()
                 ralvilorSATELHATALIST.Clear()
                 ralvilorMLZHATALIST.Clear()
+                ralvilorSATIRAMBARHATALIST.Clear()
                 ralvilorBIRIMSETHATALIST.Clear()
                 ralvilorBIRIMHATALIST.Clear()
                 ralvilorISYERIHATALIST.Clear()
