@@ -156,7 +156,7 @@ Module sqlservermodul
             rs.Close()
             Return True
         Catch
-            rs.Close()
+            If rs IsNot Nothing Then rs.Close()
             Return False
         End Try
 
