@@ -284,10 +284,11 @@ Partial Public Class voyageceksenetform
     If GridControl1.Tag = "HAVALE" Then havalekaydet() 'HAVALE KAYDETME
   End Sub
   Public Sub ceksenetkaydet()
+    Dim writer As XmlTextWriter = Nothing
     Try
       ' Encoding.Default is the system ANSI code page, and the XML declaration names it. True
       ' writes standalone="yes".
-      Dim writer As New XmlTextWriter(xmladi, System.Text.Encoding.Default)
+      writer = New XmlTextWriter(xmladi, System.Text.Encoding.Default)
       writer.WriteStartDocument(True)
       writer.Formatting = Formatting.Indented
       writer.Indentation = 2
@@ -324,9 +325,9 @@ Partial Public Class voyageceksenetform
           If GridView1.GetRowCellValue(i, "TUR").ToString = "SENET" Then writer.WriteElementString("TYPE", "2")
           writer.WriteElementString("CURRENT_STATUS", "1")
           writer.WriteElementString("NUMBER", GridView1.GetRowCellValue(i, "FISNO").ToString)
-          writer.WriteElementString("DUE_DATE", GridView1.GetRowCellValue(i, "VADETARIHI")) 'vade tarihi
+          writer.WriteElementString("DUE_DATE", GridView1.GetRowCellValue(i, "VADETARIHI").ToString) 'vade tarihi
           writer.WriteElementString("DATE", GridView1.GetRowCellValue(i, "TARIH").ToString) 'verildigi tarih
-          writer.WriteElementString("OWING", GridView1.GetRowCellValue(i, "BORCLU")) 'borclu
+          writer.WriteElementString("OWING", GridView1.GetRowCellValue(i, "BORCLU").ToString) 'borclu
           writer.WriteElementString("AMOUNT", GridView1.GetRowCellValue(i, "TUTAR").ToString) 'voyage tutar
           writer.WriteElementString("DATE_CREATED", tarihduzelt(Now))
           writer.WriteElementString("HOUR_CREATED", Hour(Now))
@@ -354,6 +355,7 @@ Partial Public Class voyageceksenetform
       writer.Close()
       XtraMessageBox.Show("Xml Dosyası Oluşturuldu.", "Tamam", MessageBoxButtons.OK, MessageBoxIcon.None)
     Catch
+      If writer IsNot Nothing Then writer.Close()
       XtraMessageBox.Show("Xml Dosyası Oluşturma Hatası" & vbNewLine & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Try
 
