@@ -14,6 +14,7 @@ Partial Public Class digitalfatura
     ''' and one summed discount transaction, into the file named by xmladi.
     ''' </summary>
     Public Sub logofaturakaydet()
+        Dim xml As XmlTextWriter = Nothing
         Try
 
             Dim sayac As Integer = 0
@@ -36,7 +37,7 @@ Partial Public Class digitalfatura
 
             ' Encoding.Default is the machine's ANSI code page, so the file's encoding depends on
             ' the system it runs on. WriteStartDocument(True) declares standalone="yes".
-            Dim xml As XmlTextWriter = New XmlTextWriter(xmladi, Encoding.Default)
+            xml = New XmlTextWriter(xmladi, Encoding.Default)
             xml.WriteStartDocument(True)
             xml.Formatting = Formatting.Indented
             xml.Indentation = 2
@@ -60,7 +61,7 @@ Partial Public Class digitalfatura
                     ' checked here, once for each selected row before its INVOICE is started.
                     Application.DoEvents()
                     progresValue(iv)
-                    If yuklemeiptal = True Then progresKapat() : Exit Sub
+                    If yuklemeiptal = True Then xml.Close() : progresKapat() : Exit Sub
 
                     xml.WriteStartElement("INVOICE")
                     xml.WriteAttributeString("DBOP", "INS")
@@ -467,6 +468,7 @@ Partial Public Class digitalfatura
             faturasablonkaydet()
 
         Catch
+            If xml IsNot Nothing Then xml.Close()
             progresKapat()
             XtraMessageBox.Show("Xml Dosyası Oluşturma Hatası" & vbCrLf & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

@@ -308,6 +308,8 @@ Partial Public Class jgstokaktarimform
     ''' created only if at least one selected row has a matching TIP.
     ''' </summary>
     Sub logoxmlkaydet()
+        Dim writer As System.Xml.XmlTextWriter = Nothing
+        Dim writer2 As System.Xml.XmlTextWriter = Nothing
         Try
             Dim varvarmi As Integer = 0
             Dim varvarmihizmet As Integer = 0
@@ -330,7 +332,7 @@ Partial Public Class jgstokaktarimform
                 ' The suffix is appended to the full chosen path, including its .xml extension.
                 ' Encoding.Default is the system ANSI code page, and the XML declaration names
                 ' that encoding.
-                Dim writer As New System.Xml.XmlTextWriter(xmladi & "-Malzeme", System.Text.Encoding.Default)
+                writer = New System.Xml.XmlTextWriter(xmladi & "-Malzeme", System.Text.Encoding.Default)
                 ' True writes standalone="yes" into the XML declaration.
                 writer.WriteStartDocument(True)
                 writer.Formatting = System.Xml.Formatting.Indented
@@ -341,6 +343,7 @@ Partial Public Class jgstokaktarimform
                     Application.DoEvents()
                     progresValue(i)
                     If yuklemeiptal = True Then
+                        writer.Close()
                         progresKapat()
                         Exit Sub
                     End If
@@ -372,7 +375,7 @@ Partial Public Class jgstokaktarimform
             End If
             STOK_TIP = ""
             If varvarmihizmet = 1 Then
-                Dim writer2 As New System.Xml.XmlTextWriter(xmladi & "-Alış hizmet", System.Text.Encoding.Default)
+                writer2 = New System.Xml.XmlTextWriter(xmladi & "-Alış hizmet", System.Text.Encoding.Default)
                 writer2.WriteStartDocument(True)
                 writer2.Formatting = System.Xml.Formatting.Indented
                 writer2.Indentation = 2
@@ -382,6 +385,7 @@ Partial Public Class jgstokaktarimform
                     Application.DoEvents()
                     progresValue(i)
                     If yuklemeiptal = True Then
+                        writer2.Close()
                         progresKapat()
                         Exit Sub
                     End If
@@ -408,6 +412,9 @@ Partial Public Class jgstokaktarimform
             progresKapat()
             XtraMessageBox.Show("Xml Dosyası Oluşturuldu.", "Tamam", MessageBoxButtons.OK)
         Catch
+            If writer IsNot Nothing Then writer.Close()
+            If writer2 IsNot Nothing Then writer2.Close()
+            progresKapat()
             XtraMessageBox.Show("Xml Dosyası Oluşturma Hatası" & vbNewLine & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub

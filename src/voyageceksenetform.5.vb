@@ -62,8 +62,9 @@ Partial Public Class voyageceksenetform
     ''' account (BANKA) is debited and the account (CARIKODU) credited with TUTAR.
     ''' </summary>
     Public Sub havalekaydet()
+        Dim writer As XmlTextWriter = Nothing
         Try
-            Dim writer As New XmlTextWriter(xmladi, System.Text.Encoding.Default)
+            writer = New XmlTextWriter(xmladi, System.Text.Encoding.Default)
             writer.WriteStartDocument(True)
             writer.Formatting = Formatting.Indented
             writer.Indentation = 2
@@ -106,6 +107,7 @@ Partial Public Class voyageceksenetform
             writer.Close()
             XtraMessageBox.Show("Xml Dosyası Oluşturuldu.", "Tamam", MessageBoxButtons.OK, MessageBoxIcon.None)
         Catch
+            If writer IsNot Nothing Then writer.Close()
             XtraMessageBox.Show("Xml Dosyası Oluşturma Hatası" & vbNewLine & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
