@@ -191,6 +191,7 @@ Partial Public Class jalvirocarihesapfisform
             ' is read again.
             carifisxmlyolu = ""
             GridControl1.DataSource = Nothing
+            progresKapat()
             DevExpress.XtraEditors.XtraMessageBox.Show("Xml Okuma Hatası." & vbNewLine & Err.Description, "Dikkat", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
     End Sub
@@ -279,6 +280,7 @@ Partial Public Class jalvirocarihesapfisform
             End Try
         Catch
             carifisxmlyolu = ""
+            progresKapat()
             DevExpress.XtraEditors.XtraMessageBox.Show("Xml Yükleme Hatası." & vbNewLine & Err.Description, "Dikkat", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
     End Sub

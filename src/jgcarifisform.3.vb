@@ -155,6 +155,7 @@ Partial Public Class jgcarifisform
             carifisxmlyolu = ""
             GridControl1.DataSource = Nothing
             GridControl2.DataSource = Nothing
+            progresKapat()
             XtraMessageBox.Show("Xml Okuma Hatası." & vbNewLine & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
@@ -230,6 +231,7 @@ Partial Public Class jgcarifisform
             End Try
         Catch
             carifisxmlyolu = ""
+            progresKapat()
             XtraMessageBox.Show("Xml Yükleme Hatası." & vbNewLine & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 

@@ -154,6 +154,7 @@ Partial Public Class jgkasafisform
             ' file is read successfully.
             kasafisxmlyolu = ""
             GridControl1.DataSource = Nothing
+            progresKapat()
             XtraMessageBox.Show("Xml Okuma Hatası." & vbNewLine & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
@@ -239,6 +240,7 @@ Partial Public Class jgkasafisform
             End Try
         Catch
             kasafisxmlyolu = ""
+            progresKapat()
             XtraMessageBox.Show("Xml Yükleme Hatası." & vbNewLine & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
