@@ -225,7 +225,10 @@ Partial Public Class digitalfatura
 
         ' The folder is saved only after the dialog returns OK, and it becomes the starting folder
         ' next time.
-        System.IO.File.WriteAllText(Application.StartupPath & "\liste\digitalfaturareadpath.xml", System.IO.Path.GetDirectoryName(faturaxmlyolu), System.Text.Encoding.Default)
+        Try
+            System.IO.File.WriteAllText(Application.StartupPath & "\liste\digitalfaturareadpath.xml", System.IO.Path.GetDirectoryName(faturaxmlyolu), System.Text.Encoding.Default)
+        Catch
+        End Try
 
         ' Reset before every read so a cancel from an earlier run cannot stop this one.
         yuklemeiptal = False

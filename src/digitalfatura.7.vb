@@ -297,7 +297,10 @@ Partial Public Class digitalfatura
                     yol = IO.Path.GetDirectoryName(xmladi)
                     ' Stores the chosen folder for the next save. It uses the same encoding as the
                     ' read above, so the path round-trips.
-                    System.IO.File.WriteAllText(Application.StartupPath & "\liste\jalvirofatsavepath.xml", System.IO.Path.GetDirectoryName(SaveFileDialog1.FileName), System.Text.Encoding.Default)
+                    Try
+                        System.IO.File.WriteAllText(Application.StartupPath & "\liste\jalvirofatsavepath.xml", System.IO.Path.GetDirectoryName(SaveFileDialog1.FileName), System.Text.Encoding.Default)
+                    Catch
+                    End Try
                     yuklemeiptal = False
                     ' The invoice and delivery-note saves differ only in this value and in the
                     ' name lookup used for the file name.
@@ -367,7 +370,10 @@ Partial Public Class digitalfatura
                         Exit Sub
                     End If
                     yol = IO.Path.GetDirectoryName(xmladi)
-                    System.IO.File.WriteAllText(Application.StartupPath & "\liste\jalvirofatsavepath.xml", System.IO.Path.GetDirectoryName(SaveFileDialog1.FileName), System.Text.Encoding.Default)
+                    Try
+                        System.IO.File.WriteAllText(Application.StartupPath & "\liste\jalvirofatsavepath.xml", System.IO.Path.GetDirectoryName(SaveFileDialog1.FileName), System.Text.Encoding.Default)
+                    Catch
+                    End Try
                     yuklemeiptal = False
                     progresformu.yer = "digitalfaturairsaliyeyaz"
                     progresAc()

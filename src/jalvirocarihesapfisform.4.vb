@@ -28,7 +28,10 @@ Partial Public Class jalvirocarihesapfisform
         If carifisxmlyolu = "" Then Exit Sub
 
         ' The folder is saved so the next open dialog starts there.
-        File.WriteAllText(Application.StartupPath & "\liste\jalvirocarifisreadpath.xml", Path.GetDirectoryName(carifisxmlyolu), System.Text.Encoding.Default)
+        Try
+            File.WriteAllText(Application.StartupPath & "\liste\jalvirocarifisreadpath.xml", Path.GetDirectoryName(carifisxmlyolu), System.Text.Encoding.Default)
+        Catch
+        End Try
 
         ' The flag is cleared so that a cancel from an earlier run does not stop this one at once.
         yuklemeiptal = False

@@ -84,7 +84,10 @@ Partial Public Class jalvirocarihesapfisform
         layoutyolu = System.IO.Path.GetDirectoryName(xmladi)
         ' The chosen folder is saved before the export runs, so it is remembered even when the
         ' export is later cancelled or fails.
-        System.IO.File.WriteAllText(Application.StartupPath & "\liste\jalvirocarifissavepath.xml", layoutyolu, Encoding.Default)
+        Try
+            System.IO.File.WriteAllText(Application.StartupPath & "\liste\jalvirocarifissavepath.xml", layoutyolu, Encoding.Default)
+        Catch
+        End Try
 
         yuklemeiptal = False
         progresformu.yer = "jalviroxmlyap"

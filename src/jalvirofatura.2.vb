@@ -281,7 +281,10 @@ Partial Public Class jalvirofatura
         End If
 
         ' Only the folder is stored, so the next dialog opens where this file was.
-        System.IO.File.WriteAllText(Application.StartupPath & "\liste\jalvirofaturareadpath.xml", System.IO.Path.GetDirectoryName(faturaxmlyolu), System.Text.Encoding.Default)
+        Try
+            System.IO.File.WriteAllText(Application.StartupPath & "\liste\jalvirofaturareadpath.xml", System.IO.Path.GetDirectoryName(faturaxmlyolu), System.Text.Encoding.Default)
+        Catch
+        End Try
 
         ' Clear the cancel flag from any earlier run before a new one starts.
         yuklemeiptal = False

@@ -238,7 +238,10 @@ Partial Public Class jalvirofatura
         eskiyuklemeyeri = Path.GetDirectoryName(xmladi)
         ' The folder is stored before the job starts, so the next save opens there even if the job
         ' is cancelled.
-        System.IO.File.WriteAllText(Application.StartupPath & "\liste\jalvirofatsavepath.xml", System.IO.Path.GetDirectoryName(SaveFileDialog1.FileName), System.Text.Encoding.Default)
+        Try
+            System.IO.File.WriteAllText(Application.StartupPath & "\liste\jalvirofatsavepath.xml", System.IO.Path.GetDirectoryName(SaveFileDialog1.FileName), System.Text.Encoding.Default)
+        Catch
+        End Try
 
         ' This is cleared on every run, so a value left over from an earlier run is not seen.
         yuklemeiptal = False

@@ -184,8 +184,11 @@ Partial Public Class jgcariaktarimform
             Exit Sub
         End If
         ' The folder is saved only after a file is chosen. WriteAllText does not create the liste
-        ' folder.
-        System.IO.File.WriteAllText(Application.StartupPath + "\liste\carireadpath.xml", System.IO.Path.GetDirectoryName(carixmlyolu), System.Text.Encoding.Default)
+        ' folder; without it the folder is not remembered.
+        Try
+            System.IO.File.WriteAllText(Application.StartupPath + "\liste\carireadpath.xml", System.IO.Path.GetDirectoryName(carixmlyolu), System.Text.Encoding.Default)
+        Catch
+        End Try
         yuklemeiptal = False
         progresformu.yer = "cariokubasla"
         progresAc()

@@ -143,8 +143,11 @@ Partial Public Class jgcariaktarimform
         End If
         If xmladi = "" Then Exit Sub
         Dim xyol As String = System.IO.Path.GetDirectoryName(xmladi)
-        ' The liste folder under the startup path must exist. This write is not inside a Try.
-        System.IO.File.WriteAllText(Application.StartupPath & "\liste\" & "carisavepath.xml", xyol, System.Text.Encoding.Default)
+        ' If the liste folder under the startup path is missing, the folder is not remembered.
+        Try
+            System.IO.File.WriteAllText(Application.StartupPath & "\liste\" & "carisavepath.xml", xyol, System.Text.Encoding.Default)
+        Catch
+        End Try
         ' Must be cleared before each run, because logoxmlkaydet checks it on every row.
         yuklemeiptal = False
         progresformu.yer = "xmlyap"

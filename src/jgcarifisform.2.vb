@@ -544,7 +544,10 @@ Partial Public Class jgcarifisform
         End If
 
         ' Stores the folder, not the file, for the next time the dialog opens.
-        File.WriteAllText(Application.StartupPath & "\liste\carifisreadpath.xml", System.IO.Path.GetDirectoryName(carifisxmlyolu), System.Text.Encoding.Default)
+        Try
+            File.WriteAllText(Application.StartupPath & "\liste\carifisreadpath.xml", System.IO.Path.GetDirectoryName(carifisxmlyolu), System.Text.Encoding.Default)
+        Catch
+        End Try
 
         yuklemeiptal = False
         progresformu.yer = "carifisokubasla"

@@ -133,7 +133,10 @@ Partial Public Class jgcarifisform
         If xmladi = "" Then Exit Sub
         ' The folder of the chosen file is stored, so the next save opens there.
         acilacakyersaved = Path.GetDirectoryName(xmladi)
-        File.WriteAllText(Application.StartupPath & "\liste\carifissavepath.xml", acilacakyersaved, System.Text.Encoding.Default)
+        Try
+            File.WriteAllText(Application.StartupPath & "\liste\carifissavepath.xml", acilacakyersaved, System.Text.Encoding.Default)
+        Catch
+        End Try
 
         ' The cancel flag is cleared before the progress form opens, so a cancel from an earlier
         ' run does not stop this one.

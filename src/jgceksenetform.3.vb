@@ -446,7 +446,10 @@ Partial Public Class jgceksenetform
         If ceksenetxmlyolu = "" Then Exit Sub
 
         ' Only the folder is remembered, not the file name.
-        System.IO.File.WriteAllText(Application.StartupPath & "\liste\ceksenetreadpath.xml", IO.Path.GetDirectoryName(ceksenetxmlyolu), System.Text.Encoding.Default)
+        Try
+            System.IO.File.WriteAllText(Application.StartupPath & "\liste\ceksenetreadpath.xml", IO.Path.GetDirectoryName(ceksenetxmlyolu), System.Text.Encoding.Default)
+        Catch
+        End Try
         yuklemeiptal = False
         progresformu.yer = "ceksenetokubasla"
         progresAc()

@@ -281,7 +281,10 @@ Partial Public Class jgceksenetform
 
         ' Stores the chosen folder before the export runs, so it is remembered even if the export
         ' then fails.
-        System.IO.File.WriteAllText(Application.StartupPath & "\liste\ceksenetsavepath.xml", dosyayolu, System.Text.Encoding.Default)
+        Try
+            System.IO.File.WriteAllText(Application.StartupPath & "\liste\ceksenetsavepath.xml", dosyayolu, System.Text.Encoding.Default)
+        Catch
+        End Try
 
         ' Cleared so a cancel from an earlier run does not stop this one at once.
         yuklemeiptal = False

@@ -238,7 +238,10 @@ Partial Public Class jgfaturaaktarimform
         ' Cancelling exits before the folder is saved or a load starts.
         If File1.ShowDialog = Windows.Forms.DialogResult.OK Then faturaxmlyolu = File1.FileName Else Exit Sub
         ' Only the folder is remembered, not the file name.
-        File.WriteAllText(Application.StartupPath + "\liste\faturareadpath.xml", Path.GetDirectoryName(faturaxmlyolu), System.Text.Encoding.Default)
+        Try
+            File.WriteAllText(Application.StartupPath + "\liste\faturareadpath.xml", Path.GetDirectoryName(faturaxmlyolu), System.Text.Encoding.Default)
+        Catch
+        End Try
         ' The cancel flag is cleared before every load; the "iptal" callback sets it back to True.
         yuklemeiptal = False
         ' This string has to match one of the values checked in

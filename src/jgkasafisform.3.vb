@@ -398,7 +398,10 @@ Partial Public Class jgkasafisform
         If kasafisxmlyolu = "" Then Exit Sub
         ' The folder of the chosen file is saved, not the file itself, so the next open dialog
         ' starts in that folder. This happens only after OK.
-        System.IO.File.WriteAllText(Application.StartupPath + "\liste\kasafisreadpath.xml", System.IO.Path.GetDirectoryName(kasafisxmlyolu), System.Text.Encoding.Default)
+        Try
+            System.IO.File.WriteAllText(Application.StartupPath + "\liste\kasafisreadpath.xml", System.IO.Path.GetDirectoryName(kasafisxmlyolu), System.Text.Encoding.Default)
+        Catch
+        End Try
         yuklemeiptal = False
         progresformu.yer = "kasafisokubasla"
         progresAc()

@@ -96,7 +96,10 @@ Partial Public Class jgkasafisform
         ' The folder is saved as soon as a file name is chosen, before the XML is written, so it
         ' is remembered even if the export later fails.
         xmlyolkayit = Path.GetDirectoryName(xmladi)
-        File.WriteAllText(Application.StartupPath & "\liste\kasafissavepath.xml", xmlyolkayit, System.Text.Encoding.Default)
+        Try
+            File.WriteAllText(Application.StartupPath & "\liste\kasafissavepath.xml", xmlyolkayit, System.Text.Encoding.Default)
+        Catch
+        End Try
 
         ' Clear the cancel flag before each run so that a cancel from an earlier run does not stop
         ' this one right away.

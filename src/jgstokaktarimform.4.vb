@@ -146,7 +146,10 @@ Partial Public Class jgstokaktarimform
             Exit Sub
         End If
         ' Stores only the folder, for the next time the dialog is opened.
-        File.WriteAllText(Application.StartupPath & "\liste\stokreadpath.xml", Path.GetDirectoryName(stokxmlyolu), Encoding.Default)
+        Try
+            File.WriteAllText(Application.StartupPath & "\liste\stokreadpath.xml", Path.GetDirectoryName(stokxmlyolu), Encoding.Default)
+        Catch
+        End Try
         yuklemeiptal = False
         progresformu.yer = "stokokubasla"
         progresAc()

@@ -295,7 +295,10 @@ Partial Public Class jgstokaktarimform
 
         str = Path.GetDirectoryName(xmladi)
         ' The chosen folder is saved before export so the next save dialog starts there.
-        File.WriteAllText(Application.StartupPath & "\liste\stoksavepath.xml", str, Encoding.Default)
+        Try
+            File.WriteAllText(Application.StartupPath & "\liste\stoksavepath.xml", str, Encoding.Default)
+        Catch
+        End Try
         ' The flag must be cleared before the progress form opens, or a cancel from an earlier run
         ' would stop the loops at their first row.
         yuklemeiptal = False

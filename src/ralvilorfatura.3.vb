@@ -290,7 +290,10 @@ Partial Public Class ralvilorfatura
             Exit Sub
         End If
 
-        System.IO.File.WriteAllText(Application.StartupPath & "\liste\ralvilorfaturareadpath.xml", System.IO.Path.GetDirectoryName(faturaxmlyolu), System.Text.Encoding.Default)
+        Try
+            System.IO.File.WriteAllText(Application.StartupPath & "\liste\ralvilorfaturareadpath.xml", System.IO.Path.GetDirectoryName(faturaxmlyolu), System.Text.Encoding.Default)
+        Catch
+        End Try
         ' This clears a cancel left over from an earlier run, so the new load is not stopped at
         ' once.
         yuklemeiptal = False

@@ -321,7 +321,10 @@ Partial Public Class ralvilorfatura
         pathstring = IO.Path.GetDirectoryName(xmladi)
         ' Only the folder is stored, in the same Default encoding the read above uses, so the next
         ' save opens in that folder.
-        IO.File.WriteAllText(Application.StartupPath & "\liste\ralvilorfatsavepath.xml", IO.Path.GetDirectoryName(SaveFileDialog1.FileName), System.Text.Encoding.Default)
+        Try
+            IO.File.WriteAllText(Application.StartupPath & "\liste\ralvilorfatsavepath.xml", IO.Path.GetDirectoryName(SaveFileDialog1.FileName), System.Text.Encoding.Default)
+        Catch
+        End Try
 
         ' Reset on every save so this run starts with it False.
         yuklemeiptal = False

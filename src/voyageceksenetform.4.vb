@@ -42,7 +42,10 @@ Partial Public Class voyageceksenetform
     End If
     If ceksenetxmlyolu = "" Then Exit Sub
     ' Only the folder is stored, for the next open dialog.
-    File.WriteAllText(Application.StartupPath & "\liste\voyageceksenetreadpath.xml", Path.GetDirectoryName(ceksenetxmlyolu), System.Text.Encoding.Default)
+    Try
+      File.WriteAllText(Application.StartupPath & "\liste\voyageceksenetreadpath.xml", Path.GetDirectoryName(ceksenetxmlyolu), System.Text.Encoding.Default)
+    Catch
+    End Try
     ceksenetxmloku()
 
   End Sub
@@ -279,7 +282,10 @@ Partial Public Class voyageceksenetform
     If xmladi = "" Then Exit Sub
     kayityoluacilacak = Path.GetDirectoryName(xmladi)
     ' The save folder is kept in a separate file from the read folder.
-    File.WriteAllText(Application.StartupPath & "\liste\voyageceksenetsavepath.xml", kayityoluacilacak, System.Text.Encoding.Default)
+    Try
+      File.WriteAllText(Application.StartupPath & "\liste\voyageceksenetsavepath.xml", kayityoluacilacak, System.Text.Encoding.Default)
+    Catch
+    End Try
     If GridControl1.Tag = "CEKSENET" Then ceksenetkaydet() ' CEK SENET KAYDETME
     If GridControl1.Tag = "HAVALE" Then havalekaydet() 'HAVALE KAYDETME
   End Sub
@@ -378,7 +384,10 @@ Partial Public Class voyageceksenetform
     End If
     If ceksenetxmlyolu = "" Then Exit Sub
     ' The transfer loader shares the remembered read folder with the cheque loader.
-    File.WriteAllText(Application.StartupPath & "\liste\voyageceksenetreadpath.xml", Path.GetDirectoryName(ceksenetxmlyolu), System.Text.Encoding.Default)
+    Try
+      File.WriteAllText(Application.StartupPath & "\liste\voyageceksenetreadpath.xml", Path.GetDirectoryName(ceksenetxmlyolu), System.Text.Encoding.Default)
+    Catch
+    End Try
     havalexmloku()
   End Sub
   ''' <summary>
