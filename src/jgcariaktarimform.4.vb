@@ -475,7 +475,7 @@ Partial Public Class jgcariaktarimform
         arabul()
     End Sub
     Sub arabul()
-        If GridView1.RowCount = 0 Then
+        If caridata.Rows.Count = 0 Then
             XtraMessageBox.Show("Listede Kayıt Bulunamadı...", "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If

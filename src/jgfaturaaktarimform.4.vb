@@ -388,7 +388,7 @@ Partial Public Class jgfaturaaktarimform
             XtraMessageBox.Show("Fatura Xml Dosyası Okutulmadı..." & vbNewLine & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
-        If GridView1.RowCount = 0 Then
+        If faturafis.Rows.Count = 0 Then
             XtraMessageBox.Show("Listede Kayıt Bulunamadı...", "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If

@@ -422,7 +422,7 @@ Partial Public Class jgstokaktarimform
         arabul()
     End Sub
     Public Sub arabul()
-        If GridView1.RowCount = 0 Then
+        If stokdata.Rows.Count = 0 Then
             XtraMessageBox.Show("Listede Kayıt Bulunamadı...", "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
