@@ -66,6 +66,7 @@ Partial Public Class jgcarifisform
         ' The dotted name comes from element CrossBankAccRef with attribute "BankRef.Code". It is
         ' pre-created because satiryukle and hatakontrol read it on every line.
         carifissatirdata.Columns.Add("CrossBankAccRefBankRef.Code")
+        carifissatirdata.Columns.Add("BOStatusvalue")
 
         carifisdata.Rows.Clear()
         carifissatirdata.Rows.Clear()
@@ -271,7 +272,7 @@ Partial Public Class jgcarifisform
         FATURA.CARIFISSATIR.Clear()
         FATURA.CARIFISSATIR.Rows.Clear()
         Dim row As DataRow
-        Dim bulrr() As DataRow = carifissatirdata.Select("BOStatusvalue = '1' AND SourceSlipRefvalue='" & GridView1.GetRowCellValue(GridView1.FocusedRowHandle, "REF") & "'")
+        Dim bulrr() As DataRow = carifissatirdata.Select("BOStatusvalue = '1' AND SourceSlipRefvalue='" & Convert.ToString(GridView1.GetRowCellValue(GridView1.FocusedRowHandle, "REF")).Replace("'", "''") & "'")
         For Each rr As DataRow In bulrr
             row = FATURA.CARIFISSATIR.NewRow
             row("ID") = rr("ID").ToString

@@ -36,8 +36,8 @@ Partial Public Class jgkasafisform
     Public Sub kasafisxmloku()
         kasafisdata.Columns.Clear()
         ' These columns are declared up front so that kasafisyukle and hatakontrol can read or
-        ' write them even when the XML lacks them. SlipRefvalue and BOStatusvalue are not declared
-        ' here and exist only if the file has them.
+        ' write them even when the XML lacks them. SlipRefvalue, and the slips' BOStatusvalue, are
+        ' not declared here and exist only if the file has them.
         kasafisdata.Columns.Add("ID")
         kasafisdata.Columns.Add("FISNO")
         kasafisdata.Columns.Add("KASAKOD")
@@ -63,6 +63,7 @@ Partial Public Class jgkasafisform
         kasafissatirdata.Columns.Add("CardRefCode")
         kasafissatirdata.Columns.Add("Amountvalue")
         kasafissatirdata.Columns.Add("SalePersonRefCode")
+        kasafissatirdata.Columns.Add("BOStatusvalue")
 
         kasafisdata.Rows.Clear()
         kasafissatirdata.Rows.Clear()
@@ -290,7 +291,7 @@ Partial Public Class jgkasafisform
 
         ' Lines are matched to the focused slip by its REF. UNVAN, HATA and KASAKOD stay empty
         ' until hatakontrol has run.
-        For Each genelrow As DataRow In kasafissatirdata.Select("BOStatusvalue ='1' And SlipRefvalue='" & GridView1.GetRowCellValue(GridView1.FocusedRowHandle, "REF") & "'")
+        For Each genelrow As DataRow In kasafissatirdata.Select("BOStatusvalue ='1' And SlipRefvalue='" & Convert.ToString(GridView1.GetRowCellValue(GridView1.FocusedRowHandle, "REF")).Replace("'", "''") & "'")
             enegerow = FATURA.KASAFISSATIR.NewRow
             enegerow("ID") = genelrow("ID").ToString
             enegerow("HATA") = genelrow("HATA").ToString
