@@ -191,6 +191,7 @@ Partial Public Class jgfaturaaktarimform
                     End If
                     rs.Close()
                 Catch
+                    konrtoledilendata.Rows(j)("HATA") = "1"
                     Hatakaydet(False, Hatayeri.SATELHATA, "<1><1>" & Err.Description & "<1>" & konrtoledilendata.Rows(j)("ID"))
                     rs.Close()
                 End Try
