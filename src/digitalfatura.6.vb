@@ -345,8 +345,7 @@ Partial Public Class digitalfatura
                         cmd.Connection = con
                         ' BIRIMSETREF comes from the item lookup above. When that lookup failed or
                         ' was skipped, the row's earlier value is used, and a second error can be
-                        ' recorded for the same line. The message uses BIRIMSETCODE, which is
-                        ' filled only when this lookup succeeds.
+                        ' recorded for the same line. The message names the BIRIMSETREF searched.
                         cmd.CommandText = "SELECT LOGICALREF,CODE,NAME FROM " & sorgufirmalı & "_UNITSETF WITH(NOLOCK) Where LOGICALREF='" & irow("BIRIMSETREF").ToString.Replace("'", "''") & "'"
                         rs = cmd.ExecuteReader()
                         rs.Read()
@@ -354,7 +353,7 @@ Partial Public Class digitalfatura
                             irow("BIRIMSETCODE") = rs("CODE")
                             irow.AcceptChanges()
                         Else
-                            Hatakaydet(False, digitalfatura.Hatayeri.BIRIMSETHATA, "<1>" & irow.Item("BIRIMSETCODE").ToString & "<1>" & irow.Item("BIRIMSETCODE").ToString & " Kodlu Birim Seti Bulunamadı" & "<1>" & konrtoledilendata.Rows(i).Item("ID"))
+                            Hatakaydet(False, digitalfatura.Hatayeri.BIRIMSETHATA, "<1>" & irow.Item("BIRIMSETREF").ToString & "<1>" & irow.Item("BIRIMSETREF").ToString & " Kodlu Birim Seti Bulunamadı" & "<1>" & konrtoledilendata.Rows(i).Item("ID"))
                             irow.Item("HATA") = "1"
                             konrtoledilendata.Rows(i).Item("HATA") = "1"
                             irow.AcceptChanges()

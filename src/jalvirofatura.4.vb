@@ -395,7 +395,7 @@ dvzhsp:
                             FATSATfatura.AcceptChanges()
                         Else
 
-                            Hatakaydet(False, Hatayeri.BIRIMSETHATA, "<1>" & FATSATfatura("BIRIMSETCODE").ToString & "<1>" & FATSATfatura("BIRIMSETCODE").ToString & " Kodlu Birim Seti Bulunamadı<1>" & konrtoledilendata.Rows(İ)("ID"))
+                            Hatakaydet(False, Hatayeri.BIRIMSETHATA, "<1>" & FATSATfatura("BIRIMSETREF").ToString & "<1>" & FATSATfatura("BIRIMSETREF").ToString & " Kodlu Birim Seti Bulunamadı<1>" & konrtoledilendata.Rows(İ)("ID"))
                             FATSATfatura("HATA") = "1"
                             konrtoledilendata.Rows(İ)("HATA") = "1"
                             FATSATfatura.AcceptChanges()
