@@ -142,7 +142,7 @@ Partial Public Class digitalfatura
             Dim xmlnodelist As XmlNodeList
             Dim xmlnode, xmlnode_sonhazırlanan As XmlElement
             xmldosyası.LoadXml(xmlstring)
-            progresMax(xmldosyası.DocumentElement.ChildNodes.Count)
+            progresMax(xmldosyası.SelectNodes("//RSTFATURA//FISLER//FIS").Count)
             xmlnodelist = xmldosyası.SelectNodes("//RSTFATURA//FISLER//FIS")
             For Each xmlnode In xmlnodelist
                 ' Invoice IDs are a 1-based running number in file order. The same number becomes
@@ -232,7 +232,7 @@ Partial Public Class digitalfatura
             Next
             ' Products and customers are parsed from separate loads of the same wrapped text.
             xmlfis.LoadXml(xmlstring)
-            progresMax(xmlfis.DocumentElement.ChildNodes.Count)
+            progresMax(xmlfis.SelectNodes("//RSTFATURA//URUNLER//URUN").Count)
             xmlnodelist = xmlfis.SelectNodes("//RSTFATURA//URUNLER//URUN")
             For Each xmlnode In xmlnodelist
                 xdrnourun = xdrnourun + 1
@@ -253,7 +253,7 @@ Partial Public Class digitalfatura
 
             'müsteri ekleme
             xmlcari.LoadXml(xmlstring)
-            progresMax(xmlcari.DocumentElement.ChildNodes.Count)
+            progresMax(xmlcari.SelectNodes("//RSTFATURA//MUSTERILER//MUSTERI").Count)
             xmlnodelist = xmlcari.SelectNodes("//RSTFATURA//MUSTERILER//MUSTERI")
             For Each xmlnode In xmlnodelist
                 xdrnocari = xdrnocari + 1

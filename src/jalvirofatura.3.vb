@@ -206,7 +206,7 @@ Partial Public Class jalvirofatura
             Next
 
             xmlHesDocCari.LoadXml(xmlbaslik2)
-            progresMax(xmlHesDocCari.DocumentElement.ChildNodes.Count)
+            progresMax(xmlHesDocCari.SelectNodes("//RSTFATURA//URUNLER//URUN").Count)
 
             For Each subNodes As XmlElement In xmlHesDocCari.SelectNodes("//RSTFATURA//URUNLER//URUN")
                 cntr3 = cntr3 + 1
@@ -223,7 +223,7 @@ Partial Public Class jalvirofatura
             Next
 
             xmlHesDocSip.LoadXml(xmlbaslik2)
-            progresMax(xmlHesDocSip.DocumentElement.ChildNodes.Count)
+            progresMax(xmlHesDocSip.SelectNodes("//RSTFATURA//MUSTERILER//MUSTERI").Count)
             For Each subNodes As XmlElement In xmlHesDocSip.SelectNodes("//RSTFATURA//MUSTERILER//MUSTERI")
                 cntr4 = cntr4 + 1
                 progresValue(cntr4)
