@@ -34,6 +34,7 @@ Public Class splashform
         While SQLlitereader.Read
             DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName = SQLlitereader.Item("tema")
         End While
+        SQLlitereader.Close()
         SQLliteconnect.Close()
     End Sub
     Public Function PrevInstance() As Boolean

@@ -136,6 +136,7 @@ Module sqlservermodul
             doviz = SQLlitereader.Item("doviz")
             maltip = SQLlitereader.Item("mkart")
         End While
+        SQLlitereader.Close()
         SQLliteconnect.Close()
     End Sub
     ''' <summary>
