@@ -403,16 +403,16 @@ Public Class DRAVIRIOHizmetMalzeme
     Private Sub BarButtonItem1_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItem1.ItemClick
         Dim selectCount As Integer = 0
         Dim end_point = GridView1.DataRowCount
-        For i As Integer = 0 To end_point
+        For i As Integer = 0 To end_point - 1
             If GridView1.GetRowCellValue(i, "Selected") Then selectCount += 1
         Next
 
         If selectCount = end_point Then
-            For i As Integer = 0 To end_point
+            For i As Integer = 0 To end_point - 1
                 If GridView1.GetRowCellValue(i, "Selected") Then GridView1.SetRowCellValue(i, "Selected", False)
             Next
         Else
-            For i As Integer = 0 To end_point
+            For i As Integer = 0 To end_point - 1
                 If Not GridView1.GetRowCellValue(i, "Selected") Then GridView1.SetRowCellValue(i, "Selected", True)
             Next
         End If
@@ -423,7 +423,7 @@ Public Class DRAVIRIOHizmetMalzeme
         Dim selectCount As Integer = 0
         Dim totalCount As Integer = 0
         Dim end_point = GridView1.DataRowCount
-        For i As Integer = 0 To end_point
+        For i As Integer = 0 To end_point - 1
             If CStr(GridView1.GetRowCellValue(i, "TYPE_NAME")) = "Hizmet" Then
                 totalCount += 1
                 If GridView1.GetRowCellValue(i, "Selected") Then selectCount += 1
@@ -431,13 +431,13 @@ Public Class DRAVIRIOHizmetMalzeme
         Next
 
         If selectCount = totalCount Then
-            For i As Integer = 0 To end_point
+            For i As Integer = 0 To end_point - 1
                 If CStr(GridView1.GetRowCellValue(i, "TYPE_NAME")) = "Hizmet" Then
                     If GridView1.GetRowCellValue(i, "Selected") Then GridView1.SetRowCellValue(i, "Selected", False)
                 End If
             Next
         Else
-            For i As Integer = 0 To end_point
+            For i As Integer = 0 To end_point - 1
                 If CStr(GridView1.GetRowCellValue(i, "TYPE_NAME")) = "Hizmet" Then
                     If Not GridView1.GetRowCellValue(i, "Selected") Then GridView1.SetRowCellValue(i, "Selected", True)
                 End If
@@ -449,7 +449,7 @@ Public Class DRAVIRIOHizmetMalzeme
         Dim selectCount As Integer = 0
         Dim totalCount As Integer = 0
         Dim end_point = GridView1.DataRowCount
-        For i As Integer = 0 To end_point
+        For i As Integer = 0 To end_point - 1
             If CStr(GridView1.GetRowCellValue(i, "TYPE_NAME")) = "Malzeme" Then
                 totalCount += 1
                 If GridView1.GetRowCellValue(i, "Selected") Then selectCount += 1
@@ -457,13 +457,13 @@ Public Class DRAVIRIOHizmetMalzeme
         Next
 
         If selectCount = totalCount Then
-            For i As Integer = 0 To end_point
+            For i As Integer = 0 To end_point - 1
                 If CStr(GridView1.GetRowCellValue(i, "TYPE_NAME")) = "Malzeme" Then
                     If GridView1.GetRowCellValue(i, "Selected") Then GridView1.SetRowCellValue(i, "Selected", False)
                 End If
             Next
         Else
-            For i As Integer = 0 To end_point
+            For i As Integer = 0 To end_point - 1
                 If CStr(GridView1.GetRowCellValue(i, "TYPE_NAME")) = "Malzeme" Then
                     If Not GridView1.GetRowCellValue(i, "Selected") Then GridView1.SetRowCellValue(i, "Selected", True)
                 End If
