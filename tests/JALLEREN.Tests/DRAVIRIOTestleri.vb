@@ -216,6 +216,17 @@ Public Class DRAVIRIOTestleri
            End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Donusturuculer_SatirTutariVeOTVOraniDogruAlandanOkunurOTVsizAracDonusur()
+        Dim kampanya = ISKTF.Convert(Kayit("ISKTF", "1", Satir("_-ISISTR_", "ISC01", "İŞÇİLİK", "HUR", "200.00"))).TRANSACTIONS.Single()
+        Assert.Equal({200.0, 36.0, 236.0}, {kampanya.PRICE, kampanya.VAT_AMOUNT, kampanya.TOTAL_NET})
+        Dim arac = Kayit("BSSAF", "1")
+        Dim otvli = BSSAF.Convert(arac).TRANSACTIONS.Single()
+        Assert.Equal({18.0, 9.0}, {otvli.ADD_TAX_RATE, otvli.ADD_TAX_AMOUNT})
+        arac.Element("_-FO_-EF_TAXTOTAL").Elements("_-FO_-EF_TAXSUBTOTAL").Last().Remove()
+        Assert.Equal(0.0, BSSAF.Convert(arac).TRANSACTIONS.Single().ADD_TAX_RATE)
+    End Sub
+
     ' ---- DRAVIRIOCari ----
 
     <Fact>
@@ -283,6 +294,13 @@ Public Class DRAVIRIOTestleri
                Dim m = XElement.Load(malzeme).Elements("ITEM").Single()
                Assert.Equal({"1", "PRC01", "PRC01 tanımı", "ADET", "OZ1", "18", ""},
                             {"CARD_TYPE", "CODE", "NAME", "UNITSET_CODE", "AUXIL_CODE", "VAT", "ADD_TAX_CODE"}.Select(Function(n) m.Element(n).Value))
+
+               ' A line without a buyer identification is listed by its vehicle VIN, named by the line.
+               DosyaYolu = Disa("vin.xml", Kayit("ISSMK", "1", New XElement("_-ISISTR_-EF_INVOICELINE", New XElement("NAME", "CLIO 1.5"),
+                                New XElement("NOTE", New XElement("VALUE", "[Araç Vin No] VIN123")), New XElement("INVOICEDQUANTITYUNITCODE", "C62"))))
+               f.BarLargeButtonItem1.PerformClick()
+               Assert.Equal({"Malzeme [Araç Vin No] VIN123 CLIO 1.5 ADET"},
+                            Tablo(f.GridControl1).Rows.Cast(Of DataRow)().Select(Function(r) String.Join(" ", {"TYPE_NAME", "CODE", "CODE_NAME", "UNIT_CODE"}.Select(Function(c) r(c)))))
            End Sub)
     End Sub
 

@@ -214,6 +214,16 @@ Public Class JalviroTestleri
                Assert.Equal({"0", "2", "2"}, sat.Cast(Of XmlNode).Select(Function(n) n("TYPE").InnerText))
                Assert.Equal({"M1", "3", "12.5"}, {sat(0)("MASTER_CODE").InnerText, sat(0)("QUANTITY").InnerText, sat(0)("PRICE").InnerText})
                Assert.Equal({"10", "5"}, {sat(1)("DISCOUNT_RATE").InnerText, sat(2)("DISCOUNT_RATE").InnerText})
+
+               ' An invoice without TRANSACTIONS after one with lines has no lines of its own.
+               Tikla(f.xmlac, Yaz("ralvilor2.xml", "<?xml version=""1.0""?><SALES_INVOICES>" &
+                   RalviLorFatura("F005", "C001", "<TXTURUNKOD>M1</TXTURUNKOD><DBLMIKTAR>2</DBLMIKTAR><TXTURUNBIRIM>ADET</TXTURUNBIRIM><DBLBIRIMFIYAT>50</DBLBIRIMFIYAT>") &
+                   System.Text.RegularExpressions.Regex.Replace(RalviLorFatura("F006", "C002", ""), "<TRANSACTIONS>.*</TRANSACTIONS>", "") & "</SALES_INVOICES>"))
+               Assert.Equal({"F005", "F006"}, Sutun(f.GridView1, "NO"))
+               JguarFaturaTestleri.SatirTikla(f.GridControl1, 1)
+               Assert.Equal(0, f.GridView2.RowCount)
+               JguarFaturaTestleri.SatirTikla(f.GridControl1, 0)
+               Assert.NotEqual(0, f.GridView2.RowCount)
            End Sub)
     End Sub
 

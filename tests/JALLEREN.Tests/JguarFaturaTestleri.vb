@@ -139,6 +139,14 @@ Public Class JguarFaturaTestleri
                Assert.Equal({"8", "F003", "01.03.2026", "120.01", "BF003", "246", "2"}, {"TYPE", "NUMBER", "DATE", "ARP_CODE", "DOC_NUMBER", "POST_FLAGS", "PROFILE_ID"}.Select(Function(e) fat.Element(e).Value))
                Dim satirlar = fat.Element("TRANSACTIONS").Elements("TRANSACTION").ToList()
                Assert.Equal({"0|M1|2|12,5|ADET|18", "4|H1|2|10|ADET|18"}, satirlar.Select(Function(t) String.Join("|", {"TYPE", "MASTER_CODE", "QUANTITY", "PRICE", "UNIT_CODE", "VAT_RATE"}.Select(Function(e) t.Element(e).Value))))
+               ' Invoices without delivery notes: no dispatch carries an InvoiceRef, and the invoices load with no dispatch number.
+               Dim irsaliyesiz = File.ReadAllText(FaturaDosyasi())
+               For Each r In {"R1", "R2", "R3", "R4"}
+                   irsaliyesiz = irsaliyesiz.Replace($"<InvoiceRef value=""{r}""/></MMBOSlipHeader>", "</MMBOSlipHeader>")
+               Next
+               Tikla(f.xmlac, Dosyaya("irsaliyesiz.xml", irsaliyesiz))
+               Assert.Equal({"F001", "F002", "F003", "F004"}, Enumerable.Range(0, f.GridView1.RowCount).Select(Function(i) CStr(f.GridView1.GetRowCellValue(i, "NO"))))
+               Assert.Equal("", f.GridView1.GetRowCellValue(2, "IRSNO"))
            End Sub)
     End Sub
 
