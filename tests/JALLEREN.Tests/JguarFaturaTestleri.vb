@@ -1,7 +1,7 @@
 Imports System.Xml
 Imports JALLEREN.My
 
-''' <summary>Issue 5: the J-guar "Fatura Aktarım" screen, opened from anaform's nav bar.</summary>
+''' <summary>The J-guar "Fatura Aktarım" screen, opened from anaform's nav bar.</summary>
 Public Class JguarFaturaTestleri
     ''' <summary>anaform behind the licence, the J-guar link clicked; the screen it opened.</summary>
     Public Shared Function Ac(Of T As Form)(baslik As String) As T

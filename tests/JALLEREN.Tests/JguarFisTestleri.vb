@@ -1,7 +1,7 @@
 Imports System.Xml
 Imports JALLEREN.Tests.JguarFaturaTestleri
 
-''' <summary>Issue 7: the J-guar voucher, cash and cheque screens, opened from anaform's nav bar.</summary>
+''' <summary>The J-guar voucher, cash and cheque screens, opened from anaform's nav bar.</summary>
 Public Class JguarFisTestleri
     Shared Function Fis(ref As String, tip As String, no As String, satirlar As String) As String
         Return $"<FIBOVoucherHeader><Internal_Reference value=""{ref}""/><BOStatus value=""1""/><VTCode value=""{tip}""/><SlipNo value=""{no}""/><SlipDate value=""1772361000""/>" &

@@ -1,7 +1,7 @@
 Imports System.Xml
 Imports JALLEREN.Tests.JguarFaturaTestleri
 
-''' <summary>Issue 6: the J-guar "Cari Aktarım" and "Stok Aktarım" screens, opened from anaform's nav bar.</summary>
+''' <summary>The J-guar "Cari Aktarım" and "Stok Aktarım" screens, opened from anaform's nav bar.</summary>
 Public Class JguarKartTestleri
     Shared Function Kart(ref As String, kod As String, unvan As String, muh As String) As String
         Return $"<FIBOARPCardExchange><Internal_Reference value=""{ref}""/><Account_Type value=""3""/><Code value=""{kod}""/><Title value=""{unvan}""/>" &
