@@ -28,64 +28,64 @@ Partial Public Class voyageceksenetform
 
     Private Sub voyageceksenetform_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-                ' Turkish culture for number, date and text formatting. A failure to set it is ignored
-                ' and the current culture stays.
-                System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("tr-tr")
-                System.Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("tr-tr")
+            ' Turkish culture for number, date and text formatting. A failure to set it is ignored
+            ' and the current culture stays.
+            System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("tr-tr")
+            System.Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("tr-tr")
 
-            Catch
-            End Try
-            ' Resets the shared search query each time the form loads.
-            degiskenler.ceksenetbulquery = ""
-            ceksenetturuyukle()
-            bankayukle()
-        End Sub
+        Catch
+        End Try
+        ' Resets the shared search query each time the form loads.
+        degiskenler.ceksenetbulquery = ""
+        ceksenetturuyukle()
+        bankayukle()
+    End Sub
 
-        Public Sub ceksenetturuyukle()
-            ' Cleared first so repeated calls do not duplicate the entries.
-            RepositoryItemImageComboBox1.Items.Clear()
-            ' The cell stores the value ("SENET", "CEK", "HAVALE") while the dropdown shows the text.
-            ' -1 means no image.
-            RepositoryItemImageComboBox1.Items.Add(New ImageComboBoxItem("(02) Senet Girişi", "SENET", -1))
-            RepositoryItemImageComboBox1.Items.Add(New ImageComboBoxItem("(01) Çek Girişi", "CEK", -1))
-            RepositoryItemImageComboBox1.Items.Add(New ImageComboBoxItem("Havale", "HAVALE", -1))
-        End Sub
+    Public Sub ceksenetturuyukle()
+        ' Cleared first so repeated calls do not duplicate the entries.
+        RepositoryItemImageComboBox1.Items.Clear()
+        ' The cell stores the value ("SENET", "CEK", "HAVALE") while the dropdown shows the text.
+        ' -1 means no image.
+        RepositoryItemImageComboBox1.Items.Add(New ImageComboBoxItem("(02) Senet Girişi", "SENET", -1))
+        RepositoryItemImageComboBox1.Items.Add(New ImageComboBoxItem("(01) Çek Girişi", "CEK", -1))
+        RepositoryItemImageComboBox1.Items.Add(New ImageComboBoxItem("Havale", "HAVALE", -1))
+    End Sub
 
-        Public Sub bankayukle()
-            ' Columns are added without clearing first, so a second call would list each column twice.
-            RepositoryItemLookUpEdit1.Columns.Add(New LookUpColumnInfo("bnkkod", "Banka Kodu", 150))
-            RepositoryItemLookUpEdit1.Columns.Add(New LookUpColumnInfo("bnkadi", "Banka Adı", 150))
-            RepositoryItemLookUpEdit1.Columns.Add(New LookUpColumnInfo("bnksube", "Banka Şubesi", 150))
-            RepositoryItemLookUpEdit1.Columns.Add(New LookUpColumnInfo("hsptur", "Hesap Türü", 150))
-            RepositoryItemLookUpEdit1.Columns.Add(New LookUpColumnInfo("hspkod", "Hesap Kodu", 150))
-            RepositoryItemLookUpEdit1.Columns.Add(New LookUpColumnInfo("hspadi", "Hesap Adı", 150))
+    Public Sub bankayukle()
+        ' Columns are added without clearing first, so a second call would list each column twice.
+        RepositoryItemLookUpEdit1.Columns.Add(New LookUpColumnInfo("bnkkod", "Banka Kodu", 150))
+        RepositoryItemLookUpEdit1.Columns.Add(New LookUpColumnInfo("bnkadi", "Banka Adı", 150))
+        RepositoryItemLookUpEdit1.Columns.Add(New LookUpColumnInfo("bnksube", "Banka Şubesi", 150))
+        RepositoryItemLookUpEdit1.Columns.Add(New LookUpColumnInfo("hsptur", "Hesap Türü", 150))
+        RepositoryItemLookUpEdit1.Columns.Add(New LookUpColumnInfo("hspkod", "Hesap Kodu", 150))
+        RepositoryItemLookUpEdit1.Columns.Add(New LookUpColumnInfo("hspadi", "Hesap Adı", 150))
 
-            ' The cell both stores and shows the account code. The bank and type columns appear only
-            ' in the dropdown.
-            RepositoryItemLookUpEdit1.ValueMember = "hspkod"
-            RepositoryItemLookUpEdit1.DisplayMember = "hspkod"
+        ' The cell both stores and shows the account code. The bank and type columns appear only
+        ' in the dropdown.
+        RepositoryItemLookUpEdit1.ValueMember = "hspkod"
+        RepositoryItemLookUpEdit1.DisplayMember = "hspkod"
 
 
-            Dim dsx As New DataTable
+        Dim dsx As New DataTable
 
-            dsx.Columns.Clear()
-            dsx.Rows.Clear()
-            dsx.Columns.Add("bnkkod")
-            dsx.Columns.Add("bnkadi")
-            dsx.Columns.Add("bnksube")
-            dsx.Columns.Add("hsptur")
-            dsx.Columns.Add("hspkod")
-            dsx.Columns.Add("hspadi")
-            cmd.Connection = con
+        dsx.Columns.Clear()
+        dsx.Rows.Clear()
+        dsx.Columns.Add("bnkkod")
+        dsx.Columns.Add("bnkadi")
+        dsx.Columns.Add("bnksube")
+        dsx.Columns.Add("hsptur")
+        dsx.Columns.Add("hspkod")
+        dsx.Columns.Add("hspadi")
+        cmd.Connection = con
 
-            ' The LEFT JOIN keeps banks that have no accounts, and their account columns come back
-            ' null. Only banks with ACTIVE='0' are loaded. The table names are built by prefixing
-            ' sorgufirmalı.
-            cmd.CommandText = "SELECT BNK.CODE AS BNKKOD,BNK.DEFINITION_ AS BNKDEF,BNK.BRANCH AS SUBE ,HSP.CARDTYPE AS HSPTUR,HSP.CODE AS HSPKOD,HSP.DEFINITION_ AS HSPDEF FROM " & sorgufirmalı & "_BNCARD BNK WITH(NOLOCK) LEFT OUTER JOIN " & sorgufirmalı & "_BANKACC HSP WITH(NOLOCK) ON (BNK.LOGICALREF = HSP.BANKREF) Where BNK.ACTIVE='0'  ORDER BY BNK.LOGICALREF ASC"
-            ' Reads through the shared cmd and con. rs must be closed before that connection runs
-            ' another reader.
-            rs = cmd.ExecuteReader
-            Try
+        ' The LEFT JOIN keeps banks that have no accounts, and their account columns come back
+        ' null. Only banks with ACTIVE='0' are loaded. The table names are built by prefixing
+        ' sorgufirmalı.
+        cmd.CommandText = "SELECT BNK.CODE AS BNKKOD,BNK.DEFINITION_ AS BNKDEF,BNK.BRANCH AS SUBE ,HSP.CARDTYPE AS HSPTUR,HSP.CODE AS HSPKOD,HSP.DEFINITION_ AS HSPDEF FROM " & sorgufirmalı & "_BNCARD BNK WITH(NOLOCK) LEFT OUTER JOIN " & sorgufirmalı & "_BANKACC HSP WITH(NOLOCK) ON (BNK.LOGICALREF = HSP.BANKREF) Where BNK.ACTIVE='0'  ORDER BY BNK.LOGICALREF ASC"
+        ' Reads through the shared cmd and con. rs must be closed before that connection runs
+        ' another reader.
+        rs = cmd.ExecuteReader
+        Try
 
             While rs.Read
                 Dim nr As DataRow = dsx.NewRow
