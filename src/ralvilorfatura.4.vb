@@ -151,9 +151,9 @@ Partial Public Class ralvilorfatura
                         sutun = faturasatir.Rows.Count - 1
                         For i = 1 To 15
                             ' The discount slot is text and VB converts it to Double for this
-                            ' comparison. An empty or non-numeric value throws here and ends the
-                            ' whole read through the outer Catch.
-                            If faturasatir.Rows(sutun)("DBLISKYUZDE" & i).ToString > 0 Then
+                            ' comparison. An empty slot counts as no discount; a non-numeric value
+                            ' throws here and ends the whole read through the outer Catch.
+                            If faturasatir.Rows(sutun)("DBLISKYUZDE" & i).ToString <> "" AndAlso faturasatir.Rows(sutun)("DBLISKYUZDE" & i).ToString > 0 Then
                                 ' Each non-zero slot adds its own TYPE "2" row after the product
                                 ' row. For example, DBLISKYUZDE1 = 10 and DBLISKYUZDE3 = 5 on line
                                 ' ID 4 give rows 5 and 6 with DISCOUNT_RATE 10 and 5 and the same

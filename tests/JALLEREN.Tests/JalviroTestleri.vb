@@ -170,7 +170,7 @@ Public Class JalviroTestleri
                Tikla(f.xmlac, Yaz("ralvilor.xml", "<?xml version=""1.0""?><SALES_INVOICES>" &
                    RalviLorFatura("F001", "C001", "<TXTURUNKOD>M1</TXTURUNKOD><DBLMIKTAR>2</DBLMIKTAR><TXTURUNBIRIM>ADET</TXTURUNBIRIM><DBLBIRIMFIYAT>50</DBLBIRIMFIYAT>") &
                    RalviLorFatura("F002", "C999", "<TXTURUNKOD>X9</TXTURUNKOD><DBLMIKTAR>1</DBLMIKTAR><TXTURUNBIRIM></TXTURUNBIRIM><DBLBIRIMFIYAT>10</DBLBIRIMFIYAT>") &
-                   RalviLorFatura("F003", "C002", "<TXTURUNKOD>M1</TXTURUNKOD><DBLMIKTAR>3</DBLMIKTAR><TXTURUNBIRIM>ADET</TXTURUNBIRIM><DBLBIRIMFIYAT>12,5</DBLBIRIMFIYAT><DBLISKYUZDE1>10</DBLISKYUZDE1><DBLISKYUZDE2>5</DBLISKYUZDE2>") &
+                   RalviLorFatura("F003", "C002", "<TXTURUNKOD>M1</TXTURUNKOD><DBLMIKTAR>3</DBLMIKTAR><TXTURUNBIRIM>ADET</TXTURUNBIRIM><DBLBIRIMFIYAT>12,5</DBLBIRIMFIYAT><DBLISKYUZDE1>10</DBLISKYUZDE1><DBLISKYUZDE2>5</DBLISKYUZDE2><DBLISKYUZDE3></DBLISKYUZDE3>") &
                    "</SALES_INVOICES>"))
                Assert.Equal({"F001", "F002", "F003"}, Sutun(f.GridView1, "NO"))
                Assert.Contains(Mesajlar, Function(m) m.StartsWith("Fatura Türü Bulunamadı"))
@@ -197,7 +197,7 @@ Public Class JalviroTestleri
                Tikla(f.BarLargeButtonItem7)
                Assert.Equal({"F001", "F003"}, Sutun(f.GridView1, "NO"))
 
-               ' F001's account takes e-invoices with profile 2; F003's discounts 10 and 5 are lines of their own.
+               ' F001's account takes e-invoices with profile 2; F003's discounts 10 and 5 are lines of their own, its empty third slot none.
                f.GridView1.SetRowCellValue(0, "SEC", "1")
                f.GridView1.SetRowCellValue(1, "SEC", "1")
                Dim cikti = Path.Combine(Kok, "ralvilor_logo.xml")
