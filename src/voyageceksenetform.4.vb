@@ -153,8 +153,10 @@ Partial Public Class voyageceksenetform
         rs.Close()
       Next
     Catch
-      ' Any failure ends the whole loop, so the rows after it get no FISNO and no names.
+      ' Any failure ends the whole loop, so the rows after it get no FISNO and no names; the
+      ' message says so before the rows are shown.
       rs.Close()
+      XtraMessageBox.Show("Xml Yükleme Hatası." & vbNewLine & Err.Description, "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Try
     GridColumn15.OptionsColumn.AllowEdit = False
     GridControl1.DataSource = CEKSENET

@@ -210,6 +210,11 @@ Public Class JguarFisTestleri
                Tikla(f.xmlkaydetbuton, cikti)
                Dim b = XDocument.Load(cikti).Root.Elements("BANK_VOUCHER").Single()
                Assert.Equal({"LB.100", "120.01", "500", "M1"}, {"BANKACC_CODE", "ARP_CODE", "AMOUNT", "DOC_NUMBER"}.Select(Function(e) b.Descendants(e).Single().Value))
+               ' A lookup that fails, here on a lost connection, is reported.
+               sqlservermodul.con.Close()
+               Tikla(f.xmlac, cek)
+               sqlservermodul.con.Open()
+               Assert.StartsWith("Xml Yükleme Hatası.", Mesajlar.Last())
            End Sub)
     End Sub
 End Class
