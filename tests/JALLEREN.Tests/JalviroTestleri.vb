@@ -247,6 +247,18 @@ Public Class JalviroTestleri
                Assert.InRange(f.JALVIRO.Tables("BASLIK").Rows.Count, 10, 1999)
                Assert.Equal(0, f.GridView1.DataRowCount)
                Assert.False(Application.OpenForms.OfType(Of progresformu).Any())
+
+               ' RalviLor's invoice load stops the same way; its bar still stands at the read's end when loading starts.
+               Dim r As New ralvilorfatura
+               r.Show()
+               Bekle()
+               t.Start()
+               Tikla(r.xmlac, Yaz("uzun.xml", "<?xml version=""1.0""?><SALES_INVOICES>" & String.Concat(Enumerable.Repeat(RalviLorFatura("F", "C001", ""), 2000)) & "</SALES_INVOICES>"))
+               t.Stop()
+               Assert.Empty(Mesajlar)
+               Assert.InRange(r.RALVILOR.Tables("BASLIK").Rows.Count, 0, 1999)
+               Assert.Equal(0, r.GridView1.DataRowCount)
+               Assert.False(Application.OpenForms.OfType(Of progresformu).Any())
            End Sub)
     End Sub
 
